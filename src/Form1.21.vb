@@ -1,0 +1,559 @@
+Imports System, System.IO, System.Threading, System.Text, System.Globalization
+Imports ChartFX.Lite, System.Drawing.Drawing2D
+Imports System.Xml.XPath
+Imports System.Drawing.Color
+Imports System.Windows.Forms.PictureBox
+Imports System.Data.OleDb
+
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Private Sub cmdWheels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim a As Integer
+        Dim b As Integer
+        Dim wheels As Integer
+        Dim tmp As String
+        Dim cntr As Integer
+        Try
+            ' Form3 is expected to fill vars2 and userw, so stale values are cleared first. An
+            ' empty vars2(1) afterwards means no wheel was chosen.
+            For b = 1 To 6
+                vars2(b) = ""
+            Next
+            userw = False
+            Dim EXplain As Form3 = New Form3
+            EXplain.ShowDialog()
+            Me.BringToFront()
+            If vars2(1) = "" Then
+                Exit Sub
+            End If
+
+            ListBox1.Items.Clear()
+
+            'reset box for nonzero based lotteries 
+            NofNumbers = 0
+            ' arr is 1-based and holds the checked numbers in ascending order. Element 0 is never
+            ' filled.
+            For b = 1 To CInt(ComboBox2.Text)
+                If cboArray(b).Checked Then
+                    NofNumbers = NofNumbers + 1
+                    ReDim Preserve arr(NofNumbers)
+                    arr(NofNumbers) = b
+                End If
+            Next
+
+            Dim gg As Integer
+            ' vars2(2) is how many picked numbers the wheel needs. Each cmdRandom_Click call adds
+            ' one random pick.
+            If NofNumbers < CInt(vars2(2)) Then
+                gg = CInt(vars2(2)) - NofNumbers
+                If MsgBox("Should I randomly select " & CStr(gg) & " to continue.", MsgBoxStyle.YesNo, "Select") = MsgBoxResult.Yes Then
+                    GroupBox1.Visible = True
+                    GroupBox2.Visible = True
+                    GroupBox1.BringToFront()
+                    GroupBox2.BringToFront()
+                    RBOFF.Checked = True
+                    For a = 1 To gg
+                        cmdRandom_Click(sender, e)
+                    Next
+                Else
+                    Exit Sub
+                End If
+            End If
+
+            If NofNumbers > CInt(vars2(2)) Then
+                gg = NofNumbers - CInt(vars2(2))
+                If MsgBox("You have " & CStr(gg) & " to many, should I use the first " & vars2(2) & " and continue?", MsgBoxStyle.YesNo, "Select") = MsgBoxResult.Yes Then
+                    GroupBox1.Visible = True
+                    GroupBox2.Visible = True
+                    GroupBox1.BringToFront()
+                    GroupBox2.BringToFront()
+                    RBOFF.Checked = True
+                    Dim idx As Integer
+                    For a = 1 To gg
+                        ' This drops the highest picks first. For example, with 8 checked and a
+                        ' wheel for 6, gg = 2, so arr(8) and then arr(7) are unchecked.
+                        idx = UBound(arr)
+                        idx = idx - (a - 1)
+                        cboArray(arr(idx)).Checked = False
+                        Chk1Click(sender, e)
+                    Next
+                Else
+                    Exit Sub
+                End If
+            End If
+
+            progressbarON()
+
+            'dim arrays 
+            Dim edited((UBound(comb, 1)), (UBound(comb, 2))) As Double
+            ' The previous result in comb is copied into edited before comb is redimensioned
+            ' below. On the first run comb has no rows, so nothing is copied.
+            If UBound(comb, 1) > 0 Then
+                Application.DoEvents()
+                For a = 1 To UBound(comb, 1)
+                    For b = 1 To UBound(comb, 2)
+                        edited(a, b) = comb(a, b)
+                    Next
+                Next
+            End If
+
+            'reset box for nonzero based lotteries 
+            NofNumbers = 0
+            ' arr is rebuilt here because the random picks or unchecks above changed which boxes
+            ' are checked.
+            For b = 1 To CInt(ComboBox2.Text)
+                If cboArray(b).Checked Then
+                    NofNumbers = NofNumbers + 1
+                    ReDim Preserve arr(NofNumbers)
+                    arr(NofNumbers) = b
+                End If
+            Next
+
+            'translate wheel number file to similar lottery number
+            'opens file and reads wheels
+            Dim sr As System.IO.StreamReader
+            Dim filename1 As String
+            ' A wheel the user supplies is read by its full path as plain text. A built-in wheel
+            ' is read from the Wheels folder and passed through decode.
+            If userw = True Then
+                filename1 = vars2(1)
+            Else
+                filename1 = System.AppDomain.CurrentDomain.BaseDirectory & "Wheels\" & vars2(1)
+            End If
+
+            'get number of wheels + decode
+            Dim curline As String
+            Dim xx() As String
+            sr = File.OpenText(filename1)
+
+            ' The first line of length 0 or 1 ends the read. That line and anything after it are
+            ' ignored.
+            Do While sr.Peek <> -1
+                Application.DoEvents()
+                wheels = wheels + 1 'number of wheels
+
+                If userw = True Then
+                    curline = sr.ReadLine
+                    If curline.Length <= 1 Then Exit Do
+                    ReDim Preserve xx(wheels)
+                    xx(wheels) = curline
+                    curline = ""
+                Else
+                    curline = sr.ReadLine
+                    If curline.Length <= 1 Then Exit Do
+                    ReDim Preserve xx(wheels)
+                    xx(wheels) = decode(curline)
+                    curline = ""
+                End If
+            Loop
+
+            'store original number array from file
+            Dim orgno((UBound(xx, 1)), (CInt(ComboBox1.Text))) As Integer
+            ' A field is stored only when a comma follows it, so each wheel line must end with a
+            ' comma. For example, "1,2,3,4,5,6," gives six fields, and orgno must have room for
+            ' ComboBox1.Text of them.
+            For b = 1 To UBound(xx, 1)
+                Application.DoEvents()
+                For a = 1 To xx(b).Length
+                    'number parser
+                    If Mid(xx(b), a, 1) <> "," Then
+                        tmp = tmp & Mid(xx(b), a, 1)
+                    Else
+                        cntr = cntr + 1
+                        ' The text field is converted to Integer on assignment. A non-numeric
+                        ' field throws and lands in the Catch below.
+                        orgno(b, cntr) = tmp
+                        tmp = ""
+                    End If
+                Next
+                cntr = 0
+            Next
+
+            'now get fake number array
+            ReDim comb((UBound(xx, 1)), (CInt(ComboBox1.Text)))
+            For a = 1 To UBound(xx, 1)
+                Application.DoEvents()
+                For cntr = 1 To CInt(ComboBox1.Text)
+                    ' Wheel entries are positions in the user's selection, not lottery numbers.
+                    ' With arr = 3,7,12,..., an entry of 2 becomes 7. A position above NofNumbers
+                    ' is out of range and is caught below.
+                    comb(a, cntr) = arr(orgno(a, cntr))
+                Next
+            Next
+
+            'edit choice order 
+            If UBound(comb, 1) < 10000 And UBound(edited, 1) > 0 Then
+                ' The previous combinations are appended after the new ones, and the total is
+                ' capped at 10000 rows. For example, 9000 new rows plus 3000 previous rows gives
+                ' 10000 rows, so only the first 1000 previous rows are kept.
+                Dim tmp2((UBound(comb, 1)), (UBound(comb, 2))) As Double
+                For b = 1 To UBound(comb, 1)
+                    Application.DoEvents()
+                    For cntr = 1 To UBound(comb, 2)
+                        tmp2(b, cntr) = comb(b, cntr)
+                    Next
+                Next
+                Dim tmp3 As Integer = UBound(tmp2, 1) + UBound(edited, 1)
+                If tmp3 >= 10000 Then tmp3 = 10000
+
+                ' ReDim without Preserve empties comb, so tmp2 holds the new rows until they are
+                ' copied back.
+                ReDim comb(tmp3, (UBound(edited, 2)))
+
+                Dim cntr2 As Integer = 0
+                ' The copy back, including the appended rows, runs only when more numbers are
+                ' checked than one ticket holds.
+                If NofNumbers > CInt(ComboBox1.Text) Then
+                    For b = 1 To tmp3
+                        Application.DoEvents()
+                        If b <= UBound(tmp2, 1) Then
+                            For cntr = 1 To UBound(tmp2, 2)
+                                comb(b, cntr) = tmp2(b, cntr)
+                            Next
+                        Else
+                            cntr2 = cntr2 + 1
+                            For cntr = 1 To UBound(edited, 2)
+                                comb(b, cntr) = edited(cntr2, cntr)
+                            Next
+                        End If
+                    Next
+                    cntr2 = 0
+                End If
+            End If
+
+            ListBox1.Items.Clear()
+            If UBound(comb, 1) <> 0 Then
+                LblStatus.Text = CStr(NofNumbers) & " selected there is " & CStr(UBound(comb, 1)) & " combinations"
+                For a = 1 To UBound(comb, 1)
+                    Application.DoEvents()
+                    ' List rows read "n) a,b,c", with no comma after the last number.
+                    tmp = CStr(a) & ") "
+                    For cntr = 1 To CInt(ComboBox1.Text)
+                        If cntr = CInt(ComboBox1.Text) Then
+                            tmp = tmp & CStr(comb(a, cntr))
+                        Else
+                            tmp = tmp & CStr(comb(a, cntr)) & ","
+                        End If
+                    Next
+                    ListBox1.Items.Add(tmp)
+                    tmp = ""
+                Next
+            End If
+            LblStatus.Text = CStr(NofNumbers) & " selected there is " & CStr(UBound(comb, 1)) & " combinations"
+            wopen = True
+            Exit Sub
+        Catch ex As Exception
+            progressbarOFF()
+            MsgBox("Data appears corrupt or wrong number of variables. ")
+        Finally
+            ' This also runs after the Exit Sub paths inside Try, so the progress bar is always
+            ' turned off.
+            progressbarOFF()
+        End Try
+    End Sub
+
+    Private Sub mnuNumberFrequency_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNumberFrequency.Click
+        Dim EXplain As Form4 = New Form4
+
+        Mode = 1
+        ' mnuCheck is set only when a results file is already loaded, and it is set before
+        ' OpenLottery4Analysis_Click runs.
+        If NFilename2 <> "" Then
+            mnuCheck = True
+        End If
+
+        OpenLottery4Analysis_Click(sender, e)
+
+        ' This is checked after the open attempt, so if no results file gets loaded, no chart is
+        ' shown.
+        If NFilename2 <> "" Then
+            EXplain.Show()
+        End If
+
+    End Sub
+
+    Private Sub mnuLast100_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLast100.Click
+        Dim EXplain As Form4 = New Form4
+
+        ' Mode and ddx are set before the results are opened. Here ddx is the number of recent
+        ' draws to use.
+        Mode = 2
+        If NFilename2 <> "" Then
+            mnuCheck = True
+        End If
+        ddx = 100
+
+        OpenLottery4Analysis_Click(sender, e)
+
+        If NFilename2 <> "" Then
+            EXplain.Show()
+        End If
+
+    End Sub
+
+    Private Sub mnuLast200_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLast200.Click
+        Dim EXplain As Form4 = New Form4
+
+
+        Mode = 2
+        If NFilename2 <> "" Then
+            mnuCheck = True
+        End If
+        ddx = 200
+
+        OpenLottery4Analysis_Click(sender, e)
+
+        If NFilename2 <> "" Then
+            EXplain.Show()
+        End If
+
+    End Sub
+
+    Private Sub mnuLast500_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLast500.Click
+        Dim EXplain As Form4 = New Form4
+
+        Mode = 2
+        If NFilename2 <> "" Then
+            mnuCheck = True
+        End If
+        ddx = 500
+
+        OpenLottery4Analysis_Click(sender, e)
+
+        If NFilename2 <> "" Then
+            EXplain.Show()
+        End If
+
+    End Sub
+
+    Private Sub mnuLast1000_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLast1000.Click
+        Dim EXplain As Form4 = New Form4
+
+        Mode = 2
+        If NFilename2 <> "" Then
+            mnuCheck = True
+        End If
+        ddx = 1000
+
+        OpenLottery4Analysis_Click(sender, e)
+
+        If NFilename2 <> "" Then
+            EXplain.Show()
+        End If
+
+    End Sub
+
+    Private Sub mnuLast1500_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLast1500.Click
+        Dim EXplain As Form4 = New Form4
+
+        Mode = 2
+        If NFilename2 <> "" Then
+            mnuCheck = True
+        End If
+        ddx = 1500
+
+        OpenLottery4Analysis_Click(sender, e)
+
+        If NFilename2 <> "" Then
+            EXplain.Show()
+        End If
+
+    End Sub
+
+    Private Sub mnuNumberFrequency10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNumberFrequency10.Click
+        Dim EXplain As Form4 = New Form4
+
+        Mode = 10
+        If NFilename2 <> "" Then
+            mnuCheck = True
+        End If
+        ddx = 10
+
+        OpenLottery4Analysis_Click(sender, e)
+
+        If NFilename2 <> "" Then
+            EXplain.Show()
+        End If
+
+    End Sub
+
+    Private Sub mnuNumberFrequency25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNumberFrequency25.Click
+        Dim EXplain As Form4 = New Form4
+
+        Mode = 10
+        If NFilename2 <> "" Then
+            mnuCheck = True
+        End If
+        ddx = 25
+
+        OpenLottery4Analysis_Click(sender, e)
+
+        If NFilename2 <> "" Then
+            EXplain.Show()
+        End If
+
+    End Sub
+
+    Private Sub mnuNumberFrequency50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNumberFrequency50.Click
+        Dim EXplain As Form4 = New Form4
+
+        Mode = 10
+        If NFilename2 <> "" Then
+            mnuCheck = True
+        End If
+        ddx = 50
+
+        OpenLottery4Analysis_Click(sender, e)
+
+        If NFilename2 <> "" Then
+            EXplain.Show()
+        End If
+
+    End Sub
+
+    Private Sub cmdLHGraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLHGraph.Click
+        If NFilename2 = "" Then
+            OpenLottery4Analysis_Click(sender, e)
+        End If
+        ' Index 0 of these arrays is not used, so an upper bound of 0 or less means there is
+        ' nothing to chart.
+        If UBound(LHG) <= 0 Then Exit Sub
+        Dim EXplain As Form4 = New Form4
+        Mode = 3
+        ' Show is non-modal and returns at once. Mode is put back to 1 right after, so anything
+        ' that reads Mode later sees 1.
+        EXplain.Show()
+        Mode = 1
+    End Sub
+
+    Private Sub cmdConsecGraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdConsecGraph.Click
+        If NFilename2 = "" Then
+            OpenLottery4Analysis_Click(sender, e)
+        End If
+        If UBound(consecG) <= 0 Then Exit Sub
+        Dim EXplain As Form4 = New Form4
+        Mode = 4
+        EXplain.Show()
+        Mode = 1
+    End Sub
+
+    Private Sub cmdCGraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCGraph.Click
+        If NFilename2 = "" Then
+            OpenLottery4Analysis_Click(sender, e)
+        End If
+        If UBound(CG) <= 0 Then Exit Sub
+        Dim EXplain As Form4 = New Form4
+        Mode = 5
+        EXplain.Show()
+        Mode = 1
+    End Sub
+
+    Private Sub cmdRowG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRowG.Click
+        If NFilename2 = "" Then
+            OpenLottery4Analysis_Click(sender, e)
+        End If
+        If UBound(RG) <= 0 Then Exit Sub
+        Dim EXplain As Form4 = New Form4
+        Mode = 6
+        EXplain.Show()
+        Mode = 1
+    End Sub
+
+    Private Sub cmdspdG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdspdG.Click
+        If NFilename2 = "" Then
+            OpenLottery4Analysis_Click(sender, e)
+        End If
+        If UBound(spdG) <= 0 Then Exit Sub
+        Dim EXplain As Form4 = New Form4
+        Mode = 7
+        EXplain.Show()
+        Mode = 1
+    End Sub
+
+    Private Sub cmdEOG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEOG.Click
+        If NFilename2 = "" Then
+            OpenLottery4Analysis_Click(sender, e)
+        End If
+        If UBound(EOG) <= 0 Then Exit Sub
+        Dim EXplain As Form4 = New Form4
+        Mode = 8
+        EXplain.Show()
+        Mode = 1
+    End Sub
+
+    Private Sub cmdsumG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdsumG.Click
+        If NFilename2 = "" Then
+            OpenLottery4Analysis_Click(sender, e)
+        End If
+        If UBound(sumG) <= 0 Then Exit Sub
+        Dim EXplain As Form4 = New Form4
+        Mode = 9
+        EXplain.Show()
+        Mode = 1
+    End Sub
+
+    Private Sub mnusumG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnusumG.Click
+        cmdsumG_Click(sender, e)
+    End Sub
+
+    Private Sub mnuEOG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEOG.Click
+        cmdEOG_Click(sender, e)
+    End Sub
+
+    Private Sub mnuLHG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLHG.Click
+        cmdLHGraph_Click(sender, e)
+    End Sub
+
+    Private Sub mnuSpdG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSpdG.Click
+        cmdspdG_Click(sender, e)
+    End Sub
+
+    Private Sub mnuCG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCG.Click
+        cmdCGraph_Click(sender, e)
+    End Sub
+
+    Private Sub mnuRG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRG.Click
+        cmdRowG_Click(sender, e)
+    End Sub
+
+    Private Sub mnuconsecG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuconsecG.Click
+        cmdConsecGraph_Click(sender, e)
+    End Sub
+
+    Private Sub mnuSaveNum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveNum.Click
+        Dim a As Integer
+        Dim writer As TextWriter
+        Dim tmp As String
+        Dim cntr As Integer
+
+        ' comb has rows only after a wheel has been applied.
+        If UBound(comb) > 0 Then
+            SaveFileDialog1.Title = "Save Numbers"
+            SaveFileDialog1.InitialDirectory = System.AppDomain.CurrentDomain.BaseDirectory & "MyData"
+            SaveFileDialog1.Filter = "Number Files(*.txt)|*.txt|All Files(*.*)|*.*"
+            SaveFileDialog1.ShowDialog()
+            If SaveFileDialog1.FileName = "" Then Exit Sub
+            ' CreateText replaces any existing file of that name.
+            writer = File.CreateText(SaveFileDialog1.FileName)
+
+            For a = 1 To UBound(comb)
+                tmp = tmp & CStr(a) & ") "
+
+                For cntr = 1 To UBound(comb, 2)
+                    ' Saved rows end with a trailing comma after the last number, unlike the rows
+                    ' shown in the list.
+                    tmp = tmp & CStr(comb(a, cntr)) & ","
+                Next
+
+                writer.WriteLine(tmp)
+                tmp = ""
+            Next
+            writer.Close()
+            Exit Sub
+        End If
+        MsgBox("Generate some numbers first.", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "Information")
+    End Sub
+
+End Class
