@@ -293,54 +293,52 @@ Partial Public Class Form1
     Private viewnum As Boolean
     Private xstrin() As String
     ''' <summary>
-    ''' runon and runoff start as Nothing, not as empty strings. Code that calls a String method on
-    ''' them before assigning them throws NullReferenceException.
+    ''' runon and runoff are the titles shown while the progress bar runs and after; Sub New sets
+    ''' them.
     ''' </summary>
     Private runon As String
     Private runoff As String
     ''' <summary>
-    ''' These arrays are declared without bounds and stay Nothing until code assigns or ReDims them.
-    ''' Reading an element or Length before that throws NullReferenceException.
+    ''' The control arrays are 1-based, as SetControlArray fills them: index n holds control n and
+    ''' index 0 is unused, so each upper bound is the highest index SetControlArray uses.
     ''' </summary>
-    Private cboArray() As CheckBox
-    Private cbo2Array() As CheckBox
-    Private cbo3Array() As CheckBox
-    Private cbo4Array() As CheckBox
-    Private cbo5Array() As CheckBox
-    Private cbo6Array() As CheckBox
-    Private cbo7Array() As CheckBox
-    Private cbo8Array() As CheckBox
+    Private cboArray(79) As CheckBox
+    Private cbo2Array(10) As CheckBox
+    Private cbo3Array(9) As CheckBox
+    Private cbo4Array(22) As CheckBox
+    Private cbo5Array(9) As CheckBox
+    Private cbo6Array(10) As CheckBox
+    Private cbo7Array(22) As CheckBox
+    Private cbo8Array(22) As CheckBox
     ''' <summary>
-    ''' txt1Array starts as Nothing. TextBox1 to TextBox10 are the numbered text boxes declared
-    ''' above, so ten boxes need upper bound 9.
+    ''' txt1Array holds TextBox1 to TextBox9 at indexes 1 to 9.
     ''' </summary>
-    Private txt1Array() As TextBox
+    Private txt1Array(9) As TextBox
     ''' <summary>
-    ''' lblRF1 to lblRF22 and lblCF1 to lblCF22 are 22 labels each. A zero-based array holding one
-    ''' of each ends at index 21, and label n sits at index n - 1.
+    ''' lblRF1 to lblRF22 and lblCF1 to lblCF22 are 22 labels each; label n sits at index n.
     ''' </summary>
-    Private lblRF() As Label
-    Private lblCF() As Label
+    Private lblRF(22) As Label
+    Private lblCF(22) As Label
     ''' <summary>
-    ''' lblconsec1 to lblconsec22 is also 22 labels, so upper bound 21. Visual Basic ignores case,
-    ''' so lblconsec here is the same identifier however it is capitalised elsewhere.
+    ''' lblconsec1 to lblconsec22 is also 22 labels. Visual Basic ignores case, so lblconsec here
+    ''' is the same identifier however it is capitalised elsewhere.
     ''' </summary>
-    Private lblconsec() As Label
+    Private lblconsec(22) As Label
     ''' <summary>
-    ''' lblfnf1 to lblfnf3 is three labels, so a zero-based array of them has upper bound 2. lblFNf
-    ''' and lblfnf are one identifier, because Visual Basic names are case-insensitive.
+    ''' lblfnf1 to lblfnf3 at indexes 1 to 3. lblFNf and lblfnf are one identifier, because Visual
+    ''' Basic names are case-insensitive.
     ''' </summary>
-    Private lblFNf() As Label
+    Private lblFNf(3) As Label
     ''' <summary>
-    ''' lblspd1 to lblspd10 and lblsum1 to lblsum10 are ten labels each, so upper bound 9.
+    ''' lblspd1 to lblspd10 and lblsum1 to lblsum10 are ten labels each, so upper bound 10.
     ''' </summary>
-    Private lblspd() As Label
+    Private lblspd(10) As Label
     ''' <summary>
-    ''' lblHL1 to lblHL9 and lblEO1 to lblEO9 are nine labels each, so upper bound 8.
+    ''' lblHL1 to lblHL9 and lblEO1 to lblEO9 are nine labels each, so upper bound 9.
     ''' </summary>
-    Private lblHL() As Label
-    Private lblsum() As Label
-    Private lblEO() As Label
+    Private lblHL(9) As Label
+    Private lblsum(10) As Label
+    Private lblEO(9) As Label
 
     ''' <summary>
     ''' arr has no bounds until code assigns or ReDims it. Until then it is Nothing, not an empty
@@ -356,10 +354,11 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' comb2 is two-dimensional. ReDim Preserve can change only its last dimension, so growing the
-    ''' first dimension while keeping its contents means copying into a new array.
+    ''' comb2 is two-dimensional and starts empty, like comb. ReDim Preserve can change only its last
+    ''' dimension, so growing the first dimension while keeping its contents means copying into a
+    ''' new array.
     ''' </summary>
-    Public comb2(,) As Double
+    Public comb2(0, 0) As Double
     ''' <summary>
     ''' Only the sum and spread results are Double; the even/odd, consecutive, low/high, row and
     ''' column results are String. Strings compare character by character, so "10" sorts before "9".
@@ -395,9 +394,9 @@ Partial Public Class Form1
     Public LottoResults2() As String
     ''' <summary>
     ''' Dim at class level is Private, so cri, dbopen and dbupdate are visible only inside Form1.
-    ''' cri starts as Nothing.
+    ''' cri holds the lottery's criteria (pick, highest number, bonus) at indexes 1 to 3.
     ''' </summary>
-    Dim cri() As Integer
+    Dim cri(3) As Integer
     ''' <summary>
     ''' Boolean fields start False when the form is created. dbopen and dbupdate stay False until
     ''' code sets them.
