@@ -528,7 +528,7 @@ Partial Public Class Form1
             RBOFF.Checked = True
 
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         End Try
 
     End Sub

@@ -1,0 +1,139 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Helpers that drive the program as a user does: start the main window as Form7's timer does,
+''' answer the modal windows it opens, and keep the data files a test changes.
+''' </summary>
+Public Module Ui
+    Public ReadOnly Base As String = AppBase()
+
+    ''' <summary>
+    ''' The program joins its data folders to BaseDirectory, which ends in a separator when the
+    ''' program runs; the test host leaves it off, so it is put back here.
+    ''' </summary>
+    Private Function AppBase() As String
+        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+        If Not dir.EndsWith(Path.DirectorySeparatorChar) Then
+            Dim setup = CType(GetType(AppDomain).GetProperty("SetupInformationNoCopy", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(AppDomain.CurrentDomain), AppDomainSetup)
+            setup.ApplicationBase = dir & Path.DirectorySeparatorChar
+        End If
+        Return AppDomain.CurrentDomain.BaseDirectory
+    End Function
+
+    ''' <summary>Puts the globals back to the program's start values.</summary>
+    Public Sub Prepare()
+        Assert.EndsWith(Path.DirectorySeparatorChar, Base)
+        GlobalVar.NFilename2 = ""
+        GlobalVar.LotteryName2 = ""
+        GlobalVar.dddrawn2 = 6
+        GlobalVar.tttotal2 = 49
+        GlobalVar.hitPercent = True
+    End Sub
+
+    Public Function StartMain() As Form1
+        Prepare()
+        Dim f As New Form1
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Public Sub Tick(ByVal f As Form1, ParamArray numbers() As Integer)
+        For Each n As Integer In numbers
+            Click(Member(Of CheckBox)(f, "CheckBox" & n))
+        Next
+    End Sub
+
+    ''' <summary>A Friend control or menu item of a form, found by its name.</summary>
+    Public Function Member(Of T)(ByVal owner As Object, ByVal name As String) As T
+        Return CType(owner.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(owner), T)
+    End Function
+
+    ''' <summary>Clicks a control as the mouse does: OnClick ticks a check box and raises Click.</summary>
+    Public Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Public Function Rows(ByVal list As ListBox) As String()
+        Return list.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray
+    End Function
+
+    ''' <summary>The text a message box shows, read from its private fields.</summary>
+    Public Function MessageText(ByVal box As Form) As String
+        For Each field As FieldInfo In box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic)
+            If field.FieldType Is GetType(String) AndAlso field.Name.Contains("text") Then Return CStr(field.GetValue(box))
+        Next
+        Return box.Text
+    End Function
+
+    ''' <summary>Presses the button whose text (without its mnemonic) is caption.</summary>
+    Public Sub Press(ByVal form As Control, ByVal caption As String)
+        For Each c As Control In form.Controls
+            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = caption Then
+                CType(c, Button).PerformClick()
+                Return
+            End If
+            If c.HasChildren Then Press(c, caption)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Runs act while answering each modal window that opens with the next handler, in order.
+    ''' Returns the texts of the message boxes seen.
+    ''' </summary>
+    Public Function Answering(ByVal act As Action, ParamArray handlers() As Action(Of Form)) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim queue As New Queue(Of Action(Of Form))(handlers)
+        Dim handled As New HashSet(Of Form)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                       If f.Modal AndAlso f.Visible AndAlso Not handled.Contains(f) Then
+                                           handled.Add(f)
+                                           If f.GetType().Name.Contains("MessageBox") Then seen.Add(MessageText(f))
+                                           If queue.Count > 0 Then queue.Dequeue()(f) Else f.Close()
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            act()
+            Application.DoEvents()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        Return seen
+    End Function
+
+    ''' <summary>A handler that presses the named button.</summary>
+    Public Function Button(ByVal caption As String) As Action(Of Form)
+        Return Sub(f) Press(f, caption)
+    End Function
+
+    ''' <summary>Copies the data files before a test and puts them back after it.</summary>
+    Public Class KeptData
+        Implements IDisposable
+        Private ReadOnly saved As New Dictionary(Of String, String)
+
+        Public Sub New()
+            For Each name As String In Directory.GetFiles(Base & "Data")
+                saved(name) = File.ReadAllText(name)
+            Next
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            For Each pair In saved
+                File.WriteAllText(pair.Key, pair.Value)
+            Next
+            For Each name As String In Directory.GetFiles(Base & "Dat")
+                File.Delete(name)
+            Next
+            GlobalVar.NFilename2 = ""
+            GlobalVar.LotteryName2 = ""
+        End Sub
+    End Class
+End Module
