@@ -700,6 +700,32 @@ step1:
 
     End Sub
     ''' <summary>
+    ''' Adds the one combination that exactly as many ticked numbers as the draw size make, in
+    ''' ascending order, before the earlier rows, as Generate does, keeping at most 10000 rows.
+    ''' </summary>
+    Private Sub cmdAdd1Number_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd1Number.Click
+        Dim i As Integer
+        Dim k As Integer
+        Dim c As Integer
+        Dim old As Double(,) = comb
+        Dim rows As Integer = UBound(old, 1) + 1
+        If rows > 10000 Then rows = 10000
+        RBOFF.Checked = True
+        ReDim comb(rows, CInt(ComboBox1.Text))
+        For i = 1 To CInt(ComboBox2.Text)
+            If cboArray(i).Checked = True Then
+                c = c + 1
+                comb(1, c) = i
+            End If
+        Next
+        For i = 2 To rows
+            For k = 1 To UBound(old, 2)
+                comb(i, k) = old(i - 1, k)
+            Next
+        Next
+        ListComb()
+    End Sub
+    ''' <summary>
     ''' This is a product of doubles, so large inputs do not overflow. 79! is about 8.9E+116, well
     ''' under Double's limit. For example, FindFactorial(5) = 5*4*3*2 = 120.
     ''' </summary>

@@ -511,7 +511,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub mnuDeleteLottery_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuDeleteLottery_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDeleteLottery.Click
         Try
             ' IsDelete is set only around ShowDialog, and the title is put back afterwards.
             IsDelete = True
@@ -526,7 +526,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub mnuAddNewLottery_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuAddNewLottery_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAddNewLottery.Click
         Dim p As Int32
 
         RBOFF.Checked = True

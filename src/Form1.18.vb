@@ -5,7 +5,7 @@ Partial Public Class Form1
 
 #Region " New Lottery "
 
-    Private Sub cmdAddNewLottery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdAddNewLottery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddNewLottery.Click
         '********************************************************
         'Purpose: Adds a new lottery
         'Parameters: None
@@ -386,7 +386,7 @@ Partial Public Class Form1
         RBOFF.Checked = True
     End Sub
 
-    Private Sub cmdAddNewLotteryClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdAddNewLotteryClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddNewLotteryClose.Click
         GroupBox1.Visible = True
         GroupBox2.Visible = True
         gbAddNewLottery.Visible = False

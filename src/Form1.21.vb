@@ -9,7 +9,7 @@ Imports System.Data.OleDb
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdWheels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdWheels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWheels.Click
         Dim a As Integer
         Dim b As Integer
         Dim wheels As Integer
@@ -554,6 +554,145 @@ Partial Public Class Form1
             Exit Sub
         End If
         MsgBox("Generate some numbers first.", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "Information")
+    End Sub
+
+    Private Sub mnuOpenNum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpenNum.Click
+        Dim a As Integer
+        Dim cntr As Integer
+        Dim reader As TextReader
+        Dim tmp As String
+        Dim rows As New ArrayList
+
+        OpenFileDialog1.Title = "Open Numbers"
+        OpenFileDialog1.InitialDirectory = System.AppDomain.CurrentDomain.BaseDirectory & "MyData"
+        OpenFileDialog1.Filter = "Number Files(*.txt)|*.txt|All Files(*.*)|*.*"
+        OpenFileDialog1.FileName = ""
+        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.FileName = "" Then Exit Sub
+        reader = File.OpenText(OpenFileDialog1.FileName)
+        tmp = reader.ReadLine
+        Do While tmp IsNot Nothing
+            ' Saved rows read "1) 1,5,9,13,22,30,": the numbers follow ") " and each ends in a comma.
+            If tmp.Trim <> "" Then rows.Add(Split(Mid(tmp, InStr(tmp, ") ") + 2).Trim.TrimEnd(","c), ","))
+            tmp = reader.ReadLine
+        Loop
+        reader.Close()
+        If rows.Count = 0 Then Exit Sub
+
+        ' A file of another draw size sets the draw size first, which also empties the list.
+        RBOFF.Checked = True
+        If rows(0).Length <> CInt(ComboBox1.Text) Then ComboBox1.Text = rows(0).Length.ToString
+        ReDim comb(rows.Count, rows(0).Length)
+        For a = 1 To rows.Count
+            For cntr = 1 To UBound(comb, 2)
+                comb(a, cntr) = CDbl(rows(a - 1)(cntr - 1))
+            Next
+        Next
+        ListComb()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the rows of comb as Generate does ("1) 1,5,9,13,22,30") and tells how many there are.
+    ''' </summary>
+    Private Sub ListComb()
+        Dim a As Integer
+        Dim cntr As Integer
+        Dim tmp As String
+        ListBox1.Items.Clear()
+        For a = 1 To UBound(comb, 1)
+            tmp = CStr(a) & ") " & CStr(comb(a, 1))
+            For cntr = 2 To UBound(comb, 2)
+                tmp = tmp & "," & CStr(comb(a, cntr))
+            Next
+            ListBox1.Items.Add(tmp)
+        Next
+        LblStatus.Text = CStr(count) & " selected there is " & CStr(UBound(comb, 1)) & " combinations"
+    End Sub
+
+    Private Sub mnuPrintNumbers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrintNumbers.Click
+        If UBound(comb) = 0 Then
+            MsgBox("Generate some numbers first.", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "Information")
+            Exit Sub
+        End If
+        ReDim pArrayOfStrings(ListBox1.Items.Count - 1)
+        ListBox1.Items.CopyTo(pArrayOfStrings, 0)
+        pArrayOfStrings_UpperBound = UBound(pArrayOfStrings)
+        pPrintFont = New Font("Courier New", 10)
+        pCurrentLine = 0
+        PrintDialog1.Document = PrintDocument1
+        If PrintDialog1.ShowDialog() = DialogResult.OK Then PrintDocument1.Print()
+    End Sub
+
+    ''' <summary>
+    ''' Prints the listed rows one a line from pCurrentLine on, and asks for another page while
+    ''' rows are left.
+    ''' </summary>
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Dim y As Single = e.MarginBounds.Top
+        Dim lineHeight As Single = pPrintFont.GetHeight(e.Graphics)
+        Do While pCurrentLine <= pArrayOfStrings_UpperBound And y + lineHeight <= e.MarginBounds.Bottom
+            e.Graphics.DrawString(pArrayOfStrings(pCurrentLine), pPrintFont, Brushes.Black, e.MarginBounds.Left, y)
+            y = y + lineHeight
+            pCurrentLine = pCurrentLine + 1
+        Loop
+        e.HasMorePages = pCurrentLine <= pArrayOfStrings_UpperBound
+    End Sub
+
+    Private Sub mnuDesignTicket_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDesignTicket.Click
+        Dim designer As New form6
+        designer.Show()
+    End Sub
+
+    Private Sub mnuPrintTickets_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrintTickets.Click
+        If UBound(comb) = 0 Then
+            MsgBox("Generate some numbers first.", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "Information")
+            Exit Sub
+        End If
+        Dim tickets As New form5
+        tickets.Show()
+    End Sub
+
+    Private Sub mnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
+        ' With about True, Form7 opens no main window and stays until it is clicked.
+        GlobalVar.about = True
+        Dim box As New Form7
+        box.Show()
+    End Sub
+
+    Private Sub mnuHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelp.Click
+        MsgBox("Choose the numbers drawn and the total numbers, tick your numbers in the grid and press Generate to list every combination of them." & vbCrLf & vbCrLf & _
+            "Filter Results: choose a filter, tick its categories and press Filter to highlight the matching rows; right-click the list and Delete removes them." & vbCrLf & vbCrLf & _
+            "Abr. Wheels turns the ticked numbers into the combinations of an abbreviated wheel." & vbCrLf & vbCrLf & _
+            "Lottery: add a lottery, view and add its draws, delete it, open it for analysis and chart its number frequencies and filter analyses." & vbCrLf & vbCrLf & _
+            "File: save, open and print the listed numbers, design a ticket template and print tickets.", MsgBoxStyle.Information, "Help")
+    End Sub
+
+    Private Sub mnuwebsite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuwebsite.Click
+        Dim config As System.Configuration.Configuration = System.Configuration.ConfigurationManager.OpenExeConfiguration(System.Reflection.Assembly.GetExecutingAssembly().Location)
+        Process.Start(config.AppSettings.Settings("website").Value)
+    End Sub
+
+    Private Sub UnlockCode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnlockCode.Click
+        Dim unlock As New Form8
+        unlock.ShowDialog(Me)
+        ' Checks Data\est.run again as Form1_Load does, so that an unlock takes effect at once.
+        Dim reader As StreamReader = File.OpenText(AppDomain.CurrentDomain.BaseDirectory & "Data\est.run")
+        If reader.ReadLine() = "h*¼¦º¹»²³¸¼¸²¹³¸¹³¸¹1111" Then
+            progenable()
+            UnlockCode.Visible = False
+        End If
+        reader.Close()
+    End Sub
+
+    Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The splash that started the program stays hidden, so closing the main window ends it.
+    ''' </summary>
+    Private Sub Form1_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+        Application.Exit()
     End Sub
 
 End Class

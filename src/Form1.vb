@@ -426,5 +426,7 @@ Partial Public Class Form1
     Dim pCurrentLine As Integer
     ' Variable holding the upper bound of the pArrayOfStrings array
     Dim pArrayOfStrings_UpperBound As Integer
+    ' The document that Print Numbers prints
+    Friend WithEvents PrintDocument1 As New System.Drawing.Printing.PrintDocument
 #End Region
 End Class
