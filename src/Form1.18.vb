@@ -594,6 +594,8 @@ Partial Public Class Form1
                                 txt1Array(9).Visible = False
                                 lblBonus.Visible = False
                             End If
+                            ' Opening the draws sets up LottoResults, so the first draw can be kept.
+                            mnuOpenDatabase_Click(sender, e)
                         End If
                         clearFilters()
                     End If

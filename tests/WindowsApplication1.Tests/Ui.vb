@@ -137,3 +137,31 @@ Public Module Ui
         End Sub
     End Class
 End Module
+
+Public Module Lotteries
+    ''' <summary>Form2's answer: highlights the lottery at index and double-clicks it.</summary>
+    Public Function Choose(ByVal index As Integer) As Action(Of Form)
+        Return Sub(d)
+                   Dim list As ListBox = Member(Of ListBox)(d, "ListBox1")
+                   list.SelectedIndex = index
+                   GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(list, {EventArgs.Empty})
+               End Sub
+    End Function
+
+    ''' <summary>Writes a lottery as the program does: its record on top of the Canada list and its draws file.</summary>
+    Public Sub WriteLottery(ByVal name As String, ByVal criteria As String, ParamArray draws() As String)
+        File.WriteAllLines(Base & "Data/cnddat.txt", {name, name & ".txt", criteria, "-----"})
+        File.WriteAllLines(Base & "Dat/" & name & ".txt", draws.Select(Function(d) GlobalVar.encode(d)).ToArray)
+    End Sub
+
+    ''' <summary>Types a draw into the entry panel and presses Add; returns the messages shown.</summary>
+    Public Function AddDraw(ByVal f As Form1, ByVal day As String, ByVal month As String, ByVal year As String, ParamArray numbers() As String) As List(Of String)
+        f.CbDay.Text = day
+        f.CbMonth.Text = month
+        f.CbYear.Text = year
+        For i As Integer = 0 To numbers.Length - 1
+            Member(Of TextBox)(f, "TextBox" & If(i = 6, 9, i + 1)).Text = numbers(i)
+        Next
+        Return Answering(Sub() f.cmdAddNumber.PerformClick())
+    End Function
+End Module
