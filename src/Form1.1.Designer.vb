@@ -588,6 +588,7 @@ Partial Public Class Form1
         Me.MenuItem15.Text = "-"
         Me.mnuVP.Index = 9
         Me.mnuVP.Text = "View &Percent"
+        Me.mnuVP.Checked = True
         Me.mnuVH.Index = 10
         Me.mnuVH.Text = "View &Hits"
         '

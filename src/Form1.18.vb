@@ -520,9 +520,9 @@ Partial Public Class Form1
                     '***************************************
                     ReDim comb2(row, cri(1))
                     ' nc counts hits per number over all draws. nc2 counts only the last ddx
-                    ' draws, which are those numbered above minusd. With 120 draws and ddx 100,
-                    ' minusd is 20 and draws 21 to 120 are counted. With ddx draws or fewer, nc2
-                    ' stays a single slot that is never counted into.
+                    ' draws, which are the first ddx lines, since the file holds the newest draw
+                    ' first. With 120 draws and ddx 100, draws 1 to 100 are counted. With ddx
+                    ' draws or fewer, nc2 stays a single slot that is never counted into.
                     ReDim nc(cri(2))
                     If row > ddx Then
                         minusd = row - ddx
@@ -549,7 +549,7 @@ Partial Public Class Form1
                                 If mnu > 3 And counter <= cri(1) Then
                                     comb2(number1, counter) = CInt(number3)
                                     nc(CInt(number3)) = nc(CInt(number3)) + 1
-                                    If row > ddx AndAlso number1 > minusd Then
+                                    If row > ddx AndAlso number1 <= ddx Then
                                         nc2(CInt(number3)) = nc2(CInt(number3)) + 1
                                     End If
                                     number3 = ""

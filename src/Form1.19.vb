@@ -268,9 +268,9 @@ Partial Public Class Form1
                 End If
             Next
 
-            Dim dblSpreadCount As Integer
             ' The bucket count is found at the first hidden box, so the boxes shown must be the
-            ' leading ones, which the loop above keeps.
+            ' leading ones, which the loop above keeps. When none is hidden all ten are shown.
+            Dim dblSpreadCount As Integer = 10
             For loop1 As Integer = 1 To 10
                 If Me.cbo6Array(loop1).Visible = False Then
                     dblSpreadCount = loop1 - 1
