@@ -29,8 +29,6 @@ Partial Public Class Form1
                 Exit Sub
             End If
 
-            ListBox1.Items.Clear()
-
             'reset box for nonzero based lotteries 
             NofNumbers = 0
             ' arr is 1-based and holds the checked numbers in ascending order. Element 0 is never

@@ -93,7 +93,10 @@ Public Module Ui
                                        If f.Modal AndAlso f.Visible AndAlso Not handled.Contains(f) Then
                                            handled.Add(f)
                                            If f.GetType().Name.Contains("MessageBox") Then seen.Add(MessageText(f))
-                                           If queue.Count > 0 Then queue.Dequeue()(f) Else f.Close()
+                                           ' Answered from the message queue, not inside Tick, so that a window it
+                                           ' opens in turn is answered too.
+                                           Dim answer As Action(Of Form) = If(queue.Count > 0, queue.Dequeue(), Sub(w) w.Close())
+                                           f.BeginInvoke(New MethodInvoker(Sub() answer(f)))
                                            Exit For
                                        End If
                                    Next
@@ -163,5 +166,15 @@ Public Module Lotteries
             Member(Of TextBox)(f, "TextBox" & If(i = 6, 9, i + 1)).Text = numbers(i)
         Next
         Return Answering(Sub() f.cmdAddNumber.PerformClick())
+    End Function
+End Module
+
+Public Module Files
+    ''' <summary>A file dialog's answer: types the path as the file name and presses Open or Save.</summary>
+    Public Function FileAnswer(ByVal path As String) As Action(Of Form)
+        Return Sub(d)
+                   d.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = path
+                   Press(d, If(d.Controls.OfType(Of Button).Any(Function(b) b.Text = "Save"), "Save", "Open"))
+               End Sub
     End Function
 End Module
