@@ -1,0 +1,76 @@
+Public Class FileTests
+    Private Function Generated(ParamArray numbers() As Integer) As Form1
+        Dim f As Form1 = StartMain()
+        Tick(f, numbers)
+        f.cmdGenerate.PerformClick()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub SavedNumbersOpenAsTheSameList()
+        Dim saved As String = Base & "MyData" & Path.DirectorySeparatorChar & "saved-" & Guid.NewGuid.ToString("N") & ".txt"
+        Dim f As Form1 = Generated(1, 5, 9, 13, 22, 30, 41)
+        Dim listed = Rows(f.ListBox1)
+        Answering(Sub() f.mnuSaveNum.PerformClick(), FileAnswer(saved))
+        Assert.Equal("1) 1,5,9,13,22,30,", File.ReadAllLines(saved)(0))
+        f.cmdClear.PerformClick()
+        Assert.Empty(Rows(f.ListBox1))
+        Answering(Sub() f.mnuOpenNum.PerformClick(), FileAnswer(saved))
+        Assert.Equal(listed, Rows(f.ListBox1))
+        Assert.Equal(7, UBound(GlobalVar.comb, 1))
+        Assert.Equal("0 selected there is 7 combinations", f.LblStatus.Text)
+    End Sub
+
+    <Fact>
+    Public Sub OpeningNumbersOfAnotherDrawSizeSetsTheDrawSize()
+        Dim saved As String = Path.Combine(Path.GetTempPath(), "five-" & Guid.NewGuid.ToString("N") & ".txt")
+        File.WriteAllLines(saved, {"1) 1,2,3,4,5,", "2) 6,7,8,9,10,"})
+        Dim f As Form1 = Generated(1, 5, 9, 13, 22, 30, 41)
+        Answering(Sub() f.mnuOpenNum.PerformClick(), FileAnswer(saved))
+        Assert.Equal("5", f.ComboBox1.Text)
+        Assert.Equal({"1) 1,2,3,4,5", "2) 6,7,8,9,10"}, Rows(f.ListBox1))
+        f.RBSumFilter.PerformClick()
+        Assert.Equal("2) 6,7,8,9,10 - 40", f.ListBox1.Items(1))
+    End Sub
+
+    <Fact>
+    Public Sub PrintNumbersLaysEveryListedRowOverThePages()
+        Dim f As Form1 = Generated(1, 2, 3, 4, 5, 6, 7, 8, 9, 10)
+        Assert.Equal(210, f.ListBox1.Items.Count)
+        Dim preview As New Printing.PreviewPrintController
+        f.PrintDocument1.PrintController = preview
+        Dim printed As New List(Of Integer)
+        AddHandler f.PrintDocument1.PrintPage, Sub() printed.Add(CInt(f.GetType().GetField("pCurrentLine", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f)))
+        Answering(Sub() f.mnuPrintNumbers.PerformClick(), Button("OK"))
+        Assert.True(preview.GetPreviewPageInfo().Length >= 2)
+        Assert.Equal(preview.GetPreviewPageInfo().Length, printed.Count)
+        Assert.Equal(210, printed.Last)
+    End Sub
+
+    <Fact>
+    Public Sub PrintingWithNothingGeneratedAsksForNumbersFirst()
+        Dim f As Form1 = StartMain()
+        Assert.Equal({"Generate some numbers first."}, Answering(Sub() f.mnuPrintTickets.PerformClick()))
+        Assert.Equal({"Generate some numbers first."}, Answering(Sub() f.mnuPrintNumbers.PerformClick()))
+    End Sub
+
+    <Fact>
+    Public Sub ADesignedTicketSavedAsATemplateOpensWithItsLayout()
+        Dim template As String = Base & "Tpl" & Path.DirectorySeparatorChar & "t-" & Guid.NewGuid.ToString("N") & ".tzl"
+        Dim f As Form1 = StartMain()
+        Assert.True(f.mnuDesignTicket.Enabled)
+        f.mnuDesignTicket.PerformClick()
+        Dim designer As form6 = Application.OpenForms.OfType(Of form6).Last
+        designer.cborows.Text = "7"
+        designer.cboNumbers.Text = "39"
+        Answering(Sub() designer.cmdSaveTemplate.PerformClick(), FileAnswer(template))
+        Dim lines = File.ReadAllLines(template)
+        Assert.Equal({"7", "39"}, {lines(5), lines(6)})
+        designer.cborows.Text = "3"
+        designer.cboNumbers.Text = "49"
+        Answering(Sub() designer.cmdOpenTemplate.PerformClick(), FileAnswer(template))
+        Assert.Equal("7", designer.cborows.Text)
+        Assert.Equal("39", designer.cboNumbers.Text)
+        designer.Close()
+    End Sub
+End Class
