@@ -667,7 +667,12 @@ Partial Public Class Form1
 
     Private Sub mnuwebsite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuwebsite.Click
         Dim config As System.Configuration.Configuration = System.Configuration.ConfigurationManager.OpenExeConfiguration(System.Reflection.Assembly.GetExecutingAssembly().Location)
-        Process.Start(config.AppSettings.Settings("website").Value)
+        Try
+            Process.Start(config.AppSettings.Settings("website").Value)
+        Catch ex As System.ComponentModel.Win32Exception
+            ' Where the system opens no web address itself (Mono on Linux), the desktop's opener does.
+            Process.Start("xdg-open", config.AppSettings.Settings("website").Value)
+        End Try
     End Sub
 
     Private Sub UnlockCode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnlockCode.Click

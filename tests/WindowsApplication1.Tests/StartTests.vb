@@ -33,3 +33,21 @@ Public Class StartTests
         splash.Close()
     End Sub
 End Class
+
+Public Class ExitTests
+    <Fact>
+    Public Sub ExitAndClosingTheMainWindowCloseEveryWindow()
+        For Each close As Action(Of Form1) In {Sub(f As Form1) f.mnuExit.PerformClick(), Sub(f As Form1) f.Close()}
+            Dim f As Form1 = StartMain()
+            GlobalVar.about = True
+            Dim splash As New Form7
+            splash.Show()
+            splash.Hide()
+            close(f)
+            Application.DoEvents()
+            Assert.True(f.IsDisposed)
+            Assert.True(splash.IsDisposed)
+            Assert.Empty(Application.OpenForms.Cast(Of Form))
+        Next
+    End Sub
+End Class
