@@ -710,7 +710,6 @@ step1:
         Dim old As Double(,) = comb
         Dim rows As Integer = UBound(old, 1) + 1
         If rows > 10000 Then rows = 10000
-        RBOFF.Checked = True
         ReDim comb(rows, CInt(ComboBox1.Text))
         For i = 1 To CInt(ComboBox2.Text)
             If cboArray(i).Checked = True Then
@@ -723,7 +722,7 @@ step1:
                 comb(i, k) = old(i - 1, k)
             Next
         Next
-        ListComb()
+        ListComb(sender, e)
     End Sub
     ''' <summary>
     ''' This is a product of doubles, so large inputs do not overflow. 79! is about 8.9E+116, well

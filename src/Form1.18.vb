@@ -456,7 +456,6 @@ Partial Public Class Form1
             Dim XD As Integer
             Dim counter As Integer
             Dim mnu As Integer
-            Dim minusd As Integer
             Dim d As New Form2
             Dim length2 As Integer
             Dim thecri As Integer
@@ -525,7 +524,6 @@ Partial Public Class Form1
                     ' draws or fewer, nc2 stays a single slot that is never counted into.
                     ReDim nc(cri(2))
                     If row > ddx Then
-                        minusd = row - ddx
                         ReDim nc2(cri(2))
                     Else
                         ReDim nc2(0)

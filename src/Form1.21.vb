@@ -578,7 +578,6 @@ Partial Public Class Form1
         If rows.Count = 0 Then Exit Sub
 
         ' A file of another draw size sets the draw size first, which also empties the list.
-        RBOFF.Checked = True
         If rows(0).Length <> CInt(ComboBox1.Text) Then ComboBox1.Text = rows(0).Length.ToString
         ReDim comb(rows.Count, rows(0).Length)
         For a = 1 To rows.Count
@@ -586,24 +585,14 @@ Partial Public Class Form1
                 comb(a, cntr) = CDbl(rows(a - 1)(cntr - 1))
             Next
         Next
-        ListComb()
+        ListComb(sender, e)
     End Sub
 
     ''' <summary>
-    ''' Lists the rows of comb as Generate does ("1) 1,5,9,13,22,30") and tells how many there are.
+    ''' Lists comb's rows through Filters Off, as the other jobs do, and tells how many there are.
     ''' </summary>
-    Private Sub ListComb()
-        Dim a As Integer
-        Dim cntr As Integer
-        Dim tmp As String
-        ListBox1.Items.Clear()
-        For a = 1 To UBound(comb, 1)
-            tmp = CStr(a) & ") " & CStr(comb(a, 1))
-            For cntr = 2 To UBound(comb, 2)
-                tmp = tmp & "," & CStr(comb(a, cntr))
-            Next
-            ListBox1.Items.Add(tmp)
-        Next
+    Private Sub ListComb(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If RBOFF.Checked Then RBOFF_CheckedChanged(sender, e) Else RBOFF.Checked = True
         LblStatus.Text = CStr(count) & " selected there is " & CStr(UBound(comb, 1)) & " combinations"
     End Sub
 
@@ -667,11 +656,12 @@ Partial Public Class Form1
 
     Private Sub mnuwebsite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuwebsite.Click
         Dim config As System.Configuration.Configuration = System.Configuration.ConfigurationManager.OpenExeConfiguration(System.Reflection.Assembly.GetExecutingAssembly().Location)
+        Dim site As String = config.AppSettings.Settings("website").Value
         Try
-            Process.Start(config.AppSettings.Settings("website").Value)
+            Process.Start(site)
         Catch ex As System.ComponentModel.Win32Exception
             ' Where the system opens no web address itself (Mono on Linux), the desktop's opener does.
-            Process.Start("xdg-open", config.AppSettings.Settings("website").Value)
+            Process.Start("xdg-open", site)
         End Try
     End Sub
 
