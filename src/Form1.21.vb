@@ -615,10 +615,13 @@ Partial Public Class Form1
     ''' rows are left.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Dim y As Single = e.MarginBounds.Top
+        ' In points, which every printer honours (Mono's takes any other unit as points); the
+        ' margins come in hundredths of an inch.
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim y As Single = e.MarginBounds.Top * 0.72!
         Dim lineHeight As Single = pPrintFont.GetHeight(e.Graphics)
-        Do While pCurrentLine <= pArrayOfStrings_UpperBound And y + lineHeight <= e.MarginBounds.Bottom
-            e.Graphics.DrawString(pArrayOfStrings(pCurrentLine), pPrintFont, Brushes.Black, e.MarginBounds.Left, y)
+        Do While pCurrentLine <= pArrayOfStrings_UpperBound And y + lineHeight <= e.MarginBounds.Bottom * 0.72!
+            e.Graphics.DrawString(pArrayOfStrings(pCurrentLine), pPrintFont, Brushes.Black, e.MarginBounds.Left * 0.72!, y)
             y = y + lineHeight
             pCurrentLine = pCurrentLine + 1
         Loop

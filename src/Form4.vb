@@ -70,9 +70,22 @@ Public Class Form4
             g.DrawString("There is nothing to show.", font, Brushes.Black, 8, 40)
             Exit Sub
         End If
-        Dim top As Integer = 40 + font.Height
-        Dim bottom As Integer = ClientSize.Height - 2 * font.Height - 8
         Dim slot As Single = CSng(ClientSize.Width - 16) / Values.Length
+        ' Where a value or a word of a label is wider than its bar's slot, values and labels are
+        ' written upwards, so that none is cut.
+        Dim valueRoom As Single = font.Height, labelRoom As Single = 2 * font.Height
+        Dim widestValue As Single = 0, widestLabel As Single = 0, widestWord As Single = 0
+        For i As Integer = 0 To Values.Length - 1
+            widestValue = Math.Max(widestValue, g.MeasureString(Values(i).ToString, font).Width)
+            widestLabel = Math.Max(widestLabel, g.MeasureString(Labels(i), font).Width)
+            For Each word As String In Split(Labels(i))
+                widestWord = Math.Max(widestWord, g.MeasureString(word, font).Width)
+            Next
+        Next
+        Dim upwards As Boolean = Math.Max(widestValue, widestWord) > slot
+        If upwards Then valueRoom = widestValue : labelRoom = widestLabel
+        Dim top As Integer = CInt(40 + valueRoom)
+        Dim bottom As Integer = CInt(ClientSize.Height - labelRoom - 8)
         Dim largest As Double = 0
         For Each v As Double In Values
             largest = Math.Max(largest, v)
@@ -83,8 +96,21 @@ Public Class Form4
             Dim h As Single = 0
             If largest > 0 Then h = CSng(Values(i) / largest * Math.Max(0, bottom - top))
             g.FillRectangle(Brushes.MediumPurple, x + slot * 0.15!, bottom - h, slot * 0.7!, h)
-            g.DrawString(Values(i).ToString, font, Brushes.Black, New RectangleF(x, bottom - h - font.Height, slot, font.Height), centre)
-            g.DrawString(Labels(i), font, Brushes.Black, New RectangleF(x, bottom + 4, slot, 2 * font.Height), centre)
+            If upwards Then
+                DrawUpwards(g, Values(i).ToString, font, x + slot / 2, bottom - h - 2)
+                DrawUpwards(g, Labels(i), font, x + slot / 2, bottom + 4 + g.MeasureString(Labels(i), font).Width)
+            Else
+                g.DrawString(Values(i).ToString, font, Brushes.Black, New RectangleF(x, bottom - h - font.Height, slot, font.Height), centre)
+                g.DrawString(Labels(i), font, Brushes.Black, New RectangleF(x, bottom + 4, slot, 2 * font.Height), centre)
+            End If
         Next
+    End Sub
+
+    ''' <summary>Writes text upwards from its foot at (x, y), centred on x.</summary>
+    Private Sub DrawUpwards(ByVal g As Graphics, ByVal text As String, ByVal font As Font, ByVal x As Single, ByVal y As Single)
+        g.TranslateTransform(x, y)
+        g.RotateTransform(-90)
+        g.DrawString(text, font, Brushes.Black, 0, -font.Height / 2.0!)
+        g.ResetTransform()
     End Sub
 End Class

@@ -38,16 +38,26 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
-    Public Sub TheFrequencyChartShowsEachNumbersHitsOverAllDraws()
+    Public Sub TheFrequencyChartShowsEachNumbersHitsOverAllDrawsWhole()
         Using New KeptData
-            WriteLottery("Test Lotto", "6,49,00,", "3,1,7,2,4,6,8,10,12,", "2,1,7,1,3,5,7,9,11,", "1,1,7,2,4,6,8,10,25,")
+            ' Twelve draws of six running numbers, four apart: 1 to 6, 5 to 10, ..., 45 to 49 and 1.
+            WriteLottery("Test Lotto", "6,49,00,", Enumerable.Range(0, 12).Select(Function(k) "1,1,7," & String.Join(",", Enumerable.Range(0, 6).Select(Function(j) (k * 4 + j) Mod 49 + 1)) & ",").ToArray)
             Dim f As Form1 = StartMain()
             Answering(Sub() f.mnuNumberFrequency.PerformClick(), Choose(0))
             Assert.Equal(49, Chart.Values.Length)
-            Assert.Equal({33.3, 66.7, 33.3}, Chart.Values.Take(3))
-            Assert.Equal(0, Chart.Values(48))
+            Assert.Equal({16.7, 8.3, 8.3, 8.3, 16.7}, Chart.Values.Take(5))
+            Assert.Equal(8.3, Chart.Values(48))
             Assert.Equal("2", Chart.Labels(1))
             Assert.Contains("Test Lotto", Chart.Text)
+            ' Each bar's value above it and its label below it leave the ink of the whole text.
+            Dim shown As New Bitmap(Chart.Width, Chart.Height)
+            Chart.DrawToBitmap(shown, New Rectangle(Point.Empty, Chart.Size))
+            Dim bars = BarSlots(shown)
+            Assert.Equal(49, bars.Count)
+            For i As Integer = 0 To 48
+                Assert.True(Ink(shown, bars(i), True) >= 0.9 * Ink(Chart.Values(i).ToString, Chart.Font), "value of bar " & i + 1)
+                Assert.True(Ink(shown, bars(i), False) >= 0.9 * Ink(Chart.Labels(i), Chart.Font), "label of bar " & i + 1)
+            Next
         End Using
     End Sub
 

@@ -34,17 +34,14 @@ Public Class FileTests
     End Sub
 
     <Fact>
-    Public Sub PrintNumbersLaysEveryListedRowOverThePages()
+    Public Sub PrintNumbersPutsEveryListedRowOnPaperOnce()
         Dim f As Form1 = Generated(1, 2, 3, 4, 5, 6, 7, 8, 9, 10)
-        Assert.Equal(210, f.ListBox1.Items.Count)
-        Dim preview As New Printing.PreviewPrintController
-        f.PrintDocument1.PrintController = preview
-        Dim printed As New List(Of Integer)
-        AddHandler f.PrintDocument1.PrintPage, Sub() printed.Add(CInt(f.GetType().GetField("pCurrentLine", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f)))
+        Dim pdfs As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Directory.CreateDirectory(pdfs)
+        Dim before = Directory.GetFiles(pdfs)
         Answering(Sub() f.mnuPrintNumbers.PerformClick(), Button("OK"))
-        Assert.True(preview.GetPreviewPageInfo().Length >= 2)
-        Assert.Equal(preview.GetPreviewPageInfo().Length, printed.Count)
-        Assert.Equal(210, printed.Last)
+        Dim printed = PdfText(Function() Directory.GetFiles(pdfs).Except(before)).Split(ChrW(10)).Select(Function(l) l.Trim).Where(Function(l) l <> "")
+        Assert.Equal(Rows(f.ListBox1), printed)
     End Sub
 
     <Fact>

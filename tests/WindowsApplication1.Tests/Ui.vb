@@ -178,3 +178,70 @@ Public Module Files
                End Sub
     End Function
 End Module
+
+Public Module Printer
+    ''' <summary>Waits for the cups-pdf queue to write the new job and returns its text as pdftotext reads it.</summary>
+    Public Function PdfText(ByVal added As Func(Of IEnumerable(Of String))) As String
+        For tries As Integer = 1 To 300
+            Dim job As String = added().FirstOrDefault
+            If job IsNot Nothing Then
+                Threading.Thread.Sleep(1000)
+                Dim reader As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", "-layout """ & job & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim text As String = reader.StandardOutput.ReadToEnd
+                reader.WaitForExit()
+                If reader.ExitCode = 0 Then Return text
+            End If
+            Threading.Thread.Sleep(200)
+        Next
+        Throw New TimeoutException("No printed job came out of the PDF queue.")
+    End Function
+End Module
+
+Public Module Charts
+    Private Function Dark(ByVal c As Color) As Boolean
+        Return CInt(c.R) + c.G + c.B < 384 AndAlso c.ToArgb <> Color.MediumPurple.ToArgb
+    End Function
+
+    ''' <summary>Each bar's column and the rows its bar spans, found by the bars' colour, left to right.</summary>
+    Public Function BarSlots(ByVal shown As Bitmap) As List(Of Rectangle)
+        Dim bars As New List(Of Rectangle)
+        For x As Integer = 0 To shown.Width - 1
+            Dim y As Integer = 0
+            Do While y < shown.Height AndAlso shown.GetPixel(x, y).ToArgb <> Color.MediumPurple.ToArgb
+                y += 1
+            Loop
+            If y = shown.Height Then Continue For
+            Dim foot As Integer = y
+            Do While foot < shown.Height AndAlso shown.GetPixel(x, foot).ToArgb = Color.MediumPurple.ToArgb
+                foot += 1
+            Loop
+            If bars.Count > 0 AndAlso bars.Last.Right = x Then
+                bars(bars.Count - 1) = Rectangle.FromLTRB(bars.Last.Left, Math.Min(y, bars.Last.Top), x + 1, Math.Max(foot, bars.Last.Bottom))
+            Else
+                bars.Add(Rectangle.FromLTRB(x, y, x + 1, foot))
+            End If
+        Next
+        Return bars
+    End Function
+
+    ''' <summary>The dark pixels in a bar's slot above it (its value) or below it (its label).</summary>
+    Public Function Ink(ByVal shown As Bitmap, ByVal bar As Rectangle, ByVal above As Boolean) As Integer
+        Dim pad As Integer = bar.Width \ 4 + 1
+        Dim count As Integer = 0
+        For x As Integer = Math.Max(0, bar.Left - pad) To Math.Min(shown.Width - 1, bar.Right + pad - 1)
+            For y As Integer = If(above, 40, bar.Bottom) To If(above, bar.Top - 1, shown.Height - 1)
+                If Dark(shown.GetPixel(x, y)) Then count += 1
+            Next
+        Next
+        Return count
+    End Function
+
+    ''' <summary>The dark pixels of text written alone in font.</summary>
+    Public Function Ink(ByVal text As String, ByVal font As Font) As Integer
+        Using alone As New Bitmap(200, 50), g As Graphics = Graphics.FromImage(alone)
+            g.Clear(Color.White)
+            g.DrawString(text, font, Brushes.Black, 0, 0)
+            Return Enumerable.Range(0, 200).Sum(Function(x) Enumerable.Range(0, 50).Count(Function(y) Dark(alone.GetPixel(x, y))))
+        End Using
+    End Function
+End Module
