@@ -73,7 +73,6 @@ Public Class Form4
         Dim slot As Single = CSng(ClientSize.Width - 16) / Values.Length
         ' Where a value or a word of a label is wider than its bar's slot, values and labels are
         ' written upwards, so that none is cut.
-        Dim valueRoom As Single = font.Height, labelRoom As Single = 2 * font.Height
         Dim widestValue As Single = 0, widestLabel As Single = 0, widestWord As Single = 0
         For i As Integer = 0 To Values.Length - 1
             widestValue = Math.Max(widestValue, g.MeasureString(Values(i).ToString, font).Width)
@@ -83,9 +82,8 @@ Public Class Form4
             Next
         Next
         Dim upwards As Boolean = Math.Max(widestValue, widestWord) > slot
-        If upwards Then valueRoom = widestValue : labelRoom = widestLabel
-        Dim top As Integer = CInt(40 + valueRoom)
-        Dim bottom As Integer = CInt(ClientSize.Height - labelRoom - 8)
+        Dim top As Integer = CInt(40 + If(upwards, widestValue, font.Height))
+        Dim bottom As Integer = CInt(ClientSize.Height - If(upwards, widestLabel, 2 * font.Height) - 8)
         Dim largest As Double = 0
         For Each v As Double In Values
             largest = Math.Max(largest, v)
