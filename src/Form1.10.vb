@@ -684,8 +684,9 @@ step1:
             Catch ex As Exception
 
 
-                ' Any error while generating clears the form through cmdClear_Click. The exception
-                ' itself is not shown.
+                ' Any error while generating is shown, then the form is cleared through
+                ' cmdClear_Click.
+                MsgBox("Sorry but there was an error. " & ex.Message, MsgBoxStyle.Information, "Information")
                 cmdClear_Click(sender, e)
             End Try
         Finally
@@ -733,8 +734,8 @@ step1:
         Dim f As Double
         Dim i As Integer
 
-        f = x
-        For i = x - 1 To 2 Step -1
+        f = 1
+        For i = x To 2 Step -1
             f = f * i
         Next
         Return f

@@ -482,6 +482,7 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
+            MsgBox("Sorry but there was an error. " & ex.Message, MsgBoxStyle.Information, "Information")
         Finally
             ' Finally also runs on every Exit Sub inside the Try, so the progress bar is always
             ' switched off.

@@ -145,7 +145,7 @@ Partial Public Class Form1
                     cbo7Array(3).Text = "2211"
                     cbo7Array(4).Text = "222"
                     indexOut = 5
-                ElseIf CInt(ComboBox2.Text) = 21 Or CInt(ComboBox2.Text) = 22 Then
+                ElseIf CInt(ComboBox2.Text) = 21 Then
                     cbo7Array(1).Text = "111111"
                     cbo7Array(2).Text = "21111"
                     cbo7Array(3).Text = "2211"

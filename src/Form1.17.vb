@@ -364,8 +364,10 @@ Partial Public Class Form1
 
             End If
         Catch ex As Exception
+            MsgBox("Sorry but there was an error. " & ex.Message, MsgBoxStyle.Information, "Information")
         Finally
-
+            ' Also when a line fails to decode or parse, so the draws file is not left open.
+            If sr IsNot Nothing Then sr.Close()
 
         End Try
 
@@ -502,7 +504,9 @@ Partial Public Class Form1
             End If
 
         Catch ex As Exception
-            ' Finally still runs, so the progress bar is turned off.
+            ' The draw is not saved, and the user is told why. Finally still runs, so the progress
+            ' bar is turned off.
+            MsgBox("Sorry but there was an error. " & ex.Message, MsgBoxStyle.Information, "Information")
             Exit Sub
         Finally
             progressbarOFF()

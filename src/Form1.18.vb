@@ -20,7 +20,9 @@ Partial Public Class Form1
             xFilename = ""
             xname = 0
             Dim s As String
-            If System.IO.File.Exists(AppDomain.CurrentDomain.BaseDirectory & "Dat\" & TextBox10.Text & ".txt") Then
+            'Name of lottery button: its first 30 characters, each one a path cannot hold made "-"
+            Dim nn As String = String.Join("-", Mid(TextBox10.Text, 1, 30).Split(System.IO.Path.InvalidPathChars))
+            If System.IO.File.Exists(AppDomain.CurrentDomain.BaseDirectory & "Dat\" & nn & ".txt") Then
                 progressbarOFF()
                 MsgBox("A lottery with that name already exists", MsgBoxStyle.Information + MsgBoxStyle.OKOnly, "Information")
                 Exit Sub
@@ -68,8 +70,6 @@ Partial Public Class Form1
             ' This overwrites the list file read above, so it has to come after sr.Close. The file
             ' is rebuilt entirely from arr.
             Dim fs As StreamWriter = File.CreateText(AppDomain.CurrentDomain.BaseDirectory & xFilename)
-            'Name of lottery button         
-            Dim nn As String = Replace(Mid(TextBox10.Text, 1, 30), New String(System.IO.Path.InvalidPathChars), "-", , , vbBinaryCompare)
 
             arr(1) = nn
             'Filename with numbers
@@ -116,8 +116,9 @@ Partial Public Class Form1
             gbAddNumbers.BringToFront()
             progressbarOFF()
         Catch ex As Exception
-            ' Any failure ends here with no message, including a country that matches no case and
-            ' leaves xFilename empty. Only the main group boxes are shown again.
+            ' Any failure ends here, including a country that matches no case and leaves xFilename
+            ' empty: the user is told, and the main group boxes are shown again.
+            MsgBox("Sorry but there was an error. " & ex.Message, MsgBoxStyle.Information, "Information")
             GroupBox1.Visible = True
             GroupBox2.Visible = True
         Finally
@@ -516,6 +517,7 @@ Partial Public Class Form1
                         LottoResults2(row) = data
                         data = ""
                     End While
+                    sr.Close()
                     '***************************************
                     ReDim comb2(row, cri(1))
                     ' nc counts hits per number over all draws. nc2 counts only the last ddx
@@ -559,7 +561,6 @@ Partial Public Class Form1
                         counter = 1
                         mnu = 0
                     Next number1
-                    sr.Close()
                     ' The analyses run only when at least one draw was read. When viewing, an
                     ' empty draws file goes straight to number entry.
                     If row > 0 Then

@@ -98,7 +98,7 @@ Partial Public Class Form1
                 GlobalVar.RG2(loop10) = Me.cbo7Array(loop10).Text
             Next
             For loop3 As Integer = 1 To RowCount
-                If lblRF(loop3).Text <> "0" Or lblRF(loop3).Text <> "0%" Then
+                If lblRF(loop3).Text <> "0" And lblRF(loop3).Text <> "0%" Then
                     n += 1
                 ElseIf GlobalVar.hitPercent Then
                     lblRF(loop3).Text = "0%"
@@ -106,7 +106,7 @@ Partial Public Class Form1
             Next
             For loop11 As Integer = 1 To RowCount
                 If n = 1 Then
-                    If lblRF(loop11).Text <> "0" Then
+                    If lblRF(loop11).Text <> "0" And lblRF(loop11).Text <> "0%" Then
                         If GlobalVar.hitPercent = False Then
                             lblRF(loop11).Text = UBound(RowResult2).ToString
                         Else
@@ -202,7 +202,7 @@ Partial Public Class Form1
             Next
 
             For loop3 As Integer = 1 To RowCount
-                If lblCF(loop3).Text <> "0" Or lblCF(loop3).Text <> "0%" Then
+                If lblCF(loop3).Text <> "0" And lblCF(loop3).Text <> "0%" Then
                     n += 1
                 ElseIf GlobalVar.hitPercent Then
                     lblCF(loop3).Text = "0%"
@@ -210,8 +210,8 @@ Partial Public Class Form1
             Next
             For loop11 As Integer = 1 To RowCount
                 If n = 1 Then
-                    If lblCF(loop11).Text <> "0%" Then
-                        If GlobalVar.hitPercent Then
+                    If lblCF(loop11).Text <> "0" And lblCF(loop11).Text <> "0%" Then
+                        If GlobalVar.hitPercent = False Then
                             lblCF(loop11).Text = UBound(ColumnResult2).ToString
                         Else
                             lblCF(loop11).Text = "100%"
@@ -325,7 +325,7 @@ Partial Public Class Form1
             Next
 
             For loop3 As Integer = 1 To dblSpreadCount
-                If lblspd(loop3).Text <> "0" Or lblspd(loop3).Text <> "0%" Then
+                If lblspd(loop3).Text <> "0" And lblspd(loop3).Text <> "0%" Then
                     LR += 1
                 ElseIf GlobalVar.hitPercent Then
                     lblspd(loop3).Text = "0%"
@@ -334,8 +334,8 @@ Partial Public Class Form1
             Next
             For loop11 As Integer = 1 To dblSpreadCount
                 If LR = 1 Then
-                    If lblspd(loop11).Text <> "0%" Then
-                        If GlobalVar.hitPercent Then
+                    If lblspd(loop11).Text <> "0" And lblspd(loop11).Text <> "0%" Then
+                        If GlobalVar.hitPercent = False Then
                             lblspd(loop11).Text = UBound(SpreadResult2).ToString
                         Else
                             lblspd(loop11).Text = "100%"
@@ -411,7 +411,7 @@ Partial Public Class Form1
             Next
 
             For loop9 As Integer = 1 To CInt(ComboBox1.Text) + 1
-                If Me.lblEO(loop9).Text <> "0" Or lblEO(loop9).Text <> "0%" Then
+                If Me.lblEO(loop9).Text <> "0" And lblEO(loop9).Text <> "0%" Then
                     LC += 1
                 ElseIf GlobalVar.hitPercent Then
                     lblEO(loop9).Text = "0%"
@@ -419,11 +419,11 @@ Partial Public Class Form1
             Next
             For loop11 As Integer = 1 To CInt(ComboBox1.Text) + 1
                 If LC = 1 Then
-                    If lblEO(loop11).Text <> "0%" Then
-                        If GlobalVar.hitPercent Then
+                    If lblEO(loop11).Text <> "0" And lblEO(loop11).Text <> "0%" Then
+                        If GlobalVar.hitPercent = False Then
                             lblEO(loop11).Text = UBound(EOResult2).ToString
                         Else
-                            lblEO(loop11).Text = "%100"
+                            lblEO(loop11).Text = "100%"
                             Exit Sub
                         End If
                     End If

@@ -73,7 +73,7 @@ Partial Public Class Form1
             Next
 
             For e = 1 To ComboBox3.Text
-                If lblsum(e).Text <> "0" Or lblsum(e).Text <> "0%" Then
+                If lblsum(e).Text <> "0" And lblsum(e).Text <> "0%" Then
                     zero += 1
                 Else
                     If hitPercent = True Then
@@ -85,11 +85,11 @@ Partial Public Class Form1
 
             For e = 1 To ComboBox3.Text
                 If zero = 1 Then
-                    If lblsum(e).Text <> "0%" Then
+                    If lblsum(e).Text <> "0" And lblsum(e).Text <> "0%" Then
                         If hitPercent = False Then
                             lblsum(e).Text = UBound(sumResult2)
                         Else
-                            lblsum(e).Text = "%100"
+                            lblsum(e).Text = "100%"
                             Return
                         End If
                     End If
@@ -203,7 +203,7 @@ Partial Public Class Form1
             Next
 
             For e = 1 To lblCount
-                If lblconsec(e).Text <> "0" Or lblconsec(e).Text <> "0%" Then
+                If lblconsec(e).Text <> "0" And lblconsec(e).Text <> "0%" Then
                     zero += 1
                 Else
                     If hitPercent = True Then
@@ -215,11 +215,11 @@ Partial Public Class Form1
 
             For e = 1 To lblCount
                 If zero = 1 Then
-                    If lblconsec(e).Text <> "0%" Then
-                        If hitPercent = True Then
+                    If lblconsec(e).Text <> "0" And lblconsec(e).Text <> "0%" Then
+                        If hitPercent = False Then
                             lblconsec(e).Text = UBound(ConsecResult2)
                         Else
-                            lblconsec(e).Text = "%100"
+                            lblconsec(e).Text = "100%"
                             Return
                         End If
                     End If
@@ -308,7 +308,7 @@ Partial Public Class Form1
             Next
 
             For e = 1 To CType(ComboBox1.Text, Integer) + 1
-                If lblHL(e).Text <> "0" Or lblHL(e).Text <> "0%" Then
+                If lblHL(e).Text <> "0" And lblHL(e).Text <> "0%" Then
                     zero += 1
                 Else
                     If hitPercent = True Then
@@ -319,11 +319,11 @@ Partial Public Class Form1
 
             For e = 1 To CType(ComboBox1.Text, Integer) + 1
                 If zero = 1 Then
-                    If lblHL(e).Text <> "0%" Then
-                        If hitPercent = True Then
+                    If lblHL(e).Text <> "0" And lblHL(e).Text <> "0%" Then
+                        If hitPercent = False Then
                             lblHL(e).Text = UBound(LowHighResult2)
                         Else
-                            lblHL(e).Text = "%100"
+                            lblHL(e).Text = "100%"
                             Return
                         End If
                     End If

@@ -146,6 +146,7 @@ Partial Public Class Form1
                     curline = ""
                 End If
             Loop
+            sr.Close()
 
             'store original number array from file
             Dim orgno((UBound(xx, 1)), (CInt(ComboBox1.Text))) As Integer
@@ -182,7 +183,9 @@ Partial Public Class Form1
             Next
 
             'edit choice order 
-            If UBound(comb, 1) < 10000 And UBound(edited, 1) > 0 Then
+            ' Previous rows of another draw size (typed into ComboBox1, which leaves them in place) are
+            ' dropped, as choosing another draw size drops them.
+            If UBound(comb, 1) < 10000 And UBound(edited, 1) > 0 And UBound(edited, 2) = UBound(comb, 2) Then
                 ' The previous combinations are appended after the new ones, and the total is
                 ' capped at 10000 rows. For example, 9000 new rows plus 3000 previous rows gives
                 ' 10000 rows, so only the first 1000 previous rows are kept.
@@ -201,24 +204,20 @@ Partial Public Class Form1
                 ReDim comb(tmp3, (UBound(edited, 2)))
 
                 Dim cntr2 As Integer = 0
-                ' The copy back, including the appended rows, runs only when more numbers are
-                ' checked than one ticket holds.
-                If NofNumbers > CInt(ComboBox1.Text) Then
-                    For b = 1 To tmp3
-                        Application.DoEvents()
-                        If b <= UBound(tmp2, 1) Then
-                            For cntr = 1 To UBound(tmp2, 2)
-                                comb(b, cntr) = tmp2(b, cntr)
-                            Next
-                        Else
-                            cntr2 = cntr2 + 1
-                            For cntr = 1 To UBound(edited, 2)
-                                comb(b, cntr) = edited(cntr2, cntr)
-                            Next
-                        End If
-                    Next
-                    cntr2 = 0
-                End If
+                For b = 1 To tmp3
+                    Application.DoEvents()
+                    If b <= UBound(tmp2, 1) Then
+                        For cntr = 1 To UBound(tmp2, 2)
+                            comb(b, cntr) = tmp2(b, cntr)
+                        Next
+                    Else
+                        cntr2 = cntr2 + 1
+                        For cntr = 1 To UBound(edited, 2)
+                            comb(b, cntr) = edited(cntr2, cntr)
+                        Next
+                    End If
+                Next
+                cntr2 = 0
             End If
 
             ListBox1.Items.Clear()
@@ -531,7 +530,7 @@ Partial Public Class Form1
             SaveFileDialog1.Title = "Save Numbers"
             SaveFileDialog1.InitialDirectory = System.AppDomain.CurrentDomain.BaseDirectory & "MyData"
             SaveFileDialog1.Filter = "Number Files(*.txt)|*.txt|All Files(*.*)|*.*"
-            SaveFileDialog1.ShowDialog()
+            If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
             If SaveFileDialog1.FileName = "" Then Exit Sub
             ' CreateText replaces any existing file of that name.
             writer = File.CreateText(SaveFileDialog1.FileName)

@@ -65,6 +65,7 @@ Public Class Form2
                 ReDim Preserve str(nooflines)
                 str(nooflines) = sr.ReadLine()
             Loop
+            sr.Close()
             ' Each lottery is four lines: name, data file name, then "pick,total,bonus" criteria,
             ' then one more; str is 1-based and index 0 is unused.
             For counter = 1 To nooflines Step 4
@@ -105,7 +106,6 @@ Public Class Form2
                 ReDim quote(3)
                 ComboBox1.Focus()
             Next counter
-            sr.Close()
 
         Catch ex As Exception
             MsgBox("Sorry but there was an error1. " & ex.Message, MsgBoxStyle.Information, "Information")
@@ -135,9 +135,10 @@ Public Class Form2
                     Exit For
                 End If
             Next
-            ' Every line is compared, not only name lines, and the first match wins.
+            ' Every line is compared, not only name lines, and the first match wins. The list shows
+            ' names cut to 30 characters, so each line is cut the same way before it is compared.
             For z = 1 To UBound(str)
-                If Trim(lottery) = Trim(str(z)) Then
+                If Trim(lottery) = Trim(Mid(str(z), 1, 30)) Then
                     If dbopen4analysis Then
                         LotteryName2 = str(z)
                         NFilename2 = str(z + 1)
@@ -183,11 +184,11 @@ Public Class Form2
                 End If
             Next
 
+            sw.Flush()
+            sw.Close()
             If File.Exists(AppDomain.CurrentDomain.BaseDirectory() & "Dat\" & temp) Then
                 File.Delete(AppDomain.CurrentDomain.BaseDirectory() & "Dat\" & temp)
             End If
-            sw.Flush()
-            sw.Close()
             ListBox1.Items.Clear()
             Call populatelistbox()
 

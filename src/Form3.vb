@@ -79,7 +79,7 @@ Public Class Form3
         OpenFileDialog1.Title = "Open Numbers"
         OpenFileDialog1.InitialDirectory = "c:\"
         OpenFileDialog1.Filter = "Number Files(*.txt)|*.txt|All Files(*.*)|*.*"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         GlobalVar.vars2(1) = OpenFileDialog1.FileName
         GlobalVar.vars2(2) = ComboBox1.Text
         GlobalVar.userw = True

@@ -91,6 +91,8 @@ Partial Class form5
         ' pixels BitBlt wrote.
         g.ReleaseHdc(dcForm)
         gBm.ReleaseHdc(dcBitmap)
+        gBm.Dispose()
+        g.Dispose()
         Return bm
     End Function
 
@@ -98,8 +100,11 @@ Partial Class form5
         Try
             ' A new PrintDocument is made for each slip. Assigning it to the WithEvents field is
             ' what attaches m_PrintDocument_PrintPage to it.
+            If m_PrintBitmap IsNot Nothing Then m_PrintBitmap.Dispose()
             m_PrintBitmap = GetFormImage()
             m_PrintDocument = New Printing.PrintDocument
+            ' Prints on the printer chosen in PrintDialog1.
+            m_PrintDocument.PrinterSettings = PrintDialog1.PrinterSettings
             ' Print runs PrintPage before it returns, so m_PrintBitmap still holds this slip when
             ' it is drawn.
             m_PrintDocument.Print()
@@ -120,11 +125,11 @@ Partial Class form5
     ''' <summary>
     ''' Sets numtickets to the combination count rounded up to whole slips of rows * col. With 25
     ''' combinations and 5 * 2 per slip: 25 \ 10 = 2, plus 1 gives 3. Chained \ gives the same
-    ''' result as \ (rows * col) for positive values. rows * col = 0 throws on Mod. If UBound(comb)
-    ''' is 0, numtickets keeps its earlier value.
+    ''' result as \ (rows * col) for positive values. If UBound(comb) or rows * col is 0 (no
+    ''' template read), numtickets keeps its earlier value.
     ''' </summary>
     Sub lc()
-        If UBound(comb) > 0 Then
+        If UBound(comb) > 0 And rows * col > 0 Then
             If UBound(comb) Mod (rows * col) > 0 Then
                 numtickets = (UBound(comb) \ rows \ col) + 1
             Else
@@ -210,10 +215,11 @@ Partial Class form5
         Next
 
         If filled = True Then
-            g.FillRectangle(New SolidBrush(Color.Black), New Rectangle(sx1, sy1, bbx, bby))
+            g.FillRectangle(Brushes.Black, New Rectangle(sx1, sy1, bbx, bby))
         Else
-            g.FillRectangle(New SolidBrush(Color.White), New Rectangle(sx1, sy1, bbx, bby))
+            g.FillRectangle(Brushes.White, New Rectangle(sx1, sy1, bbx, bby))
         End If
+        g.Dispose()
     End Sub
 
     ''' <summary>
@@ -224,7 +230,8 @@ Partial Class form5
         Dim g As Graphics
         If print = False Then
             g = System.Drawing.Graphics.FromHwnd(Me.Handle)
-            g.FillRectangle(New SolidBrush(Color.White), New Rectangle(sx1, sy1, bbx, bby))
+            g.FillRectangle(Brushes.White, New Rectangle(sx1, sy1, bbx, bby))
+            g.Dispose()
         End If
     End Sub
 
@@ -236,6 +243,7 @@ Partial Class form5
 
         ' The whole client area is captured, so the previous slip is wiped before drawing.
         g.Clear(System.Drawing.Color.White)
+        g.Dispose()
 
         ' Rounds numbers69 up to whole lines of b + 10 boxes. With b = 0, 49 gives 50 and 40 stays
         ' 40. counter4 \ (b + 10) is then the number of boxes in each line across the other way. b
@@ -281,9 +289,9 @@ Partial Class form5
                     ' Each box steps one place up. After every full column the next lines move one
                     ' column left and back down to the bottom box.
                     sy = sy - y_space - blackboxY ' THIS IS FOR THE CENTRE OUT
-                    ' Wraps after each multiple of the column height. Multiples run only to 15, so
-                    ' up to 16 columns (b + 10 <= 16) are placed.
-                    If counter = counter4 \ (b + 10) Or counter = (counter4 \ (b + 10)) * 2 Or counter = (counter4 \ (b + 10)) * 3 Or counter = (counter4 \ (b + 10)) * 4 Or counter = (counter4 \ (b + 10)) * 5 Or counter = (counter4 \ (b + 10)) * 6 Or counter = (counter4 \ (b + 10)) * 7 Or counter = (counter4 \ (b + 10)) * 8 Or counter = (counter4 \ (b + 10)) * 9 Or counter = (counter4 \ (b + 10)) * 10 Or counter = (counter4 \ (b + 10)) * 11 Or counter = (counter4 \ (b + 10)) * 12 Or counter = (counter4 \ (b + 10)) * 13 Or counter = (counter4 \ (b + 10)) * 14 Or counter = (counter4 \ (b + 10)) * 15 Then
+                    ' Wraps after each multiple of the column height. Multiples run to 20, so
+                    ' up to 20 columns (b + 10 <= 20), the largest base, are placed.
+                    If counter = counter4 \ (b + 10) Or counter = (counter4 \ (b + 10)) * 2 Or counter = (counter4 \ (b + 10)) * 3 Or counter = (counter4 \ (b + 10)) * 4 Or counter = (counter4 \ (b + 10)) * 5 Or counter = (counter4 \ (b + 10)) * 6 Or counter = (counter4 \ (b + 10)) * 7 Or counter = (counter4 \ (b + 10)) * 8 Or counter = (counter4 \ (b + 10)) * 9 Or counter = (counter4 \ (b + 10)) * 10 Or counter = (counter4 \ (b + 10)) * 11 Or counter = (counter4 \ (b + 10)) * 12 Or counter = (counter4 \ (b + 10)) * 13 Or counter = (counter4 \ (b + 10)) * 14 Or counter = (counter4 \ (b + 10)) * 15 Or counter = (counter4 \ (b + 10)) * 16 Or counter = (counter4 \ (b + 10)) * 17 Or counter = (counter4 \ (b + 10)) * 18 Or counter = (counter4 \ (b + 10)) * 19 Or counter = (counter4 \ (b + 10)) * 20 Then
                         sx = sx - x_space - BLackboxX
                         ' Undoes the climb. With 5 boxes of 10 and spaces of 2, the column rose 60
                         ' and drops back 5 * 10 + 5 * 2 = 60.
@@ -302,6 +310,7 @@ Partial Class form5
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
 
         g.Clear(System.Drawing.Color.White)
+        g.Dispose()
 
         While (counter4 <= numbers69)
             If counter4 = numbers69 Then Exit While
@@ -330,7 +339,7 @@ Partial Class form5
                         Fill2(sx, sy, BLackboxX, blackboxY)
                     End If
                     sy = sy - y_space - blackboxY ' THIS IS FOR THE CENTRE OUT
-                    If counter = counter4 \ (b + 10) Or counter = (counter4 \ (b + 10)) * 2 Or counter = (counter4 \ (b + 10)) * 3 Or counter = (counter4 \ (b + 10)) * 4 Or counter = (counter4 \ (b + 10)) * 5 Or counter = (counter4 \ (b + 10)) * 6 Or counter = (counter4 \ (b + 10)) * 7 Or counter = (counter4 \ (b + 10)) * 8 Or counter = (counter4 \ (b + 10)) * 9 Or counter = (counter4 \ (b + 10)) * 10 Or counter = (counter4 \ (b + 10)) * 11 Or counter = (counter4 \ (b + 10)) * 12 Or counter = (counter4 \ (b + 10)) * 13 Or counter = (counter4 \ (b + 10)) * 14 Or counter = (counter4 \ (b + 10)) * 15 Then
+                    If counter = counter4 \ (b + 10) Or counter = (counter4 \ (b + 10)) * 2 Or counter = (counter4 \ (b + 10)) * 3 Or counter = (counter4 \ (b + 10)) * 4 Or counter = (counter4 \ (b + 10)) * 5 Or counter = (counter4 \ (b + 10)) * 6 Or counter = (counter4 \ (b + 10)) * 7 Or counter = (counter4 \ (b + 10)) * 8 Or counter = (counter4 \ (b + 10)) * 9 Or counter = (counter4 \ (b + 10)) * 10 Or counter = (counter4 \ (b + 10)) * 11 Or counter = (counter4 \ (b + 10)) * 12 Or counter = (counter4 \ (b + 10)) * 13 Or counter = (counter4 \ (b + 10)) * 14 Or counter = (counter4 \ (b + 10)) * 15 Or counter = (counter4 \ (b + 10)) * 16 Or counter = (counter4 \ (b + 10)) * 17 Or counter = (counter4 \ (b + 10)) * 18 Or counter = (counter4 \ (b + 10)) * 19 Or counter = (counter4 \ (b + 10)) * 20 Then
                         sx = sx + x_space + BLackboxX
 
                         sy = sy + ((counter4 \ (b + 10)) * blackboxY) + ((counter4 \ (b + 10)) * yspace) ' THIS IS FOR CENTRE OUT
@@ -348,6 +357,7 @@ Partial Class form5
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
 
         g.Clear(System.Drawing.Color.White)
+        g.Dispose()
 
         sx = sx + ((xspace * (b + 10 - 1)) + (BLackboxX * (b + 10 - 1))) ' THIS IS FOR THE CENTRE OUT
 
@@ -377,7 +387,7 @@ Partial Class form5
                         Fill2(sx, sy, BLackboxX, blackboxY)
                     End If
                     sy = sy + y_space + blackboxY ' change from sy = sy - ... to sy = sy + ...
-                    If counter = counter4 \ (b + 10) Or counter = (counter4 \ (b + 10)) * 2 Or counter = (counter4 \ (b + 10)) * 3 Or counter = (counter4 \ (b + 10)) * 4 Or counter = (counter4 \ (b + 10)) * 5 Or counter = (counter4 \ (b + 10)) * 6 Or counter = (counter4 \ (b + 10)) * 7 Or counter = (counter4 \ (b + 10)) * 8 Or counter = (counter4 \ (b + 10)) * 9 Or counter = (counter4 \ (b + 10)) * 10 Or counter = (counter4 \ (b + 10)) * 11 Or counter = (counter4 \ (b + 10)) * 12 Or counter = (counter4 \ (b + 10)) * 13 Or counter = (counter4 \ (b + 10)) * 14 Or counter = (counter4 \ (b + 10)) * 15 Then
+                    If counter = counter4 \ (b + 10) Or counter = (counter4 \ (b + 10)) * 2 Or counter = (counter4 \ (b + 10)) * 3 Or counter = (counter4 \ (b + 10)) * 4 Or counter = (counter4 \ (b + 10)) * 5 Or counter = (counter4 \ (b + 10)) * 6 Or counter = (counter4 \ (b + 10)) * 7 Or counter = (counter4 \ (b + 10)) * 8 Or counter = (counter4 \ (b + 10)) * 9 Or counter = (counter4 \ (b + 10)) * 10 Or counter = (counter4 \ (b + 10)) * 11 Or counter = (counter4 \ (b + 10)) * 12 Or counter = (counter4 \ (b + 10)) * 13 Or counter = (counter4 \ (b + 10)) * 14 Or counter = (counter4 \ (b + 10)) * 15 Or counter = (counter4 \ (b + 10)) * 16 Or counter = (counter4 \ (b + 10)) * 17 Or counter = (counter4 \ (b + 10)) * 18 Or counter = (counter4 \ (b + 10)) * 19 Or counter = (counter4 \ (b + 10)) * 20 Then
                         sx = sx - x_space - BLackboxX
                         sy = sy - ((counter4 \ (b + 10)) * blackboxY) - ((counter4 \ (b + 10)) * yspace) ' change from + to -
                     End If
@@ -397,6 +407,7 @@ Partial Class form5
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
 
         g.Clear(System.Drawing.Color.White)
+        g.Dispose()
 
 
         sx2 = sx
@@ -446,6 +457,7 @@ Partial Class form5
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
 
         g.Clear(System.Drawing.Color.White)
+        g.Dispose()
 
         sx = sx + ((xspace * (b + 10 - 1)) + (BLackboxX * (b + 10 - 1))) ' THIS IS FOR THE CENTRE OUT
 
@@ -474,9 +486,9 @@ Partial Class form5
                         Fill2(sx, sy, BLackboxX, blackboxY)
                     End If
                     sx = sx - x_space - BLackboxX ' THIS IS FOR THE CENTRE OUT
-                    ' The breaks fall at k * (b + 10) for k = 1 to 26. After each full line the
+                    ' The breaks fall at k * (b + 10) for k = 1 to 27. After each full line the
                     ' next one starts again at the right edge, so up to 27 lines fit.
-                    If counter = 10 + (b) * 1 Or counter = 20 + (b) * 2 Or counter = 30 + (b) * 3 Or counter = 40 + (b) * 4 Or counter = 50 + (b) * 5 Or counter = 60 + (b) * 6 Or counter = 70 + (b) * 7 Or counter = 80 + (b) * 8 Or counter = 90 + (b) * 9 Or counter = 100 + (b) * 10 Or counter = 110 + (b) * 11 Or counter = 120 + (b) * 12 Or counter = 130 + (b) * 13 Or counter = 140 + (b) * 14 Or counter = 150 + (b) * 15 Or counter = 160 + (b) * 16 Or counter = 170 + (b) * 17 Or counter = 180 + (b) * 18 Or counter = 190 + (b) * 19 Or counter = 200 + (b) * 20 Or counter = 210 + (b) * 21 Or counter = 220 + (b) * 22 Or counter = 230 + (b) * 23 Or counter = 240 + (b) * 24 Or counter = 250 + (b) * 25 Or counter = 260 + (b) * 26 Then
+                    If counter = 10 + (b) * 1 Or counter = 20 + (b) * 2 Or counter = 30 + (b) * 3 Or counter = 40 + (b) * 4 Or counter = 50 + (b) * 5 Or counter = 60 + (b) * 6 Or counter = 70 + (b) * 7 Or counter = 80 + (b) * 8 Or counter = 90 + (b) * 9 Or counter = 100 + (b) * 10 Or counter = 110 + (b) * 11 Or counter = 120 + (b) * 12 Or counter = 130 + (b) * 13 Or counter = 140 + (b) * 14 Or counter = 150 + (b) * 15 Or counter = 160 + (b) * 16 Or counter = 170 + (b) * 17 Or counter = 180 + (b) * 18 Or counter = 190 + (b) * 19 Or counter = 200 + (b) * 20 Or counter = 210 + (b) * 21 Or counter = 220 + (b) * 22 Or counter = 230 + (b) * 23 Or counter = 240 + (b) * 24 Or counter = 250 + (b) * 25 Or counter = 260 + (b) * 26 Or counter = 270 + (b) * 27 Then
                         sy = sy + y_space + blackboxY
                         sx = sx2 ' THIS IS FOR THE CENTRE OUT
                     End If
@@ -495,6 +507,7 @@ Partial Class form5
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
 
         g.Clear(System.Drawing.Color.White)
+        g.Dispose()
 
         While (counter4 <= numbers69)
             If counter4 = numbers69 Then Exit While
@@ -529,7 +542,7 @@ Partial Class form5
                         Fill2(sx, sy, BLackboxX, blackboxY)
                     End If
                     sx = sx - x_space - BLackboxX ' THIS IS FOR THE CENTRE OUT
-                    If counter = 10 + (b) * 1 Or counter = 20 + (b) * 2 Or counter = 30 + (b) * 3 Or counter = 40 + (b) * 4 Or counter = 50 + (b) * 5 Or counter = 60 + (b) * 6 Or counter = 70 + (b) * 7 Or counter = 80 + (b) * 8 Or counter = 90 + (b) * 9 Or counter = 100 + (b) * 10 Or counter = 110 + (b) * 11 Or counter = 120 + (b) * 12 Or counter = 130 + (b) * 13 Or counter = 140 + (b) * 14 Or counter = 150 + (b) * 15 Or counter = 160 + (b) * 16 Or counter = 170 + (b) * 17 Or counter = 180 + (b) * 18 Or counter = 190 + (b) * 19 Or counter = 200 + (b) * 20 Or counter = 210 + (b) * 21 Or counter = 220 + (b) * 22 Or counter = 230 + (b) * 23 Or counter = 240 + (b) * 24 Or counter = 250 + (b) * 25 Or counter = 260 + (b) * 26 Then
+                    If counter = 10 + (b) * 1 Or counter = 20 + (b) * 2 Or counter = 30 + (b) * 3 Or counter = 40 + (b) * 4 Or counter = 50 + (b) * 5 Or counter = 60 + (b) * 6 Or counter = 70 + (b) * 7 Or counter = 80 + (b) * 8 Or counter = 90 + (b) * 9 Or counter = 100 + (b) * 10 Or counter = 110 + (b) * 11 Or counter = 120 + (b) * 12 Or counter = 130 + (b) * 13 Or counter = 140 + (b) * 14 Or counter = 150 + (b) * 15 Or counter = 160 + (b) * 16 Or counter = 170 + (b) * 17 Or counter = 180 + (b) * 18 Or counter = 190 + (b) * 19 Or counter = 200 + (b) * 20 Or counter = 210 + (b) * 21 Or counter = 220 + (b) * 22 Or counter = 230 + (b) * 23 Or counter = 240 + (b) * 24 Or counter = 250 + (b) * 25 Or counter = 260 + (b) * 26 Or counter = 270 + (b) * 27 Then
                         sy = sy - y_space - blackboxY
                         sx = sx2 ' THIS IS FOR THE CENTRE OUT
 
@@ -548,6 +561,7 @@ Partial Class form5
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
 
         g.Clear(System.Drawing.Color.White)
+        g.Dispose()
 
         sx2 = sx
         sy2 = sy
@@ -576,7 +590,7 @@ Partial Class form5
                         Fill2(sx, sy, BLackboxX, blackboxY)
                     End If
                     sx = sx + x_space + BLackboxX ' change from x = x - ... to x = x + ...
-                    If counter = 10 + (b) * 1 Or counter = 20 + (b) * 2 Or counter = 30 + (b) * 3 Or counter = 40 + (b) * 4 Or counter = 50 + (b) * 5 Or counter = 60 + (b) * 6 Or counter = 70 + (b) * 7 Or counter = 80 + (b) * 8 Or counter = 90 + (b) * 9 Or counter = 100 + (b) * 10 Or counter = 110 + (b) * 11 Or counter = 120 + (b) * 12 Or counter = 130 + (b) * 13 Or counter = 140 + (b) * 14 Or counter = 150 + (b) * 15 Or counter = 160 + (b) * 16 Or counter = 170 + (b) * 17 Or counter = 180 + (b) * 18 Or counter = 190 + (b) * 19 Or counter = 200 + (b) * 20 Or counter = 210 + (b) * 21 Or counter = 220 + (b) * 22 Or counter = 230 + (b) * 23 Or counter = 240 + (b) * 24 Or counter = 250 + (b) * 25 Or counter = 260 + (b) * 26 Then
+                    If counter = 10 + (b) * 1 Or counter = 20 + (b) * 2 Or counter = 30 + (b) * 3 Or counter = 40 + (b) * 4 Or counter = 50 + (b) * 5 Or counter = 60 + (b) * 6 Or counter = 70 + (b) * 7 Or counter = 80 + (b) * 8 Or counter = 90 + (b) * 9 Or counter = 100 + (b) * 10 Or counter = 110 + (b) * 11 Or counter = 120 + (b) * 12 Or counter = 130 + (b) * 13 Or counter = 140 + (b) * 14 Or counter = 150 + (b) * 15 Or counter = 160 + (b) * 16 Or counter = 170 + (b) * 17 Or counter = 180 + (b) * 18 Or counter = 190 + (b) * 19 Or counter = 200 + (b) * 20 Or counter = 210 + (b) * 21 Or counter = 220 + (b) * 22 Or counter = 230 + (b) * 23 Or counter = 240 + (b) * 24 Or counter = 250 + (b) * 25 Or counter = 260 + (b) * 26 Or counter = 270 + (b) * 27 Then
                         sy = sy + y_space + blackboxY ' THIS IS FOR THE CENTRE OUT
                         sx = sx2
                     End If
@@ -593,6 +607,7 @@ Partial Class form5
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
 
         g.Clear(System.Drawing.Color.White)
+        g.Dispose()
 
 
         While (counter4 <= numbers69)
@@ -627,7 +642,7 @@ Partial Class form5
                         Fill2(sx, sy, BLackboxX, blackboxY)
                     End If
                     sx = sx + x_space + BLackboxX ' change from x = x - ... to x = x + ...
-                    If counter = 10 + (b) * 1 Or counter = 20 + (b) * 2 Or counter = 30 + (b) * 3 Or counter = 40 + (b) * 4 Or counter = 50 + (b) * 5 Or counter = 60 + (b) * 6 Or counter = 70 + (b) * 7 Or counter = 80 + (b) * 8 Or counter = 90 + (b) * 9 Or counter = 100 + (b) * 10 Or counter = 110 + (b) * 11 Or counter = 120 + (b) * 12 Or counter = 130 + (b) * 13 Or counter = 140 + (b) * 14 Or counter = 150 + (b) * 15 Or counter = 160 + (b) * 16 Or counter = 170 + (b) * 17 Or counter = 180 + (b) * 18 Or counter = 190 + (b) * 19 Or counter = 200 + (b) * 20 Or counter = 210 + (b) * 21 Or counter = 220 + (b) * 22 Or counter = 230 + (b) * 23 Or counter = 240 + (b) * 24 Or counter = 250 + (b) * 25 Or counter = 260 + (b) * 26 Then
+                    If counter = 10 + (b) * 1 Or counter = 20 + (b) * 2 Or counter = 30 + (b) * 3 Or counter = 40 + (b) * 4 Or counter = 50 + (b) * 5 Or counter = 60 + (b) * 6 Or counter = 70 + (b) * 7 Or counter = 80 + (b) * 8 Or counter = 90 + (b) * 9 Or counter = 100 + (b) * 10 Or counter = 110 + (b) * 11 Or counter = 120 + (b) * 12 Or counter = 130 + (b) * 13 Or counter = 140 + (b) * 14 Or counter = 150 + (b) * 15 Or counter = 160 + (b) * 16 Or counter = 170 + (b) * 17 Or counter = 180 + (b) * 18 Or counter = 190 + (b) * 19 Or counter = 200 + (b) * 20 Or counter = 210 + (b) * 21 Or counter = 220 + (b) * 22 Or counter = 230 + (b) * 23 Or counter = 240 + (b) * 24 Or counter = 250 + (b) * 25 Or counter = 260 + (b) * 26 Or counter = 270 + (b) * 27 Then
                         sy = sy - y_space - blackboxY ' THIS IS FOR THE CENTRE OUT
                         sx = sx2
                     End If
@@ -684,6 +699,8 @@ Partial Class form5
             End If
         Catch ex As Exception
             MsgBox("Sorry but there was an error. " & ex.Message, MsgBoxStyle.Information, "Information")
+            ' Nothing is printed from a template that could not be read.
+            itcancel = True
         End Try
     End Sub
 

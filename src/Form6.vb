@@ -63,7 +63,11 @@ Partial Public Class form6
 
             ' Runs while print is still True, so the captured grid is the black version.
             PrintForm()
-
+        Catch ex As Exception
+            ' Let the user know what went wrong.
+            MsgBox("An error occurred printing. " & ex.Message, MsgBoxStyle.OKOnly Or MsgBoxStyle.Information, "Information")
+        Finally
+            ' Also after a failed print, so the panel comes back and the next Print Test prints.
             GroupBox6.Visible = True
             print = False
             ' Reset so the next Print Test waits the same two ticks.
@@ -71,9 +75,6 @@ Partial Public Class form6
             Me.Text = "Ticket Designer v1.1"
             ' Redraws in screen colours now that print is False.
             engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
-        Catch ex As Exception
-            ' Let the user know what went wrong.
-            MsgBox("An error occurred printing. " & ex.Message, MsgBoxStyle.OKOnly Or MsgBoxStyle.Information, "Information")
         End Try
     End Sub
 
@@ -90,10 +91,13 @@ Partial Public Class form6
         BitBlt(hMemDC, 0, 0, ClientSize.Width, ClientSize.Height, hWindowDC, 0, 0, SRCCOPY)
         formGraphics.ReleaseHdc(hWindowDC)
         MemG.ReleaseHdc(hMemDC)
+        MemG.Dispose()
+        formGraphics.Dispose()
         Return formBitmap
     End Function
 
     Private Sub PrintForm()
+        If m_PrintBitmap IsNot Nothing Then m_PrintBitmap.Dispose()
         m_PrintBitmap = GetFormImage()
         ' A new document for each print; assigning the WithEvents field connects the PrintPage
         ' handler to it.
@@ -263,38 +267,39 @@ Partial Public Class form6
     End Sub
 
     Private Sub Fill(ByVal i_number As Integer, ByVal zzz As Integer, ByVal sx1 As Integer, ByVal sy1 As Integer, ByVal bbx As Integer, ByVal bby As Integer)
-        Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
-        ' On screen the box at zzz is red, the box at zero + 1 YellowGreen and the rest black.
-        ' With zero = 2, box 1 matches no branch and stays blank, which shifts every number on by
-        ' one box. In print mode all boxes are black except that blank one.
-        If print = False Then
-            If i_number = zzz Then
-                g.FillRectangle(New SolidBrush(Color.Red), New Rectangle(sx1, sy1, bbx, bby))
-                Exit Sub
-            ElseIf i_number = zero + 1 Then
-                g.FillRectangle(New SolidBrush(Color.YellowGreen), New Rectangle(sx1, sy1, bbx, bby))
-                Exit Sub
-            Else
-                If i_number <> 1 Then
-                    g.FillRectangle(New SolidBrush(Color.Black), New Rectangle(sx1, sy1, bbx, bby))
+        Using g As Graphics = Graphics.FromHwnd(Me.Handle)
+            ' On screen the box at zzz is red, the box at zero + 1 YellowGreen and the rest black.
+            ' With zero = 2, box 1 matches no branch and stays blank, which shifts every number on by
+            ' one box. In print mode all boxes are black except that blank one.
+            If print = False Then
+                If i_number = zzz Then
+                    g.FillRectangle(Brushes.Red, New Rectangle(sx1, sy1, bbx, bby))
                     Exit Sub
+                ElseIf i_number = zero + 1 Then
+                    g.FillRectangle(Brushes.YellowGreen, New Rectangle(sx1, sy1, bbx, bby))
+                    Exit Sub
+                Else
+                    If i_number <> 1 Then
+                        g.FillRectangle(Brushes.Black, New Rectangle(sx1, sy1, bbx, bby))
+                        Exit Sub
+                    End If
                 End If
-            End If
-        ElseIf print = True Then
+            ElseIf print = True Then
 
-            If i_number = zzz Then
-                g.FillRectangle(New SolidBrush(Color.Black), New Rectangle(sx1, sy1, bbx, bby))
-                Exit Sub
-            ElseIf i_number = zero + 1 Then
-                g.FillRectangle(New SolidBrush(Color.Black), New Rectangle(sx1, sy1, bbx, bby))
-                Exit Sub
-            Else
-                If i_number <> 1 Then
-                    g.FillRectangle(New SolidBrush(Color.Black), New Rectangle(sx1, sy1, bbx, bby))
+                If i_number = zzz Then
+                    g.FillRectangle(Brushes.Black, New Rectangle(sx1, sy1, bbx, bby))
                     Exit Sub
+                ElseIf i_number = zero + 1 Then
+                    g.FillRectangle(Brushes.Black, New Rectangle(sx1, sy1, bbx, bby))
+                    Exit Sub
+                Else
+                    If i_number <> 1 Then
+                        g.FillRectangle(Brushes.Black, New Rectangle(sx1, sy1, bbx, bby))
+                        Exit Sub
+                    End If
                 End If
             End If
-        End If
+        End Using
     End Sub
 
     Private Sub Fill2(ByVal sx1 As Integer, ByVal sy1 As Integer, ByVal bbx As Integer, ByVal bby As Integer)
@@ -302,7 +307,8 @@ Partial Public Class form6
         ' only.
         If print = False Then
             Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
-            g.FillRectangle(New SolidBrush(Color.Gainsboro), New Rectangle(sx1, sy1, bbx, bby))
+            g.FillRectangle(Brushes.Gainsboro, New Rectangle(sx1, sy1, bbx, bby))
+            g.Dispose()
         End If
     End Sub
 
@@ -313,6 +319,7 @@ Partial Public Class form6
         ' a move or a setting change.
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
         g.Clear(Color.White)
+        g.Dispose()
 
         Dim i, j, k As Integer
 
@@ -358,12 +365,13 @@ Partial Public Class form6
                     End If
                     sy = sy - y_space - blackboxY
                     ' A column holds counter \ (b + 10) boxes; after each full column the next one
-                    ' starts one step to the left, back at the bottom. Only multiples 1 to 15 are
-                    ' listed, so this covers at most 15 columns.
+                    ' starts one step to the left, back at the bottom. Multiples 1 to 20 are
+                    ' listed, so this covers up to 20 columns, the largest base.
                     If i = counter \ (b + 10) Or i = (counter \ (b + 10)) * 2 Or i = (counter \ (b + 10)) * 3 Or i = (counter \ (b + 10)) * 4 _
                     Or i = (counter \ (b + 10)) * 5 Or i = (counter \ (b + 10)) * 6 Or i = (counter \ (b + 10)) * 7 Or i = (counter \ (b + 10)) * 8 _
                     Or i = (counter \ (b + 10)) * 9 Or i = (counter \ (b + 10)) * 10 Or i = (counter \ (b + 10)) * 11 Or i = (counter \ (b + 10)) * 12 _
-                    Or i = (counter \ (b + 10)) * 13 Or i = (counter \ (b + 10)) * 14 Or i = (counter \ (b + 10)) * 15 Then
+                    Or i = (counter \ (b + 10)) * 13 Or i = (counter \ (b + 10)) * 14 Or i = (counter \ (b + 10)) * 15 Or i = (counter \ (b + 10)) * 16 _
+                    Or i = (counter \ (b + 10)) * 17 Or i = (counter \ (b + 10)) * 18 Or i = (counter \ (b + 10)) * 19 Or i = (counter \ (b + 10)) * 20 Then
                         sx = sx - x_space - BLackboxX
                         sy = sy + ((counter \ (b + 10)) * blackboxY) + ((counter \ (b + 10)) * yspace)
 
@@ -383,6 +391,7 @@ Partial Public Class form6
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
         g.Clear(Color.White)
+        g.Dispose()
 
         Dim i, j, k As Integer
 
@@ -417,11 +426,12 @@ Partial Public Class form6
                     End If
                     sy = sy - y_space - blackboxY
                     ' As in engineBR_DU, but each new column starts one step to the right; also
-                    ' limited to 15 columns.
+                    ' up to 20 columns.
                     If i = counter \ (b + 10) Or i = (counter \ (b + 10)) * 2 Or i = (counter \ (b + 10)) * 3 Or i = (counter \ (b + 10)) * 4 _
                     Or i = (counter \ (b + 10)) * 5 Or i = (counter \ (b + 10)) * 6 Or i = (counter \ (b + 10)) * 7 Or i = (counter \ (b + 10)) * 8 _
                     Or i = (counter \ (b + 10)) * 9 Or i = (counter \ (b + 10)) * 10 Or i = (counter \ (b + 10)) * 11 Or i = (counter \ (b + 10)) * 12 _
-                    Or i = (counter \ (b + 10)) * 13 Or i = (counter \ (b + 10)) * 14 Or i = (counter \ (b + 10)) * 15 Then
+                    Or i = (counter \ (b + 10)) * 13 Or i = (counter \ (b + 10)) * 14 Or i = (counter \ (b + 10)) * 15 Or i = (counter \ (b + 10)) * 16 _
+                    Or i = (counter \ (b + 10)) * 17 Or i = (counter \ (b + 10)) * 18 Or i = (counter \ (b + 10)) * 19 Or i = (counter \ (b + 10)) * 20 Then
                         sx = sx + x_space + BLackboxX
                         sy = sy + ((counter \ (b + 10)) * blackboxY) + ((counter \ (b + 10)) * yspace)
 
@@ -439,6 +449,7 @@ Partial Public Class form6
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
         g.Clear(Color.White)
+        g.Dispose()
 
 
 
@@ -471,12 +482,13 @@ Partial Public Class form6
                         Fill2(sx, sy, BLackboxX, blackboxY)
                     End If
                     sy = sy + y_space + blackboxY
-                    ' Each new column starts one step to the left, back at the group's top; at
-                    ' most 15 columns are covered.
+                    ' Each new column starts one step to the left, back at the group's top; up
+                    ' to 20 columns are covered.
                     If i = counter \ (b + 10) Or i = (counter \ (b + 10)) * 2 Or i = (counter \ (b + 10)) * 3 Or i = (counter \ (b + 10)) * 4 _
                     Or i = (counter \ (b + 10)) * 5 Or i = (counter \ (b + 10)) * 6 Or i = (counter \ (b + 10)) * 7 Or i = (counter \ (b + 10)) * 8 _
                     Or i = (counter \ (b + 10)) * 9 Or i = (counter \ (b + 10)) * 10 Or i = (counter \ (b + 10)) * 11 Or i = (counter \ (b + 10)) * 12 _
-                    Or i = (counter \ (b + 10)) * 13 Or i = (counter \ (b + 10)) * 14 Or i = (counter \ (b + 10)) * 15 Then
+                    Or i = (counter \ (b + 10)) * 13 Or i = (counter \ (b + 10)) * 14 Or i = (counter \ (b + 10)) * 15 Or i = (counter \ (b + 10)) * 16 _
+                    Or i = (counter \ (b + 10)) * 17 Or i = (counter \ (b + 10)) * 18 Or i = (counter \ (b + 10)) * 19 Or i = (counter \ (b + 10)) * 20 Then
                         sx = sx - x_space - BLackboxX
                         sy = sy - ((counter \ (b + 10)) * blackboxY) - ((counter \ (b + 10)) * yspace)
 
@@ -496,6 +508,7 @@ Partial Public Class form6
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
         g.Clear(Color.White)
+        g.Dispose()
 
         Dim i, j, k As Integer
         Dim tempsx As Integer = sx
@@ -546,6 +559,7 @@ Partial Public Class form6
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
         g.Clear(Color.White)
+        g.Dispose()
 
         Dim i, j, k As Integer
         sx = sx + (xspace * (b + 10 - 1) + BLackboxX * (b + 10 - 1))
@@ -576,7 +590,7 @@ Partial Public Class form6
                     End If
                     sx = sx - x_space - BLackboxX
                     ' Each term is k * (b + 10), so a new line starts after every b + 10 boxes,
-                    ' for at most 26 lines. All eight modes fill the same block, b + 10 boxes
+                    ' for up to 27 lines (base 3 with 79 numbers). All eight modes fill the same block, b + 10 boxes
                     ' across by counter \ (b + 10) down; only the numbering order differs.
                     If i = 10 + ((b + 10) - 10) * 1 Or i = 20 + ((b + 10) - 10) * 2 Or i = 30 + ((b + 10) - 10) * 3 Or i = 40 + ((b + 10) - 10) * 4 _
                     Or i = 50 + ((b + 10) - 10) * 5 Or i = 60 + ((b + 10) - 10) * 6 Or i = 70 + ((b + 10) - 10) * 7 Or i = 80 + ((b + 10) - 10) * 8 _
@@ -584,7 +598,7 @@ Partial Public Class form6
                     Or i = 130 + ((b + 10) - 10) * 13 Or i = 140 + ((b + 10) - 10) * 14 Or i = 150 + ((b + 10) - 10) * 15 Or i = 160 + ((b + 10) - 10) * 16 _
                     Or i = 170 + ((b + 10) - 10) * 17 Or i = 180 + ((b + 10) - 10) * 18 Or i = 190 + ((b + 10) - 10) * 19 Or i = 200 + ((b + 10) - 10) * 20 _
                     Or i = 210 + ((b + 10) - 10) * 21 Or i = 220 + ((b + 10) - 10) * 22 Or i = 230 + ((b + 10) - 10) * 23 Or i = 240 + ((b + 10) - 10) * 24 _
-                    Or i = 250 + ((b + 10) - 10) * 25 Or i = 260 + ((b + 10) - 10) * 26 Then
+                    Or i = 250 + ((b + 10) - 10) * 25 Or i = 260 + ((b + 10) - 10) * 26 Or i = 270 + ((b + 10) - 10) * 27 Then
                         sy = sy + y_space + blackboxY
                         sx = tempsx
 
@@ -603,6 +617,7 @@ Partial Public Class form6
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
         g.Clear(Color.White)
+        g.Dispose()
 
         Dim i, j, k As Integer
         Do While counter <= numbers69
@@ -642,7 +657,7 @@ Partial Public Class form6
                     Or i = 130 + ((b + 10) - 10) * 13 Or i = 140 + ((b + 10) - 10) * 14 Or i = 150 + ((b + 10) - 10) * 15 Or i = 160 + ((b + 10) - 10) * 16 _
                     Or i = 170 + ((b + 10) - 10) * 17 Or i = 180 + ((b + 10) - 10) * 18 Or i = 190 + ((b + 10) - 10) * 19 Or i = 200 + ((b + 10) - 10) * 20 _
                     Or i = 210 + ((b + 10) - 10) * 21 Or i = 220 + ((b + 10) - 10) * 22 Or i = 230 + ((b + 10) - 10) * 23 Or i = 240 + ((b + 10) - 10) * 24 _
-                    Or i = 250 + ((b + 10) - 10) * 25 Or i = 260 + ((b + 10) - 10) * 26 Then
+                    Or i = 250 + ((b + 10) - 10) * 25 Or i = 260 + ((b + 10) - 10) * 26 Or i = 270 + ((b + 10) - 10) * 27 Then
                         sy = sy - y_space - blackboxY
                         sx = tempsx
 
@@ -661,6 +676,7 @@ Partial Public Class form6
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
         g.Clear(Color.White)
+        g.Dispose()
 
         Dim i, j, k As Integer
         Dim tempsx As Integer = sx
@@ -695,7 +711,7 @@ Partial Public Class form6
                     Or i = 130 + ((b + 10) - 10) * 13 Or i = 140 + ((b + 10) - 10) * 14 Or i = 150 + ((b + 10) - 10) * 15 Or i = 160 + ((b + 10) - 10) * 16 _
                     Or i = 170 + ((b + 10) - 10) * 17 Or i = 180 + ((b + 10) - 10) * 18 Or i = 190 + ((b + 10) - 10) * 19 Or i = 200 + ((b + 10) - 10) * 20 _
                     Or i = 210 + ((b + 10) - 10) * 21 Or i = 220 + ((b + 10) - 10) * 22 Or i = 230 + ((b + 10) - 10) * 23 Or i = 240 + ((b + 10) - 10) * 24 _
-                    Or i = 250 + ((b + 10) - 10) * 25 Or i = 260 + ((b + 10) - 10) * 26 Then
+                    Or i = 250 + ((b + 10) - 10) * 25 Or i = 260 + ((b + 10) - 10) * 26 Or i = 270 + ((b + 10) - 10) * 27 Then
                         sy = sy + y_space + blackboxY
                         sx = tempsx
 
@@ -712,6 +728,7 @@ Partial Public Class form6
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
         g.Clear(Color.White)
+        g.Dispose()
 
         Dim i, j, k As Integer
         Do While counter <= numbers69
@@ -748,7 +765,7 @@ Partial Public Class form6
                     Or i = 130 + ((b + 10) - 10) * 13 Or i = 140 + ((b + 10) - 10) * 14 Or i = 150 + ((b + 10) - 10) * 15 Or i = 160 + ((b + 10) - 10) * 16 _
                     Or i = 170 + ((b + 10) - 10) * 17 Or i = 180 + ((b + 10) - 10) * 18 Or i = 190 + ((b + 10) - 10) * 19 Or i = 200 + ((b + 10) - 10) * 20 _
                     Or i = 210 + ((b + 10) - 10) * 21 Or i = 220 + ((b + 10) - 10) * 22 Or i = 230 + ((b + 10) - 10) * 23 Or i = 240 + ((b + 10) - 10) * 24 _
-                    Or i = 250 + ((b + 10) - 10) * 25 Or i = 260 + ((b + 10) - 10) * 26 Then
+                    Or i = 250 + ((b + 10) - 10) * 25 Or i = 260 + ((b + 10) - 10) * 26 Or i = 270 + ((b + 10) - 10) * 27 Then
                         sy = sy - y_space - blackboxY
                         sx = tempsx
                     End If
@@ -805,14 +822,11 @@ Partial Public Class form6
     Private Const WM_KEYDOWN As Int32 = &H100
     Private Const WM_SYSKEYDOWN As Int32 = &H104
     ''' <summary>
-    ''' No value is returned, so the function yields False and each key still goes on to normal
-    ''' handling.
+    ''' The arrow keys move the grid and are marked handled, so they never reach a combo box and
+    ''' change its selection; every other key goes on to normal handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
-        ' Every key handled here first moves focus to cmdUp, so arrow keys never reach a combo box
-        ' and change its selection.
-        cmdUp.Focus()
         Select Case keyData
 
             Case Keys.Up
@@ -828,9 +842,10 @@ Partial Public Class form6
             Case Keys.Right
                 cmdRight_Click(Nothing, Nothing)
                 cmdRight.Focus()
-
+            Case Else
+                Return MyBase.ProcessCmdKey(msg, keyData)
         End Select
-
+        Return True
     End Function
     Private Sub cboXsize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboXsize.SelectedIndexChanged
         ' Implicit conversion under Option Strict Off: text that is not a whole number raises
@@ -859,6 +874,8 @@ Partial Public Class form6
             For i As Integer = 1 To (base)
                 cboBase.Items.Add(i.ToString)
             Next
+            ' Stored less 10, as cboBase_SelectedIndexChanged stores it.
+            base = base - 10
         Else
             For i As Integer = 3 To 20
                 If i <= CInt(cboNumbers.Text) Then
@@ -929,8 +946,8 @@ Partial Public Class form6
 
             SaveFileDialog1.Filter = "Number Files(*.tzl)|*.tzl"
 
-            'Show save file dialog box
-            SaveFileDialog1.ShowDialog()
+            'Show save file dialog box; Cancel saves nothing
+            If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             'Save template to file
             If SaveFileDialog1.FileName <> "" Then
@@ -993,7 +1010,7 @@ Partial Public Class form6
 
             OpenFileDialog1.Filter = "Number Files(*.tzl)|*.tzl"
 
-            OpenFileDialog1.ShowDialog()
+            If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
 
             'Open template from file

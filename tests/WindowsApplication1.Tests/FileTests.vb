@@ -13,6 +13,10 @@ Public Class FileTests
         Dim listed = Rows(f.ListBox1)
         Answering(Sub() f.mnuSaveNum.PerformClick(), FileAnswer(saved))
         Assert.Equal("1) 1,5,9,13,22,30,", File.ReadAllLines(saved)(0))
+        Tick(f, 44)
+        f.cmdGenerate.PerformClick()
+        Answering(Sub() f.mnuSaveNum.PerformClick(), Button("Cancel"))
+        Assert.Equal(7, File.ReadAllLines(saved).Length)
         f.cmdClear.PerformClick()
         Assert.Empty(Rows(f.ListBox1))
         Answering(Sub() f.mnuOpenNum.PerformClick(), FileAnswer(saved))
@@ -68,6 +72,32 @@ Public Class FileTests
         Answering(Sub() designer.cmdOpenTemplate.PerformClick(), FileAnswer(template))
         Assert.Equal("7", designer.cborows.Text)
         Assert.Equal("39", designer.cboNumbers.Text)
+        ' Cancel opens and saves nothing.
+        designer.cborows.Text = "3"
+        Answering(Sub() designer.cmdOpenTemplate.PerformClick(), Button("Cancel"))
+        Assert.Equal("3", designer.cborows.Text)
+        Answering(Sub() designer.cmdSaveTemplate.PerformClick(), Button("Cancel"))
+        Assert.Equal("7", File.ReadAllLines(template)(5))
+        ' A number count under the base makes it the base, stored less 10.
+        designer.cboBase.Text = "15"
+        designer.cboNumbers.Text = "12"
+        Answering(Sub() designer.cmdSaveTemplate.PerformClick(), FileAnswer(template & ".tzl"))
+        Assert.Equal({"12", "2"}, {File.ReadAllLines(template & ".tzl")(6), File.ReadAllLines(template & ".tzl")(14)})
+        designer.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TheArrowKeysMoveTheGridAndOtherKeysStayWithTheFocusedBox()
+        Dim f As Form1 = StartMain()
+        f.mnuDesignTicket.PerformClick()
+        Dim designer As form6 = Application.OpenForms.OfType(Of form6).Last
+        Dim press = Function(key As Keys) CBool(GetType(form6).GetMethod("ProcessCmdKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(designer, {New Message, key}))
+        designer.cboNumbers.Focus()
+        Application.DoEvents()
+        Assert.False(press(Keys.D5))
+        Assert.True(designer.cboNumbers.Focused)
+        Assert.True(press(Keys.Down))
+        Assert.Equal("x: 10                             y: 11", designer.lblstatus.Text)
         designer.Close()
     End Sub
 End Class

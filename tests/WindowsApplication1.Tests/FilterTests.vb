@@ -73,6 +73,14 @@ Public Class FilterTests
         f.RBRow.PerformClick()
         Assert.Equal("2) 1,5,9,13,22,41 - 21111", f.ListBox1.Items(1))
         Assert.Equal({1, 7}, Filtered(f, f.gbRowFilter, "111111", f.cmdRowFilter))
+        ' Of 1 to 22 the numbers ending in 1 and in 2 are three each, so "33" is offered.
+        f = StartMain()
+        f.ComboBox2.Text = "22"
+        Tick(f, 1, 2, 3, 11, 12, 21, 22)
+        f.cmdGenerate.PerformClick()
+        f.RBRow.PerformClick()
+        Assert.Equal("5) 1,2,11,12,21,22 - 33", f.ListBox1.Items(4))
+        Assert.Equal({5}, Filtered(f, f.gbRowFilter, "33", f.cmdRowFilter))
     End Sub
 
     <Fact>

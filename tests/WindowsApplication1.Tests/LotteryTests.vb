@@ -30,6 +30,10 @@ Public Class LotteryTests
             AddTestLotto(f, "Test Lotto")
             Assert.Equal({"A lottery with that name already exists"}, AddTestLotto(f, "Test Lotto"))
             Assert.Equal(4, File.ReadAllLines(Base & "Data/cnddat.txt").Length)
+            ' Names are kept to 30 characters, so a longer name whose first 30 characters are taken is refused too.
+            AddTestLotto(f, "Test Lotto of the Eastern Region")
+            Assert.Equal({"A lottery with that name already exists"}, AddTestLotto(f, "Test Lotto of the Eastern Regions"))
+            Assert.Equal(8, File.ReadAllLines(Base & "Data/cnddat.txt").Length)
         End Using
     End Sub
 
@@ -67,6 +71,16 @@ Public Class LotteryTests
             Assert.True(f.gbAddNumbers.Visible)
             Assert.Empty(AddDraw(f, "5", "3", "07", "4", "11", "23", "30", "42", "49"))
             Assert.Equal({"5,3,7,4,11,23,30,42,49,"}, File.ReadAllLines(Base & "Dat/Test Lotto.txt").Select(Function(l) GlobalVar.decode(l)))
+            Assert.Equal({"1) 5/3/7  4,11,23,30,42,49"}, Rows(f.ListBox1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ALotteryNamedOverThirtyCharactersOpensFromItsShortenedName()
+        Using New KeptData
+            WriteLottery("Test Lotto of the Eastern Region, Saturdays", "6,49,00,", "5,3,7,4,11,23,30,42,49,")
+            Dim f As Form1 = StartMain()
+            Answering(Sub() f.mnuViewLotteryNumbers.PerformClick(), Choose(0))
             Assert.Equal({"1) 5/3/7  4,11,23,30,42,49"}, Rows(f.ListBox1))
         End Using
     End Sub

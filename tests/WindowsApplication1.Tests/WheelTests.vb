@@ -39,6 +39,35 @@ Public Class WheelTests
     End Sub
 
     <Fact>
+    Public Sub ASecondWheelOfAsManyNumbersAsATicketKeepsTheFirstRowsAfterItsOwn()
+        Dim own As String = Path.Combine(Path.GetTempPath(), "six-wheel.txt")
+        File.WriteAllLines(own, {"1,2,3,4,5,6,", "1,3,5,2,4,6,"})
+        Dim f As Form1 = StartMain()
+        Tick(f, 3, 8, 15, 22, 31, 40, 47)
+        Rows7(f, Wheel("07000007.666"))
+        Rows7(f, Sub(d)
+                     Member(Of ComboBox)(d, "ComboBox1").Text = "6"
+                     Press(d, "Use Custom")
+                 End Sub, FileAnswer(own), Button("Yes"))
+        Assert.Equal(9, f.ListBox1.Items.Count)
+        Assert.Equal({"1) 3,8,15,22,31,40", "2) 3,15,31,8,22,40", "3) 3,8,15,22,31,40", "4) 3,8,15,22,31,47"}, Rows(f.ListBox1).Take(4))
+    End Sub
+
+    <Fact>
+    Public Sub CancellingTheOwnWheelFileLeavesTheWheelListOpen()
+        Dim f As Form1 = StartMain()
+        Tick(f, 3, 8, 15, 22, 31, 40, 47)
+        Dim open As Boolean
+        Rows7(f, Sub(d)
+                     Press(d, "Use Custom")
+                     open = d.Visible
+                     Wheel("07000007.666")(d)
+                 End Sub, Button("Cancel"))
+        Assert.True(open)
+        Assert.Equal(7, f.ListBox1.Items.Count)
+    End Sub
+
+    <Fact>
     Public Sub TooFewNumbersAnsweredNoChangesNothing()
         Dim f As Form1 = StartMain()
         Tick(f, 3, 8, 15, 22, 31, 40, 47)
