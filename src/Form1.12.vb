@@ -340,7 +340,8 @@ Partial Public Class Form1
 
             End If
             Exit Sub
-        Catch
+        Catch ex As Exception
+            MsgBox("Sorry but there was an error. " & ex.Message, MsgBoxStyle.Information, "Information")
             Exit Sub
         Finally
             progressbarOFF()
@@ -381,7 +382,8 @@ Partial Public Class Form1
                     End If
                 Next b
             Next a
-        Catch
+        Catch ex As Exception
+            MsgBox("Sorry but there was an error. " & ex.Message, MsgBoxStyle.Information, "Information")
         Finally
             Button3.Enabled = True
             progressbarOFF()
