@@ -86,6 +86,45 @@ Public Class FileTests
         designer.Close()
     End Sub
 
+    ''' <summary>
+    ''' The lines of boxes in the designer's first group, as the screen shows them left of the settings
+    ''' panel, and the empty rows between it and the next group.
+    ''' </summary>
+    Private Function FirstGroup(ByVal d As form6) As Integer()
+        For i As Integer = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+        Dim lines As New List(Of Point)
+        Using shown As New Bitmap(d.GroupBox6.Left, d.ClientSize.Height), g As Graphics = Graphics.FromImage(shown)
+            g.CopyFromScreen(d.PointToScreen(Point.Empty), Point.Empty, shown.Size)
+            For y As Integer = 0 To shown.Height - 1
+                Dim row As Integer = y
+                If Enumerable.Range(0, shown.Width).Any(Function(x) shown.GetPixel(x, row).ToArgb <> Color.White.ToArgb) Then
+                    If lines.Count > 0 AndAlso lines.Last.Y = y - 1 Then lines(lines.Count - 1) = New Point(lines.Last.X, y) Else lines.Add(New Point(y, y))
+                End If
+            Next
+        End Using
+        Dim k As Integer = Enumerable.Range(0, lines.Count - 1).First(Function(i) lines(i + 1).X - lines(i).Y > 2)
+        Return {k + 1, lines(k + 1).X - lines(k).Y - 1}
+    End Function
+
+    <Fact>
+    Public Sub TheLargestGridsStayInsideTheirGroups()
+        Dim f As Form1 = StartMain()
+        f.mnuDesignTicket.PerformClick()
+        Dim d As form6 = Application.OpenForms.OfType(Of form6).Last
+        d.cborows.Text = "2"
+        d.cboNumbers.Text = "79"
+        d.cboYsize.Text = "4"
+        d.cboYspace.Text = "1"
+        ' Base 3 across: 27 lines of 3; base 18 down: 18 columns of 5. Groups are 20 apart.
+        d.cboBase.Text = "3"
+        d.rbNW.Checked = True : d.rb2Top.Checked = True
+        Assert.Equal({27, 20}, FirstGroup(d))
+        d.cboBase.Text = "18"
+        d.rbNE.Checked = True : d.rb2Right.Checked = True
+        Assert.Equal({5, 20}, FirstGroup(d))
+        d.Close()
+    End Sub
+
     <Fact>
     Public Sub TheArrowKeysMoveTheGridAndOtherKeysStayWithTheFocusedBox()
         Dim f As Form1 = StartMain()
