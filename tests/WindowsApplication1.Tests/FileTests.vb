@@ -86,6 +86,11 @@ Public Class FileTests
         designer.Close()
     End Sub
 
+    Private Function OpenDesigner() As form6
+        StartMain().mnuDesignTicket.PerformClick()
+        Return Application.OpenForms.OfType(Of form6).Last
+    End Function
+
     ''' <summary>
     ''' The lines of boxes in the designer's first group, as the screen shows them left of the settings
     ''' panel, and the empty rows between it and the next group.
@@ -108,9 +113,7 @@ Public Class FileTests
 
     <Fact>
     Public Sub TheLargestGridsStayInsideTheirGroups()
-        Dim f As Form1 = StartMain()
-        f.mnuDesignTicket.PerformClick()
-        Dim d As form6 = Application.OpenForms.OfType(Of form6).Last
+        Dim d As form6 = OpenDesigner()
         d.cborows.Text = "2"
         d.cboNumbers.Text = "79"
         d.cboYsize.Text = "4"
@@ -127,9 +130,7 @@ Public Class FileTests
 
     <Fact>
     Public Sub TheArrowKeysMoveTheGridAndOtherKeysStayWithTheFocusedBox()
-        Dim f As Form1 = StartMain()
-        f.mnuDesignTicket.PerformClick()
-        Dim designer As form6 = Application.OpenForms.OfType(Of form6).Last
+        Dim designer As form6 = OpenDesigner()
         Dim press = Function(key As Keys) CBool(GetType(form6).GetMethod("ProcessCmdKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(designer, {New Message, key}))
         designer.cboNumbers.Focus()
         Application.DoEvents()
