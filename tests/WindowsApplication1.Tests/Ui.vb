@@ -170,11 +170,18 @@ Public Module Lotteries
 End Module
 
 Public Module Files
-    ''' <summary>A file dialog's answer: types the path as the file name and presses Open or Save.</summary>
+    ''' <summary>
+    ''' A file dialog's answer: types the file's folder, then the path, as the file name, pressing Open or
+    ''' Save after each. Mono opens a dialog whose start folder is missing (Form3's "c:\", or a remembered
+    ''' folder since deleted) at its Desktop, where a typed full path is not taken.
+    ''' </summary>
     Public Function FileAnswer(ByVal path As String) As Action(Of Form)
         Return Sub(d)
-                   d.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = path
-                   Press(d, If(d.Controls.OfType(Of Button).Any(Function(b) b.Text = "Save"), "Save", "Open"))
+                   Dim name As ComboBox = d.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList)
+                   For Each typed As String In {IO.Path.GetDirectoryName(path), path}
+                       name.Text = typed
+                       Press(d, If(d.Controls.OfType(Of Button).Any(Function(b) b.Text = "Save"), "Save", "Open"))
+                   Next
                End Sub
     End Function
 End Module
