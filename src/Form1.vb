@@ -173,6 +173,12 @@ Partial Public Class Form1
     Friend WithEvents MenuItem15 As System.Windows.Forms.MenuItem
     Friend WithEvents mnuLast1500 As System.Windows.Forms.MenuItem
     Friend WithEvents mnuLast1000 As System.Windows.Forms.MenuItem
+    ''' <summary>
+    ''' Dim at class level makes this field Private, so unlike its Friend neighbours it cannot be
+    ''' reached from other classes in the assembly. It still supports Handles clauses inside this
+    ''' class.
+    ''' </summary>
+    Dim WithEvents mnuLast500 As System.Windows.Forms.MenuItem
     Friend WithEvents mnuLast200 As System.Windows.Forms.MenuItem
     Friend WithEvents mnuLast100 As System.Windows.Forms.MenuItem
     Friend WithEvents mnuNumberFrequency As System.Windows.Forms.MenuItem
