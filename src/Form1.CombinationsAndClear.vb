@@ -242,11 +242,11 @@ Partial Public Class Form1
         GlobalVar.dbopen4analysis = False
         ' The reset defaults are a pool of 49 with 6 drawn, matching the combo box values set
         ' below.
-        GlobalVar.tttotal = 49
-        GlobalVar.dddrawn = 6
+        GlobalVar.totalNumbers = 49
+        GlobalVar.numbersDrawn = 6
         GlobalVar.hitPercent = True
-        GlobalVar.tttotal2 = 49
-        GlobalVar.dddrawn2 = 6
+        GlobalVar.totalNumbers2 = 49
+        GlobalVar.numbersDrawn2 = 6
         ReDim GlobalVar.vars2(6)
         ReDim GlobalVar.nc(0)
         ReDim GlobalVar.nc2(0)
@@ -266,8 +266,8 @@ Partial Public Class Form1
         ReDim GlobalVar.spdG2(0)
         ReDim GlobalVar.EOG2(0)
         ReDim GlobalVar.sumG2(0)
-        GlobalVar.ddx = 100
-        GlobalVar.odc9 = 0
+        GlobalVar.lastDraws = 100
+        GlobalVar.drawCount = 0
         ComboBox1.Text = "6"
         ComboBox2.Text = "49"
         dbupdate = False

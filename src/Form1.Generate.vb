@@ -457,7 +457,7 @@ Partial Public Class Form1
         RBColumn_CheckedChanged(sender, e)
         ' The draw size is stored only after the filter handlers have run against the emptied
         ' list.
-        dddrawn2 = CInt(ComboBox1.Text)
+        numbersDrawn2 = CInt(ComboBox1.Text)
         clearFilters()
         Chk1Click(sender, e)
 
@@ -499,8 +499,8 @@ Partial Public Class Form1
                 ComboBox2.Items.Add(i)
             Next
 
-            ComboBox1.Text = dddrawn2.ToString
-            ComboBox2.Text = tttotal2.ToString
+            ComboBox1.Text = numbersDrawn2.ToString
+            ComboBox2.Text = totalNumbers2.ToString
             ' Layout starts at x = 48 and shifts 24 pixels right after boxes 9, 19, 29 and so on.
             ' Box 5 sits at 48, box 15 at 72 and box 25 at 96.
             j = 48

@@ -466,8 +466,8 @@ Partial Public Class Form1
             dbopen4analysis = True
             ' These CInt calls run before the dialog. Combo text that is not numeric throws and is
             ' reported as corrupt data.
-            tttotal = CInt(ComboBox2.Text)
-            dddrawn = CInt(ComboBox1.Text)
+            totalNumbers = CInt(ComboBox2.Text)
+            numbersDrawn = CInt(ComboBox1.Text)
             ' mnuCheck suppresses the Form2 dialog for one call only. It is cleared right after,
             ' so the next open shows the dialog again.
             If mnuCheck = False Then
@@ -500,8 +500,8 @@ Partial Public Class Form1
                     ComboBox2.Text = cri(2).ToString
                     LblLotName.Text = LotteryName2
                     LblStatus.Text = LotteryName2
-                    tttotal2 = CInt(ComboBox2.Text)
-                    dddrawn2 = CInt(ComboBox1.Text)
+                    totalNumbers2 = CInt(ComboBox2.Text)
+                    numbersDrawn2 = CInt(ComboBox1.Text)
                     ' Draws are stored from index 1, and slot 0 stays empty.
                     LottoResults2 = New String(0) {}
                     Dim sr As StreamReader
@@ -520,18 +520,18 @@ Partial Public Class Form1
                     sr.Close()
                     '***************************************
                     ReDim comb2(row, cri(1))
-                    ' nc counts hits per number over all draws. nc2 counts only the last ddx
-                    ' draws, which are the first ddx lines, since the file holds the newest draw
-                    ' first. With 120 draws and ddx 100, draws 1 to 100 are counted. With ddx
+                    ' nc counts hits per number over all draws. nc2 counts only the newest lastDraws
+                    ' draws, which are the first lastDraws lines, since the file holds the newest draw
+                    ' first. With 120 draws and lastDraws 100, draws 1 to 100 are counted. With lastDraws
                     ' draws or fewer, nc2 stays a single slot that is never counted into.
                     ReDim nc(cri(2))
-                    If row > ddx Then
+                    If row > lastDraws Then
                         ReDim nc2(cri(2))
                     Else
                         ReDim nc2(0)
                     End If
-                    ' odc9 keeps the number of draws read.
-                    odc9 = row
+                    ' drawCount keeps the number of draws read.
+                    drawCount = row
                     Dim number7 As Integer
                     For number1 = 1 To row
                         Application.DoEvents()
@@ -549,7 +549,7 @@ Partial Public Class Form1
                                 If mnu > 3 And counter <= cri(1) Then
                                     comb2(number1, counter) = CInt(number3)
                                     nc(CInt(number3)) = nc(CInt(number3)) + 1
-                                    If row > ddx AndAlso number1 <= ddx Then
+                                    If row > lastDraws AndAlso number1 <= lastDraws Then
                                         nc2(CInt(number3)) = nc2(CInt(number3)) + 1
                                     End If
                                     number3 = ""
@@ -624,7 +624,7 @@ Partial Public Class Form1
 
     Private Sub mnuViewLotteryNumbers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewLotteryNumbers.Click
         Try
-            stup = False
+            lotteryDialogClosed = False
             ' viewnum makes the open path show the number-entry panel instead of re-enabling the
             ' analysis controls.
             viewnum = True
@@ -636,11 +636,11 @@ Partial Public Class Form1
                 ' dialog.
                 OpenLottery4Analysis_Click(sender, e)
             End If
-            ' Unless stup is set during the open, the controls stay disabled while numbers are
+            ' Unless lotteryDialogClosed is set during the open, the controls stay disabled while numbers are
             ' being edited.
-            If stup = False Then
+            If lotteryDialogClosed = False Then
                 buttondisable()
-                stup = False
+                lotteryDialogClosed = False
             End If
             txt1Array(1).Focus()
         Catch ex As Exception

@@ -16,12 +16,12 @@ Partial Public Class Form1
         Dim tmp As String
         Dim cntr As Integer
         Try
-            ' Form3 is expected to fill vars2 and userw, so stale values are cleared first. An
+            ' Form3 is expected to fill vars2 and userWheel, so stale values are cleared first. An
             ' empty vars2(1) afterwards means no wheel was chosen.
             For b = 1 To 6
                 vars2(b) = ""
             Next
-            userw = False
+            userWheel = False
             Dim EXplain As Form3 = New Form3
             EXplain.ShowDialog()
             Me.BringToFront()
@@ -115,7 +115,7 @@ Partial Public Class Form1
             Dim filename1 As String
             ' A wheel the user supplies is read by its full path as plain text. A built-in wheel
             ' is read from the Wheels folder and passed through decode.
-            If userw = True Then
+            If userWheel = True Then
                 filename1 = vars2(1)
             Else
                 filename1 = System.AppDomain.CurrentDomain.BaseDirectory & "Wheels\" & vars2(1)
@@ -132,7 +132,7 @@ Partial Public Class Form1
                 Application.DoEvents()
                 wheels = wheels + 1 'number of wheels
 
-                If userw = True Then
+                If userWheel = True Then
                     curline = sr.ReadLine
                     If curline.Length <= 1 Then Exit Do
                     ReDim Preserve xx(wheels)
@@ -239,7 +239,7 @@ Partial Public Class Form1
                 Next
             End If
             LblStatus.Text = CStr(NofNumbers) & " selected there is " & CStr(UBound(comb, 1)) & " combinations"
-            wopen = True
+            wheelOpen = True
             Exit Sub
         Catch ex As Exception
             progressbarOFF()
@@ -274,13 +274,13 @@ Partial Public Class Form1
     Private Sub mnuLast100_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLast100.Click
         Dim EXplain As Form4 = New Form4
 
-        ' Mode and ddx are set before the results are opened. Here ddx is the number of recent
+        ' Mode and lastDraws are set before the results are opened. Here lastDraws is the number of recent
         ' draws to use.
         Mode = 2
         If NFilename2 <> "" Then
             mnuCheck = True
         End If
-        ddx = 100
+        lastDraws = 100
 
         OpenLottery4Analysis_Click(sender, e)
 
@@ -298,7 +298,7 @@ Partial Public Class Form1
         If NFilename2 <> "" Then
             mnuCheck = True
         End If
-        ddx = 200
+        lastDraws = 200
 
         OpenLottery4Analysis_Click(sender, e)
 
@@ -315,7 +315,7 @@ Partial Public Class Form1
         If NFilename2 <> "" Then
             mnuCheck = True
         End If
-        ddx = 500
+        lastDraws = 500
 
         OpenLottery4Analysis_Click(sender, e)
 
@@ -332,7 +332,7 @@ Partial Public Class Form1
         If NFilename2 <> "" Then
             mnuCheck = True
         End If
-        ddx = 1000
+        lastDraws = 1000
 
         OpenLottery4Analysis_Click(sender, e)
 
@@ -349,7 +349,7 @@ Partial Public Class Form1
         If NFilename2 <> "" Then
             mnuCheck = True
         End If
-        ddx = 1500
+        lastDraws = 1500
 
         OpenLottery4Analysis_Click(sender, e)
 
@@ -366,7 +366,7 @@ Partial Public Class Form1
         If NFilename2 <> "" Then
             mnuCheck = True
         End If
-        ddx = 10
+        lastDraws = 10
 
         OpenLottery4Analysis_Click(sender, e)
 
@@ -383,7 +383,7 @@ Partial Public Class Form1
         If NFilename2 <> "" Then
             mnuCheck = True
         End If
-        ddx = 25
+        lastDraws = 25
 
         OpenLottery4Analysis_Click(sender, e)
 
@@ -400,7 +400,7 @@ Partial Public Class Form1
         If NFilename2 <> "" Then
             mnuCheck = True
         End If
-        ddx = 50
+        lastDraws = 50
 
         OpenLottery4Analysis_Click(sender, e)
 

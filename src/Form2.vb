@@ -202,6 +202,6 @@ Public Class Form2
     End Sub
 
     Private Sub Form2_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
-        stup = True
+        lotteryDialogClosed = True
     End Sub
 End Class

@@ -8,7 +8,7 @@ Public Class Form3
     ''' </summary>
     Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Label1.Text = "Text file Format(x,x,x,x,x,)  " & GlobalVar.dddrawn2.ToString & " Numbers Drawn, Select"
+            Label1.Text = "Text file Format(x,x,x,x,x,)  " & GlobalVar.numbersDrawn2.ToString & " Numbers Drawn, Select"
             Dim X As Integer = 4
             Do
                 ComboBox1.Items.Add(X)
@@ -16,7 +16,7 @@ Public Class Form3
             Loop While X <= 79
             Dim aFilePaths() As String
             aFilePaths = System.IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory & "Wheels\")
-            Me.Text = GlobalVar.dddrawn2.ToString & " number wheels"
+            Me.Text = GlobalVar.numbersDrawn2.ToString & " number wheels"
             ' Columns 1 to 6 are used; column 0 stays empty.
             ReDim vars(UBound(aFilePaths), 6)
             Dim stuff As String
@@ -32,9 +32,9 @@ Public Class Form3
             Dim A1 As String
             Dim A2 As String
             For X = 0 To UBound(aFilePaths)
-                ' Only wheels for the current draw size whose pool fits within tttotal2 are
+                ' Only wheels for the current draw size whose pool fits within totalNumbers2 are
                 ' listed.
-                If CInt(vars(X, 6)) = GlobalVar.dddrawn2 And CInt(vars(X, 2)) <= GlobalVar.tttotal2 Then
+                If CInt(vars(X, 6)) = GlobalVar.numbersDrawn2 And CInt(vars(X, 2)) <= GlobalVar.totalNumbers2 Then
                     ' Pads to fixed widths so the monospaced rows line up, e.g. a combinations
                     ' value of "120" gets 2 spaces.
                     Dim A As Integer = 5 - vars(X, 3).Length
@@ -82,7 +82,7 @@ Public Class Form3
         If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         GlobalVar.vars2(1) = OpenFileDialog1.FileName
         GlobalVar.vars2(2) = ComboBox1.Text
-        GlobalVar.userw = True
+        GlobalVar.userWheel = True
         Me.Hide()
     End Sub
 End Class

@@ -21,15 +21,15 @@ Public Class Form4
     Private Sub Form4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim counts() As Integer = Nothing
         Dim names() As String = Nothing
-        Dim drawn As Integer = odc9
+        Dim drawn As Integer = drawCount
         Select Case Mode
             Case 1
                 counts = nc
                 Title = "Number frequency, all draws"
             Case 2, 10
                 counts = nc2
-                If odc9 <= ddx Then counts = nc Else drawn = ddx
-                Title = "Number frequency, last " & ddx & " draws"
+                If drawCount <= lastDraws Then counts = nc Else drawn = lastDraws
+                Title = "Number frequency, last " & lastDraws & " draws"
             Case 3
                 counts = LHG : names = LHG2 : Title = "Low/High analysis"
             Case 4

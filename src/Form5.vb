@@ -40,7 +40,7 @@ Partial Class form5
                     Me.Visible = True
                     Me.BringToFront()
                     For icounter = 1 To numtickets
-                        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base, md)
+                        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base, md)
                         PrintForm()
                     Next
                 End If
@@ -151,34 +151,34 @@ Partial Class form5
 
     ''' <summary>
     ''' Draws one slip on the form, taking rows * col combinations after the current ticketcount.
-    ''' Apart from numbers69 and the mode, the values passed on come from the fields, not from these
+    ''' Apart from numberCount and the mode, the values passed on come from the fields, not from these
     ''' arguments.
     ''' </summary>
-    Private Sub engine(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer, ByVal mmm As Integer)
+    Private Sub engine(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer, ByVal mmm As Integer)
 
         ' A zero-based range needs one extra box, because box 1 stands for number 0. So 49 becomes
         ' 50 boxes, and box 50 stands for 49. Only this ByVal copy changes, so the field is not
         ' raised again on the next slip.
         If zero = 2 Then
-            numbers69 = numbers69 + 1
+            numberCount = numberCount + 1
         End If
         Select Case mmm
             Case 1
-                engineTL_UD(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineTL_UD(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
             Case 2
-                engineT_LR(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineT_LR(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
             Case 3
-                engineT_RL(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineT_RL(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
             Case 4
-                engineTR_UD(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineTR_UD(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
             Case 5
-                engineBR_DU(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineBR_DU(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
             Case 6
-                engineB_RL(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineB_RL(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
             Case 7
-                engineB_LR(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineB_LR(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
             Case 8
-                engineBL_DU(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineBL_DU(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         End Select
     End Sub
 
@@ -223,7 +223,7 @@ Partial Class form5
     End Sub
 
     ''' <summary>
-    ''' Blanks the padding boxes past numbers69 that round the grid up to whole lines. Nothing is
+    ''' Blanks the padding boxes past numberCount that round the grid up to whole lines. Nothing is
     ''' drawn while print is True.
     ''' </summary>
     Private Sub Fill2(ByVal sx1 As Integer, ByVal sy1 As Integer, ByVal bbx As Integer, ByVal bby As Integer)
@@ -236,7 +236,7 @@ Partial Class form5
     End Sub
 
 #Region " CENTRE OUT "
-    Private Sub engineBR_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineBR_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
@@ -245,11 +245,11 @@ Partial Class form5
         g.Clear(System.Drawing.Color.White)
         g.Dispose()
 
-        ' Rounds numbers69 up to whole lines of b + 10 boxes. With b = 0, 49 gives 50 and 40 stays
+        ' Rounds numberCount up to whole lines of b + 10 boxes. With b = 0, 49 gives 50 and 40 stays
         ' 40. counter4 \ (b + 10) is then the number of boxes in each line across the other way. b
-        ' + 10 must stay above zero or this loop never ends, and numbers69 = 0 draws no boxes.
-        While (counter4 <= numbers69)
-            If counter4 = numbers69 Then Exit While
+        ' + 10 must stay above zero or this loop never ends, and numberCount = 0 draws no boxes.
+        While (counter4 <= numberCount)
+            If counter4 = numberCount Then Exit While
             counter4 = counter4 + (b + 10)
         End While
 
@@ -281,7 +281,7 @@ Partial Class form5
                 If ticketcount > UBound(comb) Then Exit For
                 sx = sx2
                 For counter = 1 To counter4
-                    If counter <= numbers69 Then
+                    If counter <= numberCount Then
                         Fill(counter, zero, sx, sy, BLackboxX, blackboxY)
                     Else
                         Fill2(sx, sy, BLackboxX, blackboxY)
@@ -304,7 +304,7 @@ Partial Class form5
         Next counter2
     End Sub
 
-    Private Sub engineBL_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineBL_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
@@ -312,8 +312,8 @@ Partial Class form5
         g.Clear(System.Drawing.Color.White)
         g.Dispose()
 
-        While (counter4 <= numbers69)
-            If counter4 = numbers69 Then Exit While
+        While (counter4 <= numberCount)
+            If counter4 = numberCount Then Exit While
             counter4 = counter4 + (b + 10)
         End While
 
@@ -333,7 +333,7 @@ Partial Class form5
                 If ticketcount > UBound(comb) Then Exit For
                 sx = sx2
                 For counter = 1 To counter4
-                    If counter <= numbers69 Then
+                    If counter <= numberCount Then
                         Fill(counter, zero, sx, sy, BLackboxX, blackboxY)
                     Else
                         Fill2(sx, sy, BLackboxX, blackboxY)
@@ -351,7 +351,7 @@ Partial Class form5
         Next counter2
     End Sub
 
-    Private Sub engineTR_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineTR_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
@@ -364,8 +364,8 @@ Partial Class form5
         sx2 = sx
         sy2 = sy
 
-        While (counter4 <= numbers69)
-            If counter4 = numbers69 Then Exit While
+        While (counter4 <= numberCount)
+            If counter4 = numberCount Then Exit While
             counter4 = counter4 + (b + 10)
         End While
 
@@ -381,7 +381,7 @@ Partial Class form5
                 sx = sx2
 
                 For counter = 1 To counter4
-                    If counter <= numbers69 Then
+                    If counter <= numberCount Then
                         Fill(counter, zero, sx, sy, BLackboxX, blackboxY)
                     Else
                         Fill2(sx, sy, BLackboxX, blackboxY)
@@ -401,7 +401,7 @@ Partial Class form5
     End Sub
 
 
-    Private Sub engineTL_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineTL_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
@@ -413,8 +413,8 @@ Partial Class form5
         sx2 = sx
         sy2 = sy
 
-        While (counter4 <= numbers69)
-            If counter4 = numbers69 Then Exit While
+        While (counter4 <= numberCount)
+            If counter4 = numberCount Then Exit While
             counter4 = counter4 + (b + 10)
         End While
 
@@ -430,7 +430,7 @@ Partial Class form5
                 sx = sx2
 
                 For counter = 1 To counter4
-                    If counter <= numbers69 Then
+                    If counter <= numberCount Then
                         Fill(counter, zero, sx, sy, BLackboxX, blackboxY)
                     Else
                         Fill2(sx, sy, BLackboxX, blackboxY)
@@ -451,7 +451,7 @@ Partial Class form5
 
     'THIS 4 FORMATS GO ACROSS. IT'S ON A ROW
 
-    Private Sub engineT_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineT_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
@@ -464,8 +464,8 @@ Partial Class form5
         sx2 = sx
         sy2 = sy
 
-        While (counter4 <= numbers69)
-            If counter4 = numbers69 Then Exit While
+        While (counter4 <= numberCount)
+            If counter4 = numberCount Then Exit While
             counter4 = counter4 + (b + 10)
         End While
 
@@ -480,7 +480,7 @@ Partial Class form5
                 If ticketcount > UBound(comb) Then Exit For
                 sx = sx2
                 For counter = 1 To counter4
-                    If counter <= numbers69 Then
+                    If counter <= numberCount Then
                         Fill(counter, zero, sx, sy, BLackboxX, blackboxY)
                     Else
                         Fill2(sx, sy, BLackboxX, blackboxY)
@@ -501,7 +501,7 @@ Partial Class form5
         Next counter2
     End Sub
 
-    Private Sub engineB_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineB_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
@@ -509,8 +509,8 @@ Partial Class form5
         g.Clear(System.Drawing.Color.White)
         g.Dispose()
 
-        While (counter4 <= numbers69)
-            If counter4 = numbers69 Then Exit While
+        While (counter4 <= numberCount)
+            If counter4 = numberCount Then Exit While
             counter4 = counter4 + (b + 10)
         End While
 
@@ -536,7 +536,7 @@ Partial Class form5
                 If ticketcount > UBound(comb) Then Exit For
                 sx = sx2
                 For counter = 1 To counter4
-                    If counter <= numbers69 Then
+                    If counter <= numberCount Then
                         Fill(counter, zero, sx, sy, BLackboxX, blackboxY)
                     Else
                         Fill2(sx, sy, BLackboxX, blackboxY)
@@ -555,7 +555,7 @@ Partial Class form5
         Next counter2
     End Sub
 
-    Private Sub engineT_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineT_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
@@ -566,8 +566,8 @@ Partial Class form5
         sx2 = sx
         sy2 = sy
 
-        While (counter4 <= numbers69)
-            If counter4 = numbers69 Then Exit While
+        While (counter4 <= numberCount)
+            If counter4 = numberCount Then Exit While
             counter4 = counter4 + (b + 10)
         End While
 
@@ -584,7 +584,7 @@ Partial Class form5
                 sx = sx2
 
                 For counter = 1 To counter4
-                    If counter <= numbers69 Then
+                    If counter <= numberCount Then
                         Fill(counter, zero, sx, sy, BLackboxX, blackboxY)
                     Else
                         Fill2(sx, sy, BLackboxX, blackboxY)
@@ -601,7 +601,7 @@ Partial Class form5
         Next counter2
     End Sub
 
-    Private Sub engineB_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineB_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
@@ -610,8 +610,8 @@ Partial Class form5
         g.Dispose()
 
 
-        While (counter4 <= numbers69)
-            If counter4 = numbers69 Then Exit While
+        While (counter4 <= numberCount)
+            If counter4 = numberCount Then Exit While
             counter4 = counter4 + (b + 10)
         End While
 
@@ -636,7 +636,7 @@ Partial Class form5
                 sx = sx2
 
                 For counter = 1 To counter4
-                    If counter <= numbers69 Then
+                    If counter <= numberCount Then
                         Fill(counter, zero, sx, sy, BLackboxX, blackboxY)
                     Else
                         Fill2(sx, sy, BLackboxX, blackboxY)
@@ -680,7 +680,7 @@ Partial Class form5
                 xSize = CInt(Anumbers(3))
                 ySize = CInt(Anumbers(4))
                 rows = CInt(Anumbers(5))
-                numbers69 = CInt(Anumbers(6))
+                numberCount = CInt(Anumbers(6))
                 zero = CInt(Anumbers(7))
                 spacebetweenGroups = CInt(Anumbers(8))
                 xspace = CInt(Anumbers(9))

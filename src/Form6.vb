@@ -10,7 +10,7 @@ Partial Public Class form6
     Dim xloc, yloc As Integer
     Dim xSize, ySize As Integer
     Dim rows As Integer
-    Dim numbers69 As Integer
+    Dim numberCount As Integer
     Dim zero As Integer
     Dim spacebetweenGroups As Integer
     Dim xspace, yspace As Integer
@@ -59,7 +59,7 @@ Partial Public Class form6
             ' Hiding the settings panel keeps it out of the capture; print = True makes Fill draw
             ' every box black and Fill2 draw nothing.
             GroupBox6.Visible = False
-            engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+            engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
 
             ' Runs while print is still True, so the captured grid is the black version.
             PrintForm()
@@ -74,7 +74,7 @@ Partial Public Class form6
             timervar = 2
             Me.Text = "Ticket Designer v1.1"
             ' Redraws in screen colours now that print is False.
-            engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+            engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         End Try
     End Sub
 
@@ -125,7 +125,7 @@ Partial Public Class form6
         xSize = 11
         ySize = 7
         rows = 5
-        numbers69 = 49
+        numberCount = 49
         zero = 1
         spacebetweenGroups = 20
         xspace = 10
@@ -207,7 +207,7 @@ Partial Public Class form6
     ''' </summary>
     Private Sub form6_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
-            engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+            engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         Catch ex As Exception
             MsgBox("Sorry but there was an error. " & ex.Message, MsgBoxStyle.OKOnly Or MsgBoxStyle.Information, "Information")
         End Try
@@ -228,40 +228,40 @@ Partial Public Class form6
 
     End Sub
 
-    Private Sub engine(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
-        ' Only the numbers69 parameter grows here; it shadows the field, so repeated calls never
+    Private Sub engine(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+        ' Only the numberCount parameter grows here; it shadows the field, so repeated calls never
         ' add up. The layout routine gets this count and reads every other setting straight from
         ' the form fields, not from sx to b. With Zero Digit on, 49 numbers give 50 boxes.
         If zero = 2 Then
-            numbers69 = numbers69 + 1
+            numberCount = numberCount + 1
         End If
         ' mode2 runs from 1 to 8 as set by the corner and direction buttons: NW+Left 1, NW+Top 2,
         ' NE+Top 3, NE+Right 4, SE+Right 5, SE+Down 6, SW+Down 7, SW+Left 8. Any other value draws
         ' nothing.
         Select Case mode2
             Case 1
-                engineTL_UD(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineTL_UD(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
 
             Case 2
-                engineT_LR(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineT_LR(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
 
             Case 3
-                engineT_RL(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineT_RL(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
 
             Case 4
-                engineTR_UD(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineTR_UD(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
 
             Case 5
-                engineBR_DU(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineBR_DU(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
 
             Case 6
-                engineB_RL(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineB_RL(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
 
             Case 7
-                engineB_LR(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineB_LR(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
 
             Case 8
-                engineBL_DU(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engineBL_DU(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         End Select
 
     End Sub
@@ -312,7 +312,7 @@ Partial Public Class form6
         End If
     End Sub
 
-    Private Sub engineBR_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineBR_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
 
         Dim counter As Integer = 0
         ' Each routine clears the whole client area first, so an old layout does not remain after
@@ -326,8 +326,8 @@ Partial Public Class form6
         ' Rounds the box count up to whole lines of b + 10 boxes. Base 10 (b = 0) with 49 numbers
         ' gives counter = 50, so counter \ (b + 10) = 5 lines. b + 10 must be positive, or counter
         ' never moves.
-        Do While counter <= numbers69
-            If counter = numbers69 Then
+        Do While counter <= numberCount
+            If counter = numberCount Then
                 Exit Do
             End If
             counter = counter + (b + 10)
@@ -353,10 +353,10 @@ Partial Public Class form6
             End If
             For k = 1 To rows
                 sx = tempsx
-                ' Draws counter boxes, so the last line is padded: boxes past numbers69 go to
+                ' Draws counter boxes, so the last line is padded: boxes past numberCount go to
                 ' Fill2.
                 For i = 1 To CType(counter, Integer)
-                    If i <= numbers69 Then
+                    If i <= numberCount Then
                         Fill(i, zero, sx, sy, BLackboxX, blackboxY)
 
 
@@ -386,7 +386,7 @@ Partial Public Class form6
         Next
     End Sub
 
-    Private Sub engineBL_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineBL_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
 
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
@@ -395,8 +395,8 @@ Partial Public Class form6
 
         Dim i, j, k As Integer
 
-        Do While counter <= numbers69
-            If counter = numbers69 Then
+        Do While counter <= numberCount
+            If counter = numberCount Then
                 Exit Do
             End If
             counter = counter + (b + 10)
@@ -416,7 +416,7 @@ Partial Public Class form6
             For k = 1 To rows
                 sx = tempsx
                 For i = 1 To CType(counter, Integer)
-                    If i <= numbers69 Then
+                    If i <= numberCount Then
                         Fill(i, zero, sx, sy, BLackboxX, blackboxY)
 
 
@@ -443,7 +443,7 @@ Partial Public Class form6
         Next
     End Sub
 
-    Private Sub engineTR_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineTR_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
 
 
         Dim counter As Integer = 0
@@ -458,8 +458,8 @@ Partial Public Class form6
         sx = sx + (xspace * (b + 10 - 1) + BLackboxX * (b + 10 - 1))
         Dim tempsx As Integer = sx
         Dim tempsy As Integer = sy
-        Do While counter <= numbers69
-            If counter = numbers69 Then
+        Do While counter <= numberCount
+            If counter = numberCount Then
                 Exit Do
             End If
             counter = counter + (b + 10)
@@ -474,7 +474,7 @@ Partial Public Class form6
                 sx = tempsx
 
                 For i = 1 To CType(counter, Integer)
-                    If i <= numbers69 Then
+                    If i <= numberCount Then
                         Fill(i, zero, sx, sy, BLackboxX, blackboxY)
 
 
@@ -503,7 +503,7 @@ Partial Public Class form6
         Next
     End Sub
 
-    Private Sub engineTL_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineTL_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
 
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
@@ -513,8 +513,8 @@ Partial Public Class form6
         Dim i, j, k As Integer
         Dim tempsx As Integer = sx
         Dim tempsy As Integer = sy
-        Do While counter <= numbers69
-            If counter = numbers69 Then
+        Do While counter <= numberCount
+            If counter = numberCount Then
                 Exit Do
             End If
             counter = counter + (b + 10)
@@ -529,7 +529,7 @@ Partial Public Class form6
                 sx = tempsx
 
                 For i = 1 To CType(counter, Integer)
-                    If i <= numbers69 Then
+                    If i <= numberCount Then
                         Fill(i, zero, sx, sy, BLackboxX, blackboxY)
 
 
@@ -555,7 +555,7 @@ Partial Public Class form6
         Next
     End Sub
 
-    Private Sub engineT_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineT_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
         g.Clear(Color.White)
@@ -565,8 +565,8 @@ Partial Public Class form6
         sx = sx + (xspace * (b + 10 - 1) + BLackboxX * (b + 10 - 1))
         Dim tempsx As Integer = sx
         Dim tempsy As Integer = sy
-        Do While counter <= numbers69
-            If counter = numbers69 Then
+        Do While counter <= numberCount
+            If counter = numberCount Then
                 Exit Do
             End If
             counter = counter + (b + 10)
@@ -580,7 +580,7 @@ Partial Public Class form6
             For k = 1 To rows
                 sx = tempsx
                 For i = 1 To CType(counter, Integer)
-                    If i <= numbers69 Then
+                    If i <= numberCount Then
                         Fill(i, zero, sx, sy, BLackboxX, blackboxY)
 
 
@@ -612,7 +612,7 @@ Partial Public Class form6
         Next
     End Sub
 
-    Private Sub engineB_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineB_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
 
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
@@ -620,8 +620,8 @@ Partial Public Class form6
         g.Dispose()
 
         Dim i, j, k As Integer
-        Do While counter <= numbers69
-            If counter = numbers69 Then
+        Do While counter <= numberCount
+            If counter = numberCount Then
                 Exit Do
             End If
             counter = counter + (b + 10)
@@ -643,7 +643,7 @@ Partial Public Class form6
                 sx = tempsx
 
                 For i = 1 To CType(counter, Integer)
-                    If i <= numbers69 Then
+                    If i <= numberCount Then
                         Fill(i, zero, sx, sy, BLackboxX, blackboxY)
 
 
@@ -671,7 +671,7 @@ Partial Public Class form6
         Next
     End Sub
 
-    Private Sub engineT_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineT_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
 
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
@@ -681,8 +681,8 @@ Partial Public Class form6
         Dim i, j, k As Integer
         Dim tempsx As Integer = sx
         Dim tempsy As Integer = sy
-        Do While counter <= numbers69
-            If counter = numbers69 Then
+        Do While counter <= numberCount
+            If counter = numberCount Then
                 Exit Do
             End If
             counter = counter + (b + 10)
@@ -696,7 +696,7 @@ Partial Public Class form6
             For k = 1 To rows
                 sx = tempsx
                 For i = 1 To CType(counter, Integer)
-                    If i <= numbers69 Then
+                    If i <= numberCount Then
                         Fill(i, zero, sx, sy, BLackboxX, blackboxY)
 
 
@@ -723,7 +723,7 @@ Partial Public Class form6
         Next
     End Sub
 
-    Private Sub engineB_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numbers69 As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineB_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
 
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
@@ -731,8 +731,8 @@ Partial Public Class form6
         g.Dispose()
 
         Dim i, j, k As Integer
-        Do While counter <= numbers69
-            If counter = numbers69 Then
+        Do While counter <= numberCount
+            If counter = numberCount Then
                 Exit Do
             End If
             counter = counter + (b + 10)
@@ -751,7 +751,7 @@ Partial Public Class form6
                 sx = tempsx
 
                 For i = 1 To CType(counter, Integer)
-                    If i <= numbers69 Then
+                    If i <= numberCount Then
                         Fill(i, zero, sx, sy, BLackboxX, blackboxY)
 
 
@@ -784,7 +784,7 @@ Partial Public Class form6
             xloc = 0
         End If
         lblstatus.Text = "x: " & xloc & "                             y: " & yloc
-        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
     End Sub
 
     Private Sub cmdRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRight.Click
@@ -793,7 +793,7 @@ Partial Public Class form6
             xloc = 500
         End If
         lblstatus.Text = "x: " & xloc & "                             y: " & yloc
-        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
     End Sub
 
     Private Sub cmdUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUp.Click
@@ -802,7 +802,7 @@ Partial Public Class form6
             yloc = 0
         End If
         lblstatus.Text = "x: " & xloc & "                             y: " & yloc
-        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
     End Sub
 
     Private Sub cmdDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDown.Click
@@ -811,7 +811,7 @@ Partial Public Class form6
             yloc = 500
         End If
         lblstatus.Text = "x: " & xloc & "                             y: " & yloc
-        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
 
     End Sub
 
@@ -851,17 +851,17 @@ Partial Public Class form6
         ' Implicit conversion under Option Strict Off: text that is not a whole number raises
         ' InvalidCastException, which this handler does not catch.
         xSize = cboXsize.Text
-        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
     End Sub
 
     Private Sub cboYsize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboYsize.SelectedIndexChanged
         ySize = cboYsize.Text
-        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
     End Sub
 
     Private Sub cborows_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cborows.SelectedIndexChanged
         rows = cborows.Text
-        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
     End Sub
 
     Private Sub cboNumbers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboNumbers.SelectedIndexChanged
@@ -885,13 +885,13 @@ Partial Public Class form6
 
         End If
         ' Set after the base list is rebuilt; engine then draws with the new count.
-        numbers69 = cboNumbers.Text
-        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+        numberCount = cboNumbers.Text
+        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
     End Sub
 
     Private Sub cboSPG_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSPG.SelectedIndexChanged
         spacebetweenGroups = cboSPG.Text
-        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
     End Sub
 
     Private Sub checkzero()
@@ -905,35 +905,35 @@ Partial Public Class form6
     End Sub
     Private Sub chkZeroDigit_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkZeroDigit.CheckedChanged
         checkzero()
-        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
 
     End Sub
 
     Private Sub cboXspace_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboXspace.SelectedIndexChanged
         xspace = cboXspace.Text
-        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
     End Sub
 
     Private Sub cboYspace_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboYspace.SelectedIndexChanged
         yspace = cboYspace.Text
-        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
     End Sub
 
     Private Sub cboColumns_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboColumns.SelectedIndexChanged
         col = cboColumns.Text
-        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
     End Sub
 
     Private Sub cboSPC_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSPC.SelectedIndexChanged
         spacebetweenColumns = cboSPC.Text
-        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
     End Sub
 
     Private Sub cboBase_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboBase.SelectedIndexChanged
         ' Stores the base less 10, so the default "10" is 0 and every layout routine adds 10 back
         ' as b + 10. Templates keep this offset value, and opening one adds 10 before showing it.
         base = CInt(cboBase.Text) - 10
-        engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+        engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
     End Sub
 
     Private Sub cmdSaveTemplate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveTemplate.Click
@@ -960,7 +960,7 @@ Partial Public Class form6
                 strMyString(3) = xSize
                 strMyString(4) = ySize
                 strMyString(5) = rows
-                strMyString(6) = numbers69
+                strMyString(6) = numberCount
                 strMyString(7) = zero
                 strMyString(8) = spacebetweenGroups
                 strMyString(9) = xspace
@@ -985,7 +985,7 @@ Partial Public Class form6
                 Next
 
                 objWriter.Close()
-                engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
             End If
 
 
@@ -1033,7 +1033,7 @@ Partial Public Class form6
                 xSize = i_name(3)
                 ySize = i_name(4)
                 rows = i_name(5)
-                numbers69 = i_name(6)
+                numberCount = i_name(6)
                 zero = i_name(7)
                 spacebetweenGroups = i_name(8)
                 xspace = i_name(9)
@@ -1097,7 +1097,7 @@ Partial Public Class form6
                         rb2Left.Checked = True
                 End Select
 
-                engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+                engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
                 lblstatus.Text = "x: " & xloc & "                             y: " & yloc
             End If
         Catch ex As Exception
@@ -1131,7 +1131,7 @@ Partial Public Class form6
                 rb2Top.Checked = False
                 mode2 = 1
             End If
-            engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+            engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         Else
             rbNW.BackColor = Color.Gainsboro
         End If
@@ -1157,7 +1157,7 @@ Partial Public Class form6
                 rb2Right.Checked = False
                 mode2 = 3
             End If
-            engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+            engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         Else
             rbNE.BackColor = Color.Gainsboro
         End If
@@ -1183,7 +1183,7 @@ Partial Public Class form6
                 rb2Down.Checked = True
                 mode2 = 7
             End If
-            engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+            engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         Else
             rbSW.BackColor = Color.Gainsboro
         End If
@@ -1209,7 +1209,7 @@ Partial Public Class form6
                 rb2Down.Checked = False
                 mode2 = 5
             End If
-            engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+            engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         Else
             rbSE.BackColor = Color.Gainsboro
         End If
@@ -1229,7 +1229,7 @@ Partial Public Class form6
             Else
                 mode2 = 2
             End If
-            engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+            engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         End If
     End Sub
 
@@ -1245,7 +1245,7 @@ Partial Public Class form6
             Else
                 mode2 = 4
             End If
-            engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+            engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         End If
     End Sub
 
@@ -1261,7 +1261,7 @@ Partial Public Class form6
             Else
                 mode2 = 6
             End If
-            engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+            engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         End If
     End Sub
 
@@ -1277,7 +1277,7 @@ Partial Public Class form6
             Else
                 mode2 = 8
             End If
-            engine(xloc, yloc, xSize, ySize, rows, numbers69, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
+            engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         End If
     End Sub
 

@@ -27,8 +27,8 @@ Public Module Ui
         Assert.EndsWith(Path.DirectorySeparatorChar, Base)
         GlobalVar.NFilename2 = ""
         GlobalVar.LotteryName2 = ""
-        GlobalVar.dddrawn2 = 6
-        GlobalVar.tttotal2 = 49
+        GlobalVar.numbersDrawn2 = 6
+        GlobalVar.totalNumbers2 = 49
         GlobalVar.hitPercent = True
     End Sub
 
