@@ -21,9 +21,7 @@ Partial Public Class Form1
     ''' For 1 to 49 the result is 1 to 49.
     ''' </summary>
     Private Function Get_RANDOM(ByRef lowerbound As Integer, ByRef upperbound As Integer) As Single
-        Dim fFilter As Single
-        fFilter = Int((upperbound - lowerbound + 1) * Rnd() + lowerbound)
-        Return fFilter
+        Return Int((upperbound - lowerbound + 1) * Rnd() + lowerbound)
     End Function
 
 
@@ -57,46 +55,44 @@ Partial Public Class Form1
         Dim col As Integer
         Dim endpoint As Double
         Dim row As Integer
-        Dim newdisplay As Integer
 
 
         Try
-            newdisplay = 0
             endpoint = UniqueCombinations(total, pick)
             ' Output is capped at 10,000 rows whatever the pool size. Choosing 6 from 49 alone
             ' gives 13,983,816 combinations.
             If endpoint >= 10000 Then endpoint = 10000
             ReDim GlobalVar.comb(endpoint, CInt(ComboBox1.Text))
-            Dim lastcel(pick) As Integer
+            Dim positions(pick) As Integer
 
 
             For i = 1 To pick
-                lastcel(i) = i
+                positions(i) = i
             Next i
             For row = 1 To CInt(endpoint)
                 ' DoEvents keeps the form responsive during long generation runs.
                 Application.DoEvents()
                 ' First display combination
                 For k = 1 To pick
-                    GlobalVar.comb(row, k) = arr(lastcel(k))
+                    GlobalVar.comb(row, k) = arr(positions(k))
                 Next k
-                ' lastcel always holds strictly increasing positions in arr, and column col can go
+                ' positions always holds strictly increasing positions in arr, and column col can go
                 ' no higher than NofNumbers - (pick - col). When the last column is at its top,
                 ' the rightmost column with room is bumped and every column after it restarts just
                 ' above it. With NofNumbers 7 and pick 3, 1,2,7 becomes 1,3,4.
-                If lastcel(pick) = NofNumbers Then
+                If positions(pick) = NofNumbers Then
                     'advance to the next combinations
                     For col = pick - 1 To 1 Step -1
                         Application.DoEvents()
-                        If lastcel(col) <> NofNumbers - (pick - col) Then
-                            lastcel(col) += 1
+                        If positions(col) <> NofNumbers - (pick - col) Then
+                            positions(col) += 1
                             For j = col + 1 To pick
-                                lastcel(j) = lastcel(j - 1) + 1
+                                positions(j) = positions(j - 1) + 1
                             Next
                             Exit For
                         End If
                     Next col
-                Else : lastcel(pick) = lastcel(pick) + 1
+                Else : positions(pick) = positions(pick) + 1
                 End If
 
                 ' The row just written is kept, so the table ends with exactly 10,000 filled rows.
@@ -365,7 +361,7 @@ Partial Public Class Form1
     Private Sub mnuDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDelete.Click
         Dim i As Integer
         Dim j As Integer
-        Dim k0 As Integer
+        Dim deletedIndex As Integer
         Try
 
             ' The progress bar is shown only for tables over 500 rows.
@@ -373,7 +369,7 @@ Partial Public Class Form1
                 progressbarON()
             End If
             If DBOpen Then
-                Dim dsels() As Integer
+                Dim selected() As Integer
                 Dim sw As StreamWriter
                 Dim count1 As Integer = 0
                 If ListBox1.SelectedIndex = -1 Then
@@ -381,9 +377,9 @@ Partial Public Class Form1
                     MsgBox("Please highlight the numbers you wish to delete.", MsgBoxStyle.Information, "Information")
                     Exit Sub
                 Else
-                    ReDim dsels(ListBox1.SelectedIndices.Count - 1)
+                    ReDim selected(ListBox1.SelectedIndices.Count - 1)
                     For i = 0 To ListBox1.SelectedIndices.Count - 1
-                        dsels(i) = ListBox1.SelectedIndices(i)
+                        selected(i) = ListBox1.SelectedIndices(i)
                     Next i
                 End If
                 ' File.CreateText overwrites the results file. The full kept list is rewritten
@@ -392,13 +388,13 @@ Partial Public Class Form1
                 For i = 2 To UBound(LottoResults)
                     Application.DoEvents()
                     ' ListBox row k holds LottoResults(k + 2). Every record except the selected
-                    ' ones is written back. The walk through dsels assumes the selections come in
+                    ' ones is written back. The walk through selected assumes the selections come in
                     ' ascending order. count1 stops at the last selection so the comparison stays
                     ' valid to the end.
-                    If i <> dsels(count1) + 2 Then
+                    If i <> selected(count1) + 2 Then
                         sw.WriteLine(GlobalVar.encode(LottoResults(i)))
                     Else
-                        If count1 < UBound(dsels) Then
+                        If count1 < UBound(selected) Then
                             count1 += 1
                         End If
                     End If
@@ -436,38 +432,38 @@ Partial Public Class Form1
                     ' The new table has one row fewer per deleted row. Deleting 2 of 10 rows gives
                     ' an upper bound of 8.
                     ReDim temp(UBound(GlobalVar.comb) - (UBound(del) + 1), CInt(ComboBox1.Text))
-                    k0 = 0
+                    deletedIndex = 0
                     t = 1
                     For i = 1 To UBound(GlobalVar.comb)
                         Application.DoEvents()
                         ' ListBox row i - 1 shows comb row i. Row 0 of comb and temp is never
                         ' used.
-                        If i <> del(k0) + 1 Then
+                        If i <> del(deletedIndex) + 1 Then
                             For j = 1 To CInt(ComboBox1.Text)
                                 temp(t, j) = GlobalVar.comb(i, j)
                             Next j
                             t += 1
                         Else
-                            If k0 < UBound(del) Then
-                                k0 += 1
+                            If deletedIndex < UBound(del) Then
+                                deletedIndex += 1
                             End If
                         End If
                     Next i
                     ReDim GlobalVar.comb(UBound(temp), CInt(ComboBox1.Text))
-                    Dim holder As String
+                    Dim listLine As String
                     For i = 1 To UBound(temp)
                         Application.DoEvents()
-                        holder = i & ") "
+                        listLine = i & ") "
                         For j = 1 To CInt(ComboBox1.Text)
                             GlobalVar.comb(i, j) = temp(i, j)
                             If j <> CInt(ComboBox1.Text) Then
-                                holder = holder & temp(i, j) & ","
+                                listLine = listLine & temp(i, j) & ","
                             Else
-                                holder = holder & temp(i, j)
+                                listLine = listLine & temp(i, j)
                             End If
                         Next j
-                        ListBox1.Items.Add(holder)
-                        holder = ""
+                        ListBox1.Items.Add(listLine)
+                        listLine = ""
                     Next i
                     'recalculate filters
                     RBSumFilter_CheckedChanged(sender, e)
@@ -492,7 +488,7 @@ Partial Public Class Form1
 
     Private Sub RBOFF_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBOFF.CheckedChanged
         Dim i, j As Integer
-        Dim Huge As String
+        Dim listLine As String
         If RBOFF.Checked Then
             makeinvisible()
             GroupBox1.Visible = True
@@ -501,16 +497,16 @@ Partial Public Class Form1
             GroupBox2.BringToFront()
             ListBox1.Items.Clear()
             For i = 1 To UBound(GlobalVar.comb)
-                Huge = i & ") "
+                listLine = i & ") "
                 For j = 1 To CInt(ComboBox1.Text)
                     If j <> CInt(ComboBox1.Text) Then
-                        Huge = Huge & GlobalVar.comb(i, j) & ","
+                        listLine = listLine & GlobalVar.comb(i, j) & ","
                     Else
-                        Huge = Huge & GlobalVar.comb(i, j)
+                        listLine = listLine & GlobalVar.comb(i, j)
                     End If
                 Next j
-                ListBox1.Items.Add(Huge)
-                Huge = ""
+                ListBox1.Items.Add(listLine)
+                listLine = ""
             Next i
         End If
     End Sub
@@ -518,7 +514,7 @@ Partial Public Class Form1
     Private Sub RBSumFilter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBSumFilter.CheckedChanged
         Try
             Dim i As Integer
-            Dim Huge As String
+            Dim listLine As String
             Dim j As Integer
             If UBound(GlobalVar.comb) > 500 Then
                 progressbarON()
@@ -533,15 +529,15 @@ Partial Public Class Form1
                 ListBox1.Items.Clear()
                 For i = 1 To UBound(GlobalVar.comb)
                     Application.DoEvents()
-                    Huge = i.ToString + ") "
+                    listLine = i.ToString + ") "
                     For j = 1 To CInt(ComboBox1.Text)
                         sumResult(i) = sumResult(i) + (GlobalVar.comb(i, j))
-                        Huge += (GlobalVar.comb(i, j).ToString)
-                        If j <> CInt(ComboBox1.Text) Then Huge += ","
+                        listLine += (GlobalVar.comb(i, j).ToString)
+                        If j <> CInt(ComboBox1.Text) Then listLine += ","
                     Next j
-                    Huge = Huge + " - " & sumResult(i)
-                    ListBox1.Items.Add(Huge)
-                    Huge = ""
+                    listLine = listLine + " - " & sumResult(i)
+                    ListBox1.Items.Add(listLine)
+                    listLine = ""
                 Next i
             End If
         Catch ex As Exception
@@ -558,24 +554,24 @@ Partial Public Class Form1
     ''' 6 from 49 that is 21 to 279, so 10 bands get 25 each plus a remainder of 8.
     ''' </summary>
     Private Sub spreadCalc()
-        Dim changher As Integer, lowher As Integer, adder As Long, adder1 As Long, diff As Long, i As Integer
-        Dim oskar(), suma As String
-        lowher = 0
-        changher = 0
+        Dim highestSum As Integer, lowestSum As Integer, adder As Long, adder1 As Long, diff As Long, i As Integer
+        Dim bounds(), suma As String
+        lowestSum = 0
+        highestSum = 0
         For i = 1 To CInt(ComboBox1.Text)
-            lowher = lowher + i
+            lowestSum = lowestSum + i
         Next i
         For i = CInt(ComboBox2.Text) - CInt(ComboBox1.Text) + 1 To CInt(ComboBox2.Text)
-            changher = changher + i
+            highestSum = highestSum + i
         Next i
-        suma = lowher.ToString
-        diff = (changher - lowher) \ CInt(ComboBox3.Text)
+        suma = lowestSum.ToString
+        diff = (highestSum - lowestSum) \ CInt(ComboBox3.Text)
         adder = 0
         adder1 = 0
         ' The remainder is shared between the first band (adder) and the last band (adder1). An
         ' odd remainder gives the extra one to the last band. With a remainder of 8 both get 4, so
         ' the bands run 21-50, 51-75 and so on up to 251-279.
-        adder = (changher - lowher) Mod CInt(ComboBox3.Text)
+        adder = (highestSum - lowestSum) Mod CInt(ComboBox3.Text)
         If adder > 0 Then
             If adder Mod 2 = 1 Then
                 adder = adder \ 2
@@ -585,7 +581,6 @@ Partial Public Class Form1
                 adder1 = adder
             End If
         End If
-        Dim spahs As String = ""
         For i = 1 To CInt(ComboBox3.Text)
             If i = 1 Then
                 ' Only the first band starts at the lowest sum itself. Every later band starts one
@@ -598,10 +593,10 @@ Partial Public Class Form1
                 cbo2Array(i).Text = CStr(CDbl(suma) + 1) & " - " & CStr(CDbl(suma) + diff)
                 suma = (CDbl(suma) + diff).ToString
             End If
-            oskar = Split(cbo2Array(i).Text, " - ")
+            bounds = Split(cbo2Array(i).Text, " - ")
             ' A band whose start equals its end means there are more bands than the range can
             ' hold. The band count drops by one and the labelling stops here.
-            If oskar(0) = oskar(1) Then
+            If bounds(0) = bounds(1) Then
                 ComboBox3.Text = (CInt(ComboBox3.Text) - 1).ToString
                 cCheck()
                 Exit Sub

@@ -552,16 +552,16 @@ Partial Public Class Form1
                 Dim A As Integer
                 Dim c As Integer
                 Dim tmpstr As String
-                ' lb holds a copy of the list from the previous Generate, so it can be appended
+                ' previousRows holds a copy of the list from the previous Generate, so it can be appended
                 ' after the new combinations. Row 0 and column 0 are never used, so a list with
                 ' UBound 0 is empty.
-                Dim lb As Double(,) = New Double(UBound(comb, 1), UBound(comb, 2)) {}
+                Dim previousRows As Double(,) = New Double(UBound(comb, 1), UBound(comb, 2)) {}
 
                 If UBound(comb, 1) > 0 Then
                     Application.DoEvents()
                     For i = 1 To UBound(comb, 1)
                         For k = 1 To UBound(comb, 2)
-                            lb(i, k) = comb(i, k)
+                            previousRows(i, k) = comb(i, k)
                         Next
                     Next
                 End If
@@ -587,43 +587,43 @@ Partial Public Class Form1
 
                 ' The merge happens only when the new list is under 10000 rows and an earlier list
                 ' exists. If the new list already reaches 10000 rows, the earlier list is dropped.
-                If UBound(comb, 1) < 10000 And UBound(lb, 1) > 0 Then
-                    Dim lbb As Double(,) = New Double(UBound(comb, 1), UBound(comb, 2)) {}
+                If UBound(comb, 1) < 10000 And UBound(previousRows, 1) > 0 Then
+                    Dim newRows As Double(,) = New Double(UBound(comb, 1), UBound(comb, 2)) {}
                     Application.DoEvents()
                     For i = 1 To UBound(comb, 1)
                         Application.DoEvents()
                         For k = 1 To UBound(comb, 2)
-                            lbb(i, k) = comb(i, k)
+                            newRows(i, k) = comb(i, k)
                         Next
                     Next
 
                     ' Combined size is capped at 10000. For example, 35 new rows plus 20 old rows
                     ' gives 55, but 9000 new plus 3000 old gives 10000. In that case all 9000 new
                     ' rows are kept, followed by the first 1000 old ones.
-                    Dim tmp As Integer = UBound(lbb, 1) + UBound(lb, 1)
-                    If tmp >= 10000 Then tmp = 10000
+                    Dim rowCount As Integer = UBound(newRows, 1) + UBound(previousRows, 1)
+                    If rowCount >= 10000 Then rowCount = 10000
                     ' The column count comes from the old list. ComboBox1_SelectedIndexChanged
-                    ' empties comb when the draw size changes, so lb is empty then and old and new
+                    ' empties comb when the draw size changes, so previousRows is empty then and old and new
                     ' rows always have the same length.
-                    ReDim comb(tmp, UBound(lb, 2))
+                    ReDim comb(rowCount, UBound(previousRows, 2))
                     c = 0
 
 
                     If NofNumbers > CInt(ComboBox1.Text) Then
-                        For i = 1 To tmp
+                        For i = 1 To rowCount
 
                             Application.DoEvents()
                             ' New rows come first and old rows fill the rest. The old rows are
                             ' copied as they are, without being compared to the new ones.
-                            If i <= UBound(lbb, 1) Then
-                                For k = 1 To UBound(lbb, 2)
-                                    comb(i, k) = lbb(i, k)
+                            If i <= UBound(newRows, 1) Then
+                                For k = 1 To UBound(newRows, 2)
+                                    comb(i, k) = newRows(i, k)
                                 Next
                             Else
 
                                 c = c + 1
-                                For k = 1 To UBound(lb, 2)
-                                    comb(i, k) = lb(c, k)
+                                For k = 1 To UBound(previousRows, 2)
+                                    comb(i, k) = previousRows(c, k)
                                 Next
 
                             End If
@@ -640,13 +640,13 @@ Partial Public Class Form1
                 ListBox1.Items.Clear()
                 ' When there are no rows, listing is skipped, but the filters below are still
                 ' reapplied.
-                If UBound(comb, 1) = 0 Then GoTo step1
-                LblStatus.Text = CInt(NofNumbers) & " selected there is " & UBound(comb, 1) & " combinations"
+                If UBound(comb, 1) = 0 Then GoTo reapplyFilters
+                LblStatus.Text = NofNumbers & " selected there is " & UBound(comb, 1) & " combinations"
                 For i = 1 To UBound(comb, 1)
                     Application.DoEvents()
                     ' Each line reads like "12) 3,7,19". Only the first ComboBox1 draw-size
                     ' columns of each row are printed.
-                    tmpstr = CInt(i) & ") "
+                    tmpstr = i & ") "
                     For j = 1 To CInt(ComboBox1.Text)
                         If j = CInt(ComboBox1.Text) Then
                             tmpstr = tmpstr & comb(i, j)
@@ -658,7 +658,7 @@ Partial Public Class Form1
                     tmpstr = ""
                 Next
 ' Filters are reapplied in this fixed order to the freshly listed combinations.
-step1:
+reapplyFilters:
 
 
                 RBSumFilter_CheckedChanged(sender, e)
@@ -748,10 +748,10 @@ step1:
 
         Dim p As Double
 
-        p = FindFactorial(CInt(n - r))
+        p = FindFactorial(n - r)
 
 
-        p = FindFactorial(CInt(n)) / p
+        p = FindFactorial(n) / p
 
         Return p
 

@@ -454,12 +454,12 @@ Partial Public Class Form1
             Dim number3 As String
             Dim row As Integer
             Dim data As String                      'Read data
-            Dim XD As Integer
+            Dim position As Integer
             Dim counter As Integer
             Dim mnu As Integer
             Dim d As New Form2
             Dim length2 As Integer
-            Dim thecri As Integer
+            Dim criIndex As Integer
             Dim criteria As String
             counter = 1
             mnu = 0
@@ -483,16 +483,16 @@ Partial Public Class Form1
                     '****************************************
                     buttondisable()
 
-                    thecri = 1
+                    criIndex = 1
                     ' Builds cri() from criteria2 field by field. Text after the last comma is
                     ' discarded.
-                    For XD = 1 To criteria2.Length
+                    For position = 1 To criteria2.Length
                         Application.DoEvents()
-                        If Mid(criteria2, XD, 1) <> "," Then
-                            criteria = criteria & Mid(criteria2, XD, 1)
+                        If Mid(criteria2, position, 1) <> "," Then
+                            criteria = criteria & Mid(criteria2, position, 1)
                         Else
-                            cri(thecri) = CInt(criteria)
-                            thecri = thecri + 1
+                            cri(criIndex) = CInt(criteria)
+                            criIndex = criIndex + 1
                             criteria = ""
                         End If
                     Next
@@ -506,7 +506,7 @@ Partial Public Class Form1
                     LottoResults2 = New String(0) {}
                     Dim sr As StreamReader
                     criteria = ""
-                    thecri = 0
+                    criIndex = 0
                     sr = File.OpenText(AppDomain.CurrentDomain.BaseDirectory & "Dat\" & NFilename2)
                     While sr.Peek <> -1
                         Application.DoEvents()

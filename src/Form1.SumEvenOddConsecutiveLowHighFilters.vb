@@ -284,7 +284,7 @@ Partial Public Class Form1
         Try
             Dim a, c, d As Integer
             Dim tmpString As String
-            Dim Conctvfnl As String
+            Dim runPattern As String
             Dim consArr() As Integer
             If UBound(comb) > 500 Then progressbarON()
             If RBConsectutive.Checked = True Then
@@ -327,14 +327,14 @@ Partial Public Class Form1
                     For z = 0 To UBound(consArr)
                         ' With N up to 8, each run length is a single digit, so the lengths are
                         ' joined without a separator.
-                        Conctvfnl = Conctvfnl & consArr(z)
+                        runPattern = runPattern & consArr(z)
                     Next
-                    ConsecResult(a) = Conctvfnl
+                    ConsecResult(a) = runPattern
                     tmpString = tmpString & " - " & ConsecResult(a)
                     ListBox1.Items.Add(tmpString)
                     tmpString = ""
                     ' Both are reused for the next row.
-                    Conctvfnl = ""
+                    runPattern = ""
                     c = 0
                 Next
 

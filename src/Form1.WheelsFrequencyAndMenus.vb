@@ -22,8 +22,8 @@ Partial Public Class Form1
                 vars2(b) = ""
             Next
             userWheel = False
-            Dim EXplain As Form3 = New Form3
-            EXplain.ShowDialog()
+            Dim wheelDialog As Form3 = New Form3
+            wheelDialog.ShowDialog()
             Me.BringToFront()
             If vars2(1) = "" Then
                 Exit Sub
@@ -41,18 +41,18 @@ Partial Public Class Form1
                 End If
             Next
 
-            Dim gg As Integer
+            Dim difference As Integer
             ' vars2(2) is how many picked numbers the wheel needs. Each cmdRandom_Click call adds
             ' one random pick.
             If NofNumbers < CInt(vars2(2)) Then
-                gg = CInt(vars2(2)) - NofNumbers
-                If MsgBox("Should I randomly select " & CStr(gg) & " to continue.", MsgBoxStyle.YesNo, "Select") = MsgBoxResult.Yes Then
+                difference = CInt(vars2(2)) - NofNumbers
+                If MsgBox("Should I randomly select " & CStr(difference) & " to continue.", MsgBoxStyle.YesNo, "Select") = MsgBoxResult.Yes Then
                     GroupBox1.Visible = True
                     GroupBox2.Visible = True
                     GroupBox1.BringToFront()
                     GroupBox2.BringToFront()
                     RBOFF.Checked = True
-                    For a = 1 To gg
+                    For a = 1 To difference
                         cmdRandom_Click(sender, e)
                     Next
                 Else
@@ -61,17 +61,17 @@ Partial Public Class Form1
             End If
 
             If NofNumbers > CInt(vars2(2)) Then
-                gg = NofNumbers - CInt(vars2(2))
-                If MsgBox("You have " & CStr(gg) & " to many, should I use the first " & vars2(2) & " and continue?", MsgBoxStyle.YesNo, "Select") = MsgBoxResult.Yes Then
+                difference = NofNumbers - CInt(vars2(2))
+                If MsgBox("You have " & CStr(difference) & " to many, should I use the first " & vars2(2) & " and continue?", MsgBoxStyle.YesNo, "Select") = MsgBoxResult.Yes Then
                     GroupBox1.Visible = True
                     GroupBox2.Visible = True
                     GroupBox1.BringToFront()
                     GroupBox2.BringToFront()
                     RBOFF.Checked = True
                     Dim idx As Integer
-                    For a = 1 To gg
+                    For a = 1 To difference
                         ' This drops the highest picks first. For example, with 8 checked and a
-                        ' wheel for 6, gg = 2, so arr(8) and then arr(7) are unchecked.
+                        ' wheel for 6, difference = 2, so arr(8) and then arr(7) are unchecked.
                         idx = UBound(arr)
                         idx = idx - (a - 1)
                         cboArray(arr(idx)).Checked = False
@@ -85,14 +85,14 @@ Partial Public Class Form1
             progressbarON()
 
             'dim arrays 
-            Dim edited((UBound(comb, 1)), (UBound(comb, 2))) As Double
-            ' The previous result in comb is copied into edited before comb is redimensioned
+            Dim previousRows((UBound(comb, 1)), (UBound(comb, 2))) As Double
+            ' The previous result in comb is copied into previousRows before comb is redimensioned
             ' below. On the first run comb has no rows, so nothing is copied.
             If UBound(comb, 1) > 0 Then
                 Application.DoEvents()
                 For a = 1 To UBound(comb, 1)
                     For b = 1 To UBound(comb, 2)
-                        edited(a, b) = comb(a, b)
+                        previousRows(a, b) = comb(a, b)
                     Next
                 Next
             End If
@@ -123,7 +123,7 @@ Partial Public Class Form1
 
             'get number of wheels + decode
             Dim curline As String
-            Dim xx() As String
+            Dim wheelLines() As String
             sr = File.OpenText(filename1)
 
             ' The first line of length 0 or 1 ends the read. That line and anything after it are
@@ -135,35 +135,35 @@ Partial Public Class Form1
                 If userWheel = True Then
                     curline = sr.ReadLine
                     If curline.Length <= 1 Then Exit Do
-                    ReDim Preserve xx(wheels)
-                    xx(wheels) = curline
+                    ReDim Preserve wheelLines(wheels)
+                    wheelLines(wheels) = curline
                     curline = ""
                 Else
                     curline = sr.ReadLine
                     If curline.Length <= 1 Then Exit Do
-                    ReDim Preserve xx(wheels)
-                    xx(wheels) = decode(curline)
+                    ReDim Preserve wheelLines(wheels)
+                    wheelLines(wheels) = decode(curline)
                     curline = ""
                 End If
             Loop
             sr.Close()
 
             'store original number array from file
-            Dim orgno((UBound(xx, 1)), (CInt(ComboBox1.Text))) As Integer
+            Dim wheelPositions((UBound(wheelLines, 1)), (CInt(ComboBox1.Text))) As Integer
             ' A field is stored only when a comma follows it, so each wheel line must end with a
-            ' comma. For example, "1,2,3,4,5,6," gives six fields, and orgno must have room for
+            ' comma. For example, "1,2,3,4,5,6," gives six fields, and wheelPositions must have room for
             ' ComboBox1.Text of them.
-            For b = 1 To UBound(xx, 1)
+            For b = 1 To UBound(wheelLines, 1)
                 Application.DoEvents()
-                For a = 1 To xx(b).Length
+                For a = 1 To wheelLines(b).Length
                     'number parser
-                    If Mid(xx(b), a, 1) <> "," Then
-                        tmp = tmp & Mid(xx(b), a, 1)
+                    If Mid(wheelLines(b), a, 1) <> "," Then
+                        tmp = tmp & Mid(wheelLines(b), a, 1)
                     Else
                         cntr = cntr + 1
                         ' The text field is converted to Integer on assignment. A non-numeric
                         ' field throws and lands in the Catch below.
-                        orgno(b, cntr) = tmp
+                        wheelPositions(b, cntr) = tmp
                         tmp = ""
                     End If
                 Next
@@ -171,49 +171,49 @@ Partial Public Class Form1
             Next
 
             'now get fake number array
-            ReDim comb((UBound(xx, 1)), (CInt(ComboBox1.Text)))
-            For a = 1 To UBound(xx, 1)
+            ReDim comb((UBound(wheelLines, 1)), (CInt(ComboBox1.Text)))
+            For a = 1 To UBound(wheelLines, 1)
                 Application.DoEvents()
                 For cntr = 1 To CInt(ComboBox1.Text)
                     ' Wheel entries are positions in the user's selection, not lottery numbers.
                     ' With arr = 3,7,12,..., an entry of 2 becomes 7. A position above NofNumbers
                     ' is out of range and is caught below.
-                    comb(a, cntr) = arr(orgno(a, cntr))
+                    comb(a, cntr) = arr(wheelPositions(a, cntr))
                 Next
             Next
 
             'edit choice order 
             ' Previous rows of another draw size (typed into ComboBox1, which leaves them in place) are
             ' dropped, as choosing another draw size drops them.
-            If UBound(comb, 1) < 10000 And UBound(edited, 1) > 0 And UBound(edited, 2) = UBound(comb, 2) Then
+            If UBound(comb, 1) < 10000 And UBound(previousRows, 1) > 0 And UBound(previousRows, 2) = UBound(comb, 2) Then
                 ' The previous combinations are appended after the new ones, and the total is
                 ' capped at 10000 rows. For example, 9000 new rows plus 3000 previous rows gives
                 ' 10000 rows, so only the first 1000 previous rows are kept.
-                Dim tmp2((UBound(comb, 1)), (UBound(comb, 2))) As Double
+                Dim newRows((UBound(comb, 1)), (UBound(comb, 2))) As Double
                 For b = 1 To UBound(comb, 1)
                     Application.DoEvents()
                     For cntr = 1 To UBound(comb, 2)
-                        tmp2(b, cntr) = comb(b, cntr)
+                        newRows(b, cntr) = comb(b, cntr)
                     Next
                 Next
-                Dim tmp3 As Integer = UBound(tmp2, 1) + UBound(edited, 1)
-                If tmp3 >= 10000 Then tmp3 = 10000
+                Dim rowCount As Integer = UBound(newRows, 1) + UBound(previousRows, 1)
+                If rowCount >= 10000 Then rowCount = 10000
 
-                ' ReDim without Preserve empties comb, so tmp2 holds the new rows until they are
+                ' ReDim without Preserve empties comb, so newRows holds the new rows until they are
                 ' copied back.
-                ReDim comb(tmp3, (UBound(edited, 2)))
+                ReDim comb(rowCount, (UBound(previousRows, 2)))
 
                 Dim cntr2 As Integer = 0
-                For b = 1 To tmp3
+                For b = 1 To rowCount
                     Application.DoEvents()
-                    If b <= UBound(tmp2, 1) Then
-                        For cntr = 1 To UBound(tmp2, 2)
-                            comb(b, cntr) = tmp2(b, cntr)
+                    If b <= UBound(newRows, 1) Then
+                        For cntr = 1 To UBound(newRows, 2)
+                            comb(b, cntr) = newRows(b, cntr)
                         Next
                     Else
                         cntr2 = cntr2 + 1
-                        For cntr = 1 To UBound(edited, 2)
-                            comb(b, cntr) = edited(cntr2, cntr)
+                        For cntr = 1 To UBound(previousRows, 2)
+                            comb(b, cntr) = previousRows(cntr2, cntr)
                         Next
                     End If
                 Next
@@ -252,7 +252,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub mnuNumberFrequency_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNumberFrequency.Click
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
 
         Mode = 1
         ' mnuCheck is set only when a results file is already loaded, and it is set before
@@ -266,13 +266,13 @@ Partial Public Class Form1
         ' This is checked after the open attempt, so if no results file gets loaded, no chart is
         ' shown.
         If NFilename2 <> "" Then
-            EXplain.Show()
+            chart.Show()
         End If
 
     End Sub
 
     Private Sub mnuLast100_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLast100.Click
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
 
         ' Mode and lastDraws are set before the results are opened. Here lastDraws is the number of recent
         ' draws to use.
@@ -285,13 +285,13 @@ Partial Public Class Form1
         OpenLottery4Analysis_Click(sender, e)
 
         If NFilename2 <> "" Then
-            EXplain.Show()
+            chart.Show()
         End If
 
     End Sub
 
     Private Sub mnuLast200_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLast200.Click
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
 
 
         Mode = 2
@@ -303,13 +303,13 @@ Partial Public Class Form1
         OpenLottery4Analysis_Click(sender, e)
 
         If NFilename2 <> "" Then
-            EXplain.Show()
+            chart.Show()
         End If
 
     End Sub
 
     Private Sub mnuLast500_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLast500.Click
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
 
         Mode = 2
         If NFilename2 <> "" Then
@@ -320,13 +320,13 @@ Partial Public Class Form1
         OpenLottery4Analysis_Click(sender, e)
 
         If NFilename2 <> "" Then
-            EXplain.Show()
+            chart.Show()
         End If
 
     End Sub
 
     Private Sub mnuLast1000_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLast1000.Click
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
 
         Mode = 2
         If NFilename2 <> "" Then
@@ -337,13 +337,13 @@ Partial Public Class Form1
         OpenLottery4Analysis_Click(sender, e)
 
         If NFilename2 <> "" Then
-            EXplain.Show()
+            chart.Show()
         End If
 
     End Sub
 
     Private Sub mnuLast1500_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLast1500.Click
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
 
         Mode = 2
         If NFilename2 <> "" Then
@@ -354,13 +354,13 @@ Partial Public Class Form1
         OpenLottery4Analysis_Click(sender, e)
 
         If NFilename2 <> "" Then
-            EXplain.Show()
+            chart.Show()
         End If
 
     End Sub
 
     Private Sub mnuNumberFrequency10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNumberFrequency10.Click
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
 
         Mode = 10
         If NFilename2 <> "" Then
@@ -371,13 +371,13 @@ Partial Public Class Form1
         OpenLottery4Analysis_Click(sender, e)
 
         If NFilename2 <> "" Then
-            EXplain.Show()
+            chart.Show()
         End If
 
     End Sub
 
     Private Sub mnuNumberFrequency25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNumberFrequency25.Click
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
 
         Mode = 10
         If NFilename2 <> "" Then
@@ -388,13 +388,13 @@ Partial Public Class Form1
         OpenLottery4Analysis_Click(sender, e)
 
         If NFilename2 <> "" Then
-            EXplain.Show()
+            chart.Show()
         End If
 
     End Sub
 
     Private Sub mnuNumberFrequency50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNumberFrequency50.Click
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
 
         Mode = 10
         If NFilename2 <> "" Then
@@ -405,7 +405,7 @@ Partial Public Class Form1
         OpenLottery4Analysis_Click(sender, e)
 
         If NFilename2 <> "" Then
-            EXplain.Show()
+            chart.Show()
         End If
 
     End Sub
@@ -417,11 +417,11 @@ Partial Public Class Form1
         ' Index 0 of these arrays is not used, so an upper bound of 0 or less means there is
         ' nothing to chart.
         If UBound(LHG) <= 0 Then Exit Sub
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
         Mode = 3
         ' Show is non-modal and returns at once. Mode is put back to 1 right after, so anything
         ' that reads Mode later sees 1.
-        EXplain.Show()
+        chart.Show()
         Mode = 1
     End Sub
 
@@ -430,9 +430,9 @@ Partial Public Class Form1
             OpenLottery4Analysis_Click(sender, e)
         End If
         If UBound(consecG) <= 0 Then Exit Sub
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
         Mode = 4
-        EXplain.Show()
+        chart.Show()
         Mode = 1
     End Sub
 
@@ -441,9 +441,9 @@ Partial Public Class Form1
             OpenLottery4Analysis_Click(sender, e)
         End If
         If UBound(CG) <= 0 Then Exit Sub
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
         Mode = 5
-        EXplain.Show()
+        chart.Show()
         Mode = 1
     End Sub
 
@@ -452,9 +452,9 @@ Partial Public Class Form1
             OpenLottery4Analysis_Click(sender, e)
         End If
         If UBound(RG) <= 0 Then Exit Sub
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
         Mode = 6
-        EXplain.Show()
+        chart.Show()
         Mode = 1
     End Sub
 
@@ -463,9 +463,9 @@ Partial Public Class Form1
             OpenLottery4Analysis_Click(sender, e)
         End If
         If UBound(spdG) <= 0 Then Exit Sub
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
         Mode = 7
-        EXplain.Show()
+        chart.Show()
         Mode = 1
     End Sub
 
@@ -474,9 +474,9 @@ Partial Public Class Form1
             OpenLottery4Analysis_Click(sender, e)
         End If
         If UBound(EOG) <= 0 Then Exit Sub
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
         Mode = 8
-        EXplain.Show()
+        chart.Show()
         Mode = 1
     End Sub
 
@@ -485,9 +485,9 @@ Partial Public Class Form1
             OpenLottery4Analysis_Click(sender, e)
         End If
         If UBound(sumG) <= 0 Then Exit Sub
-        Dim EXplain As Form4 = New Form4
+        Dim chart As Form4 = New Form4
         Mode = 9
-        EXplain.Show()
+        chart.Show()
         Mode = 1
     End Sub
 

@@ -19,18 +19,18 @@ Public Class Form3
             Me.Text = GlobalVar.numbersDrawn2.ToString & " number wheels"
             ' Columns 1 to 6 are used; column 0 stays empty.
             ReDim vars(UBound(aFilePaths), 6)
-            Dim stuff As String
+            Dim fileName As String
             For X = 0 To UBound(aFilePaths)
-                stuff = System.IO.Path.GetFileName(aFilePaths(X))
-                vars(X, 1) = stuff
-                vars(X, 2) = CInt(Mid(stuff, 1, 2)).ToString
-                vars(X, 3) = CInt(Mid(stuff, 3, 6)).ToString
-                vars(X, 4) = CInt(Mid(stuff, 10, 1)).ToString
-                vars(X, 5) = CInt(Mid(stuff, 11, 1)).ToString
-                vars(X, 6) = CInt(Mid(stuff, 12, 1)).ToString
+                fileName = System.IO.Path.GetFileName(aFilePaths(X))
+                vars(X, 1) = fileName
+                vars(X, 2) = CInt(Mid(fileName, 1, 2)).ToString
+                vars(X, 3) = CInt(Mid(fileName, 3, 6)).ToString
+                vars(X, 4) = CInt(Mid(fileName, 10, 1)).ToString
+                vars(X, 5) = CInt(Mid(fileName, 11, 1)).ToString
+                vars(X, 6) = CInt(Mid(fileName, 12, 1)).ToString
             Next
-            Dim A1 As String
-            Dim A2 As String
+            Dim combinationsPadding As String
+            Dim poolPadding As String
             For X = 0 To UBound(aFilePaths)
                 ' Only wheels for the current draw size whose pool fits within totalNumbers2 are
                 ' listed.
@@ -40,14 +40,14 @@ Public Class Form3
                     Dim A As Integer = 5 - vars(X, 3).Length
                     Dim B As Integer = 3 - vars(X, 2).Length
                     For D As Integer = 1 To A
-                        A1 = A1 + " "
+                        combinationsPadding = combinationsPadding + " "
                     Next
                     For D As Integer = 1 To B
-                        A2 = A2 + " "
+                        poolPadding = poolPadding + " "
                     Next
-                    ListBox1.Items.Add("Select - " & vars(X, 2) & A2 & "  Combinations - " & vars(X, 3) & A1 & "<- Guaranteed " & vars(X, 4) & " if " & vars(X, 5) & "/" & vars(X, 2) & " drawn                                        " & vars(X, 1))
-                    A1 = ""
-                    A2 = ""
+                    ListBox1.Items.Add("Select - " & vars(X, 2) & poolPadding & "  Combinations - " & vars(X, 3) & combinationsPadding & "<- Guaranteed " & vars(X, 4) & " if " & vars(X, 5) & "/" & vars(X, 2) & " drawn                                        " & vars(X, 1))
+                    combinationsPadding = ""
+                    poolPadding = ""
                 End If
             Next
         Catch ex As Exception

@@ -154,7 +154,7 @@ Partial Class form5
     ''' Apart from numberCount and the mode, the values passed on come from the fields, not from these
     ''' arguments.
     ''' </summary>
-    Private Sub engine(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer, ByVal mmm As Integer)
+    Private Sub engine(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer, ByVal layoutMode As Integer)
 
         ' A zero-based range needs one extra box, because box 1 stands for number 0. So 49 becomes
         ' 50 boxes, and box 50 stands for 49. Only this ByVal copy changes, so the field is not
@@ -162,7 +162,7 @@ Partial Class form5
         If zero = 2 Then
             numberCount = numberCount + 1
         End If
-        Select Case mmm
+        Select Case layoutMode
             Case 1
                 engineTL_UD(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
             Case 2
@@ -238,7 +238,7 @@ Partial Class form5
 #Region " CENTRE OUT "
     Private Sub engineBR_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
-        Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
+        Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
 
         ' The whole client area is captured, so the previous slip is wiped before drawing.
@@ -306,7 +306,7 @@ Partial Class form5
 
     Private Sub engineBL_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
-        Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
+        Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
 
         g.Clear(System.Drawing.Color.White)
@@ -353,7 +353,7 @@ Partial Class form5
 
     Private Sub engineTR_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
-        Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
+        Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
 
         g.Clear(System.Drawing.Color.White)
@@ -403,7 +403,7 @@ Partial Class form5
 
     Private Sub engineTL_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
-        Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
+        Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
 
         g.Clear(System.Drawing.Color.White)
@@ -453,7 +453,7 @@ Partial Class form5
 
     Private Sub engineT_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
-        Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
+        Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
 
         g.Clear(System.Drawing.Color.White)
@@ -503,7 +503,7 @@ Partial Class form5
 
     Private Sub engineB_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
-        Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
+        Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
 
         g.Clear(System.Drawing.Color.White)
@@ -557,7 +557,7 @@ Partial Class form5
 
     Private Sub engineT_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
-        Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
+        Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
 
         g.Clear(System.Drawing.Color.White)
@@ -603,7 +603,7 @@ Partial Class form5
 
     Private Sub engineB_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
-        Dim counter, cc, bb, gg, sx2, sy2, counter2, counter3, counter4, counter5 As Integer
+        Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
 
         g.Clear(System.Drawing.Color.White)
@@ -659,7 +659,7 @@ Partial Class form5
         Dim tpl As IO.StreamReader
         Try
             Dim item As String, counter As Integer
-            Dim Anumbers() As String
+            Dim settings() As String
             OpenFileDialog1.Title = "Open Template File"
             OpenFileDialog1.InitialDirectory = AppDomain.CurrentDomain.BaseDirectory() + "Tpl"
             OpenFileDialog1.Filter = "Number Files(*.tzl)|*.tzl"
@@ -670,30 +670,30 @@ Partial Class form5
                 tpl = IO.File.OpenText(OpenFileDialog1.FileName)
                 counter = 0
                 While tpl.Peek <> -1
-                    ReDim Preserve Anumbers(counter)
-                    Anumbers(counter) = CStr(tpl.ReadLine)
+                    ReDim Preserve settings(counter)
+                    settings(counter) = tpl.ReadLine
                     counter = counter + 1
                 End While
                 tpl.Close()
-                xloc = CInt(Anumbers(1))
-                yloc = CInt(Anumbers(2))
-                xSize = CInt(Anumbers(3))
-                ySize = CInt(Anumbers(4))
-                rows = CInt(Anumbers(5))
-                numberCount = CInt(Anumbers(6))
-                zero = CInt(Anumbers(7))
-                spacebetweenGroups = CInt(Anumbers(8))
-                xspace = CInt(Anumbers(9))
-                yspace = CInt(Anumbers(10))
-                fxsize = CInt(Anumbers(11))
-                fysize = CInt(Anumbers(12))
-                col = CInt(Anumbers(13))
-                base = CInt(Anumbers(14))
-                mode1 = CInt(Anumbers(15))
-                spacebetweenColumns = CInt(Anumbers(16))
+                xloc = CInt(settings(1))
+                yloc = CInt(settings(2))
+                xSize = CInt(settings(3))
+                ySize = CInt(settings(4))
+                rows = CInt(settings(5))
+                numberCount = CInt(settings(6))
+                zero = CInt(settings(7))
+                spacebetweenGroups = CInt(settings(8))
+                xspace = CInt(settings(9))
+                yspace = CInt(settings(10))
+                fxsize = CInt(settings(11))
+                fysize = CInt(settings(12))
+                col = CInt(settings(13))
+                base = CInt(settings(14))
+                mode1 = CInt(settings(15))
+                spacebetweenColumns = CInt(settings(16))
                 md = mode1
-                Me.Width = CInt(Anumbers(11))
-                Me.Height = CInt(Anumbers(12))
+                Me.Width = CInt(settings(11))
+                Me.Height = CInt(settings(12))
             Else
                 itcancel = True
             End If

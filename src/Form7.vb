@@ -2,11 +2,6 @@ Option Explicit On
 
 Public Class Form7
 
-#Region " abounds "
-
-
-#End Region
-
     Public Sub New()
         MyBase.New()
 
@@ -27,8 +22,6 @@ Public Class Form7
 
     End Sub
     Dim check As Boolean = False
-    Dim coot As Double
-    Dim c As Integer
 
     Private Sub Form7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Click
         Me.check = True
