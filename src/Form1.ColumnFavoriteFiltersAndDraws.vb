@@ -8,15 +8,15 @@ Partial Public Class Form1
 #Region "Radio Buttons"
 
     Private Sub RBColumn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles RBColumn.CheckedChanged
-        Dim mod10Array() As Integer
+        Dim decadeCount() As Integer
         Dim TempArray() As Integer
         Dim q As Integer
         Dim p As Integer
         Dim ct As Integer
         Dim ctt As Integer
         Dim cc As Integer
-        Dim temp As String
-        Dim temp2 As String
+        Dim listLine As String
+        Dim pattern As String
         Try
             ' The bar is shown only for more than 500 rows, but Finally turns it off in every
             ' case.
@@ -28,60 +28,60 @@ Partial Public Class Form1
                 makeinvisible()
                 gbColumnFilter.Visible = True
                 gbColumnFilter.BringToFront()
-                mod10Array = New Integer(7) {}
+                decadeCount = New Integer(7) {}
                 ct = 0
                 ListBox1.Items.Clear()
                 ReDim ColumnResult(UBound(comb))
                 For q = 1 To UBound(comb)
                     Application.DoEvents()
-                    temp = q.ToString & ") "
+                    listLine = q.ToString & ") "
                     For p = 1 To CInt(ComboBox1.Text)
                         ' A number outside 1 to 79 falls in no decade and adds nothing to the
                         ' pattern. ComboBox9 offers highest numbers only up to 79.
                         Select Case comb(q, p)
                             Case 1 To 9
-                                mod10Array(0) += 1
+                                decadeCount(0) += 1
                             Case 10 To 19
-                                mod10Array(1) += 1
+                                decadeCount(1) += 1
                             Case 20 To 29
-                                mod10Array(2) += 1
+                                decadeCount(2) += 1
                             Case 30 To 39
-                                mod10Array(3) += 1
+                                decadeCount(3) += 1
                             Case 40 To 49
-                                mod10Array(4) += 1
+                                decadeCount(4) += 1
                             Case 50 To 59
-                                mod10Array(5) += 1
+                                decadeCount(5) += 1
                             Case 60 To 69
-                                mod10Array(6) += 1
+                                decadeCount(6) += 1
                             Case 70 To 79
-                                mod10Array(7) += 1
+                                decadeCount(7) += 1
                         End Select
-                        temp += comb(q, p).ToString
-                        If p <> CInt(ComboBox1.Text) Then temp += ","
+                        listLine += comb(q, p).ToString
+                        If p <> CInt(ComboBox1.Text) Then listLine += ","
                     Next
                     ' Only decades that hold numbers add a count, so the pattern lists group
                     ' sizes, not which decades were used. For 3,12,15,27,41,44 the counts are
                     ' 1,2,1,2 before Sort.
                     For ctt = 0 To 7
-                        If mod10Array(ctt) <> 0 Then
+                        If decadeCount(ctt) <> 0 Then
                             ReDim Preserve TempArray(ct)
-                            TempArray(ct) = mod10Array(ctt)
+                            TempArray(ct) = decadeCount(ctt)
                             ct += 1
                         End If
                     Next
                     Sort(TempArray)
                     For cc = 0 To UBound(TempArray)
-                        temp2 &= TempArray(cc)
+                        pattern &= TempArray(cc)
                     Next
                     ' The counters start again for each row. ct is zeroed below, so ReDim Preserve
                     ' refills the fresh TempArray from index 0.
-                    mod10Array = New Integer(7) {}
+                    decadeCount = New Integer(7) {}
                     TempArray = New Integer(0) {}
-                    ColumnResult(q) = temp2
-                    temp += " - " & ColumnResult(q)
-                    ListBox1.Items.Add(temp)
-                    temp = ""
-                    temp2 = ""
+                    ColumnResult(q) = pattern
+                    listLine += " - " & ColumnResult(q)
+                    ListBox1.Items.Add(listLine)
+                    listLine = ""
+                    pattern = ""
                     ct = 0
 
 

@@ -17,7 +17,7 @@ Partial Public Class Form1
 
             Dim RowCount As Integer = populateRowFilter()
 
-            Dim UniqueGroupNum((10 - 1)) As Integer, n As Integer, NonZeroCount() As Integer, temp As String, NonZeroIndex As Integer
+            Dim UniqueGroupNum((10 - 1)) As Integer, nonZeroBoxes As Integer, NonZeroCount() As Integer, temp As String, NonZeroIndex As Integer
             NonZeroIndex = 0
             ' Results are indexed like the rows of comb2, and slot 0 is never filled.
             ReDim RowResult2(0 To UBound(comb2))
@@ -99,13 +99,13 @@ Partial Public Class Form1
             Next
             For loop3 As Integer = 1 To RowCount
                 If lblRF(loop3).Text <> "0" And lblRF(loop3).Text <> "0%" Then
-                    n += 1
+                    nonZeroBoxes += 1
                 ElseIf GlobalVar.hitPercent Then
                     lblRF(loop3).Text = "0%"
                 End If
             Next
             For loop11 As Integer = 1 To RowCount
-                If n = 1 Then
+                If nonZeroBoxes = 1 Then
                     If lblRF(loop11).Text <> "0" And lblRF(loop11).Text <> "0%" Then
                         If GlobalVar.hitPercent = False Then
                             lblRF(loop11).Text = UBound(RowResult2).ToString
@@ -133,7 +133,7 @@ Partial Public Class Form1
             Call PopulateColumns()
             Dim RowCount As Integer = PopulateColumns()
 
-            Dim UniqueGroupNum((8 - 1)) As Integer, n As Integer, NonZeroCount() As Integer, temp As String, NonZeroIndex As Integer
+            Dim UniqueGroupNum((8 - 1)) As Integer, nonZeroBoxes As Integer, NonZeroCount() As Integer, temp As String, NonZeroIndex As Integer
             NonZeroIndex = 0
             ReDim ColumnResult2(0 To UBound(comb2))
             For loop1 As Integer = 1 To UBound(comb2)
@@ -203,13 +203,13 @@ Partial Public Class Form1
 
             For loop3 As Integer = 1 To RowCount
                 If lblCF(loop3).Text <> "0" And lblCF(loop3).Text <> "0%" Then
-                    n += 1
+                    nonZeroBoxes += 1
                 ElseIf GlobalVar.hitPercent Then
                     lblCF(loop3).Text = "0%"
                 End If
             Next
             For loop11 As Integer = 1 To RowCount
-                If n = 1 Then
+                If nonZeroBoxes = 1 Then
                     If lblCF(loop11).Text <> "0" And lblCF(loop11).Text <> "0%" Then
                         If GlobalVar.hitPercent = False Then
                             lblCF(loop11).Text = UBound(ColumnResult2).ToString
@@ -270,10 +270,10 @@ Partial Public Class Form1
 
             ' The bucket count is found at the first hidden box, so the boxes shown must be the
             ' leading ones, which the loop above keeps. When none is hidden all ten are shown.
-            Dim dblSpreadCount As Integer = 10
+            Dim spreadCount As Integer = 10
             For loop1 As Integer = 1 To 10
                 If Me.cbo6Array(loop1).Visible = False Then
-                    dblSpreadCount = loop1 - 1
+                    spreadCount = loop1 - 1
                     Exit For
                 End If
             Next
@@ -298,13 +298,13 @@ Partial Public Class Form1
                 fSpread = 0
             Next
 
-            Dim arrSpread() As String, LR As Long, LC As Integer
-            For loopzero As Integer = 1 To dblSpreadCount
+            Dim arrSpread() As String, nonZeroBoxes As Long
+            For loopzero As Integer = 1 To spreadCount
                 lblspd(loopzero).Text = "0"
             Next
             For loop8 As Integer = 1 To UBound(comb2)
                 Application.DoEvents()
-                For loop9 As Integer = 1 To dblSpreadCount
+                For loop9 As Integer = 1 To spreadCount
                     arrSpread = Split(cbo6Array(loop9).Text, " - ")
                     ' Both bounds are inclusive. A spread outside every bucket is not counted
                     ' anywhere.
@@ -317,23 +317,23 @@ Partial Public Class Form1
 
             ' Chart totals are stored as counts before the labels may become percentages, with
             ' slot 0 unused.
-            ReDim GlobalVar.spdG((dblSpreadCount))
-            ReDim GlobalVar.spdG2((dblSpreadCount))
-            For loop10 As Integer = 1 To dblSpreadCount
+            ReDim GlobalVar.spdG((spreadCount))
+            ReDim GlobalVar.spdG2((spreadCount))
+            For loop10 As Integer = 1 To spreadCount
                 GlobalVar.spdG(loop10) = CInt(lblspd(loop10).Text)
                 GlobalVar.spdG2(loop10) = Me.cbo6Array(loop10).Text
             Next
 
-            For loop3 As Integer = 1 To dblSpreadCount
+            For loop3 As Integer = 1 To spreadCount
                 If lblspd(loop3).Text <> "0" And lblspd(loop3).Text <> "0%" Then
-                    LR += 1
+                    nonZeroBoxes += 1
                 ElseIf GlobalVar.hitPercent Then
                     lblspd(loop3).Text = "0%"
 
                 End If
             Next
-            For loop11 As Integer = 1 To dblSpreadCount
-                If LR = 1 Then
+            For loop11 As Integer = 1 To spreadCount
+                If nonZeroBoxes = 1 Then
                     If lblspd(loop11).Text <> "0" And lblspd(loop11).Text <> "0%" Then
                         If GlobalVar.hitPercent = False Then
                             lblspd(loop11).Text = UBound(SpreadResult2).ToString
@@ -358,7 +358,7 @@ Partial Public Class Form1
             ' With no combinations there is nothing to count or divide by.
             If UBound(comb2) < 1 Then Exit Sub
             Dim TempS As Integer = CInt(ComboBox1.Text)
-            Dim ValInc As Integer = 0, EvenCount As Integer, OddCount As Integer, LoopResult As Integer, LC As Double
+            Dim ValInc As Integer = 0, EvenCount As Integer, OddCount As Integer, LoopResult As Integer, nonZeroBoxes As Double
 
             For loop7 As Integer = 1 To 9
                 Me.cbo3Array(loop7).Visible = False
@@ -412,13 +412,13 @@ Partial Public Class Form1
 
             For loop9 As Integer = 1 To CInt(ComboBox1.Text) + 1
                 If Me.lblEO(loop9).Text <> "0" And lblEO(loop9).Text <> "0%" Then
-                    LC += 1
+                    nonZeroBoxes += 1
                 ElseIf GlobalVar.hitPercent Then
                     lblEO(loop9).Text = "0%"
                 End If
             Next
             For loop11 As Integer = 1 To CInt(ComboBox1.Text) + 1
-                If LC = 1 Then
+                If nonZeroBoxes = 1 Then
                     If lblEO(loop11).Text <> "0" And lblEO(loop11).Text <> "0%" Then
                         If GlobalVar.hitPercent = False Then
                             lblEO(loop11).Text = UBound(EOResult2).ToString

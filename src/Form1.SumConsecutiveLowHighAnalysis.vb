@@ -26,7 +26,7 @@ Partial Public Class Form1
     Private Sub SumAnalyze()
         Dim i, j, e As Integer
         Dim str() As String
-        Dim zero As Double
+        Dim nonZeroBoxes As Double
 
         Try
             Call spreadCalc()
@@ -74,7 +74,7 @@ Partial Public Class Form1
 
             For e = 1 To ComboBox3.Text
                 If lblsum(e).Text <> "0" And lblsum(e).Text <> "0%" Then
-                    zero += 1
+                    nonZeroBoxes += 1
                 Else
                     If hitPercent = True Then
                         lblsum(e).Text = "0%"
@@ -84,7 +84,7 @@ Partial Public Class Form1
             Dim df As Double
 
             For e = 1 To ComboBox3.Text
-                If zero = 1 Then
+                If nonZeroBoxes = 1 Then
                     If lblsum(e).Text <> "0" And lblsum(e).Text <> "0%" Then
                         If hitPercent = False Then
                             lblsum(e).Text = UBound(sumResult2)
@@ -116,7 +116,7 @@ Partial Public Class Form1
         Dim e As Integer
         Dim lblCount As Integer
         Dim str2 As String
-        Dim zero As Integer
+        Dim nonZeroBoxes As Integer
         Dim df As Double
 
         Try
@@ -204,7 +204,7 @@ Partial Public Class Form1
 
             For e = 1 To lblCount
                 If lblconsec(e).Text <> "0" And lblconsec(e).Text <> "0%" Then
-                    zero += 1
+                    nonZeroBoxes += 1
                 Else
                     If hitPercent = True Then
                         lblconsec(e).Text = "0%"
@@ -214,7 +214,7 @@ Partial Public Class Form1
             Next
 
             For e = 1 To lblCount
-                If zero = 1 Then
+                If nonZeroBoxes = 1 Then
                     If lblconsec(e).Text <> "0" And lblconsec(e).Text <> "0%" Then
                         If hitPercent = False Then
                             lblconsec(e).Text = UBound(ConsecResult2)
@@ -243,7 +243,7 @@ Partial Public Class Form1
         Dim low As Integer
         Dim high As Integer
         Dim s As String
-        Dim zero As Integer
+        Dim nonZeroBoxes As Integer
         Dim df2 As Double
 
         Try
@@ -309,7 +309,7 @@ Partial Public Class Form1
 
             For e = 1 To CType(ComboBox1.Text, Integer) + 1
                 If lblHL(e).Text <> "0" And lblHL(e).Text <> "0%" Then
-                    zero += 1
+                    nonZeroBoxes += 1
                 Else
                     If hitPercent = True Then
                         lblHL(e).Text = "0%"
@@ -318,7 +318,7 @@ Partial Public Class Form1
             Next
 
             For e = 1 To CType(ComboBox1.Text, Integer) + 1
-                If zero = 1 Then
+                If nonZeroBoxes = 1 Then
                     If lblHL(e).Text <> "0" And lblHL(e).Text <> "0%" Then
                         If hitPercent = False Then
                             lblHL(e).Text = UBound(LowHighResult2)

@@ -297,7 +297,6 @@ Partial Public Class Form1
     ''' viewnum starts False when the form is created.
     ''' </summary>
     Private viewnum As Boolean
-    Private xstrin() As String
     ''' <summary>
     ''' runon and runoff are the titles shown while the progress bar runs and after; Sub New sets
     ''' them.
@@ -409,12 +408,6 @@ Partial Public Class Form1
     ''' </summary>
     Dim dbopen As Boolean
     Dim dbupdate As Boolean
-    ''' <summary>
-    ''' lotresults is a separate Private Double array, not LottoResults or LottoResults2. The names
-    ''' are close but are different identifiers, even though Visual Basic ignores case.
-    ''' </summary>
-    Private lotresults() As Double
-
     ''' <summary>
     ''' mnuCheck starts False when the form is created.
     ''' </summary>

@@ -50,15 +50,13 @@ Public Class Form2
     End Sub
 
     Private Sub populatelistbox()
-        Dim nooflines, counter, lineno, nooflotteries, spaces, x, nolinesinarry, allocate As Integer
-        Dim format As String
+        Dim nooflines, counter, fieldIndex, spaces, position As Integer
         Dim lotteryname, data, bonus As String
         Dim m As Integer
         Dim blank As String
         Try
-            Dim quote(3) As String
-            format = "{0,-10}{1,60}"
-            lineno = 1
+            Dim fields(3) As String
+            fieldIndex = 1
             Dim sr As StreamReader = File.OpenText(AppDomain.CurrentDomain.BaseDirectory() & filepath)
             Do While sr.Peek <> -1
                 nooflines = nooflines + 1
@@ -70,16 +68,16 @@ Public Class Form2
             ' then one more; str is 1-based and index 0 is unused.
             For counter = 1 To nooflines Step 4
 
-                ' Commas split the criteria into quote(1) to quote(3); a fourth field overruns
-                ' quote and lands in the error message below.
-                For nolinesinarry = 1 To str(counter + 2).Length
-                    If Mid(str(counter + 2), nolinesinarry, 1) <> "," Then
-                        quote(lineno) = quote(lineno) & Mid(str(counter + 2), nolinesinarry, 1)
+                ' Commas split the criteria into fields(1) to fields(3); a fourth field overruns
+                ' fields and lands in the error message below.
+                For position = 1 To str(counter + 2).Length
+                    If Mid(str(counter + 2), position, 1) <> "," Then
+                        fields(fieldIndex) = fields(fieldIndex) & Mid(str(counter + 2), position, 1)
                     Else
-                        lineno = lineno + 1
+                        fieldIndex = fieldIndex + 1
                     End If
-                Next nolinesinarry
-                If CInt(quote(3)) = 1 Then
+                Next position
+                If CInt(fields(3)) = 1 Then
                     bonus = "Yes"
                 Else
                     bonus = "No"
@@ -87,7 +85,7 @@ Public Class Form2
                 ' Names are cut to 30 characters and end in " <", which the double-click handler
                 ' uses to recover the name.
                 lotteryname = Mid(str(counter), 1, 30) & " <"
-                data = "Pick - " & quote(1) & "  Total - " & quote(2) & "  Bonus - " & bonus
+                data = "Pick - " & fields(1) & "  Total - " & fields(2) & "  Bonus - " & bonus
                 spaces = lotteryname.Length
                 ' Pads to 32 columns so the data lines up in the Courier New list; "Lotto" plus "
                 ' <" is 7 characters and gets 25 spaces.
@@ -100,10 +98,10 @@ Public Class Form2
                 blank = ""
                 lotteryname = ""
                 data = ""
-                lineno = 1
+                fieldIndex = 1
                 ' The fields are built by appending, so they must be cleared before the next
                 ' record.
-                ReDim quote(3)
+                ReDim fields(3)
                 ComboBox1.Focus()
             Next counter
 
@@ -117,7 +115,7 @@ Public Class Form2
             MsgBox("Please highlight and right click the lottery you wish to delete", MsgBoxStyle.Information, "Information")
             Exit Sub
         End If
-        Dim len, z As Integer
+        Dim position, z As Integer
         If ListBox1.Items.Count = 0 Then
             LotteryName2 = ""
             NFilename2 = ""
@@ -127,11 +125,10 @@ Public Class Form2
             Exit Sub
         Else
             Dim lottery As String
-            For len = 1 To ListBox1.Text.Length
-                If Mid(ListBox1.Text, len, 1) <> "<" Then
-                    lottery = lottery & Mid(ListBox1.Text, len, 1)
+            For position = 1 To ListBox1.Text.Length
+                If Mid(ListBox1.Text, position, 1) <> "<" Then
+                    lottery = lottery & Mid(ListBox1.Text, position, 1)
                 Else
-                    Trim(lottery)
                     Exit For
                 End If
             Next
@@ -161,7 +158,7 @@ Public Class Form2
 
     Private Sub MenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         Dim selectedno, ctr As Integer
-        Dim temp As String
+        Dim dataFile As String
         Dim sw As StreamWriter
         Try
             If ListBox1.SelectedIndex = -1 Then
@@ -175,7 +172,7 @@ Public Class Form2
             selectedno = ListBox1.SelectedIndex
             For ctr = 1 To UBound(str)
                 If ctr = ((selectedno + 1) * 4) - 3 Then
-                    temp = str((selectedno + 1) * 4 - 2)
+                    dataFile = str((selectedno + 1) * 4 - 2)
                     ctr = ctr + 4
                 End If
 
@@ -186,8 +183,8 @@ Public Class Form2
 
             sw.Flush()
             sw.Close()
-            If File.Exists(AppDomain.CurrentDomain.BaseDirectory() & "Dat\" & temp) Then
-                File.Delete(AppDomain.CurrentDomain.BaseDirectory() & "Dat\" & temp)
+            If File.Exists(AppDomain.CurrentDomain.BaseDirectory() & "Dat\" & dataFile) Then
+                File.Delete(AppDomain.CurrentDomain.BaseDirectory() & "Dat\" & dataFile)
             End If
             ListBox1.Items.Clear()
             Call populatelistbox()

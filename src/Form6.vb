@@ -17,9 +17,9 @@ Partial Public Class form6
     Dim fxsize, fysize As Integer
     Dim col As Integer
     Dim base As Integer
-    Dim mode2 As Integer
+    Dim layoutMode As Integer
     Dim spacebetweenColumns As Integer
-    Dim timervar As Integer = 2 '250 * 2= 500 mill sec = half a sec
+    Dim ticksBeforePrint As Integer = 2 '250 * 2= 500 mill sec = half a sec
     Const SRCCOPY As Int32 = &HCC0020 ' (DWORD) dest = source
     Dim numtickets As Integer
 
@@ -71,7 +71,7 @@ Partial Public Class form6
             GroupBox6.Visible = True
             print = False
             ' Reset so the next Print Test waits the same two ticks.
-            timervar = 2
+            ticksBeforePrint = 2
             Me.Text = "Ticket Designer v1.1"
             ' Redraws in screen colours now that print is False.
             engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
@@ -85,13 +85,13 @@ Partial Public Class form6
     Private Function GetFormImage() As Bitmap
         Dim formGraphics As Graphics = Me.CreateGraphics()
         Dim formBitmap As New Bitmap(ClientSize.Width, ClientSize.Height, formGraphics)
-        Dim MemG As Graphics = Graphics.FromImage(formBitmap)
-        Dim hMemDC As IntPtr = MemG.GetHdc()
+        Dim bitmapGraphics As Graphics = Graphics.FromImage(formBitmap)
+        Dim hMemDC As IntPtr = bitmapGraphics.GetHdc()
         Dim hWindowDC As IntPtr = formGraphics.GetHdc()
         BitBlt(hMemDC, 0, 0, ClientSize.Width, ClientSize.Height, hWindowDC, 0, 0, SRCCOPY)
         formGraphics.ReleaseHdc(hWindowDC)
-        MemG.ReleaseHdc(hMemDC)
-        MemG.Dispose()
+        bitmapGraphics.ReleaseHdc(hMemDC)
+        bitmapGraphics.Dispose()
         formGraphics.Dispose()
         Return formBitmap
     End Function
@@ -135,9 +135,9 @@ Partial Public Class form6
         fysize = 448
         col = 1
         base = 0
-        ' Checking rbNW below raises its handler, which sets mode2 from the direction buttons, so
+        ' Checking rbNW below raises its handler, which sets layoutMode from the direction buttons, so
         ' this value does not last.
-        mode2 = 2
+        layoutMode = 2
         spacebetweenColumns = 20
         lblstatus.Text = "x: " & xloc & "                             y: " & yloc
 
@@ -235,10 +235,10 @@ Partial Public Class form6
         If zero = 2 Then
             numberCount = numberCount + 1
         End If
-        ' mode2 runs from 1 to 8 as set by the corner and direction buttons: NW+Left 1, NW+Top 2,
+        ' layoutMode runs from 1 to 8 as set by the corner and direction buttons: NW+Left 1, NW+Top 2,
         ' NE+Top 3, NE+Right 4, SE+Right 5, SE+Down 6, SW+Down 7, SW+Left 8. Any other value draws
         ' nothing.
-        Select Case mode2
+        Select Case layoutMode
             Case 1
                 engineTL_UD(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
 
@@ -954,26 +954,26 @@ Partial Public Class form6
 
                 Dim objWriter As System.IO.TextWriter
                 Dim i As Integer
-                Dim strMyString(16) As Integer
-                strMyString(1) = xloc
-                strMyString(2) = yloc
-                strMyString(3) = xSize
-                strMyString(4) = ySize
-                strMyString(5) = rows
-                strMyString(6) = numberCount
-                strMyString(7) = zero
-                strMyString(8) = spacebetweenGroups
-                strMyString(9) = xspace
-                strMyString(10) = yspace
+                Dim settings(16) As Integer
+                settings(1) = xloc
+                settings(2) = yloc
+                settings(3) = xSize
+                settings(4) = ySize
+                settings(5) = rows
+                settings(6) = numberCount
+                settings(7) = zero
+                settings(8) = spacebetweenGroups
+                settings(9) = xspace
+                settings(10) = yspace
                 ' Outer form size as recorded by form6_Resize; opening a template restores it
                 ' through Width and Height.
-                strMyString(11) = fxsize
-                strMyString(12) = fysize
-                strMyString(13) = col
+                settings(11) = fxsize
+                settings(12) = fysize
+                settings(13) = col
                 ' Saved as base less 10, the value cboBase_SelectedIndexChanged stores.
-                strMyString(14) = base
-                strMyString(15) = mode2
-                strMyString(16) = spacebetweenColumns
+                settings(14) = base
+                settings(15) = layoutMode
+                settings(16) = spacebetweenColumns
 
                 objWriter = System.IO.File.CreateText(SaveFileDialog1.FileName)
 
@@ -981,7 +981,7 @@ Partial Public Class form6
                 ' Header line; opening a template reads it into slot 0 and never checks it.
                 objWriter.WriteLine("Template|*.tzl TD v1.0")
                 For i = 1 To 16
-                    objWriter.WriteLine(strMyString(i).ToString)
+                    objWriter.WriteLine(settings(i).ToString)
                 Next
 
                 objWriter.Close()
@@ -1000,7 +1000,7 @@ Partial Public Class form6
         Try
 
             Dim myReader As System.IO.StreamReader
-            Dim i_name() As String
+            Dim settings() As String
             Dim i As Integer
 
 
@@ -1021,56 +1021,56 @@ Partial Public Class form6
                 ' Reads every line; a file with fewer than 17 lines fails below with
                 ' IndexOutOfRangeException, which the Catch reports.
                 Do While myReader.Peek <> -1
-                    ReDim Preserve i_name(i)
-                    i_name(i) = myReader.ReadLine()
+                    ReDim Preserve settings(i)
+                    settings(i) = myReader.ReadLine()
                     i = i + 1
                 Loop
                 myReader.Close()
                 ' Fields are set one by one, so a line that is not a number stops here with
                 ' earlier fields already replaced.
-                xloc = i_name(1)
-                yloc = i_name(2)
-                xSize = i_name(3)
-                ySize = i_name(4)
-                rows = i_name(5)
-                numberCount = i_name(6)
-                zero = i_name(7)
-                spacebetweenGroups = i_name(8)
-                xspace = i_name(9)
-                yspace = i_name(10)
-                fxsize = i_name(11)
-                fysize = i_name(12)
-                col = i_name(13)
-                base = i_name(14)
-                mode2 = i_name(15)
-                spacebetweenColumns = i_name(16)
+                xloc = settings(1)
+                yloc = settings(2)
+                xSize = settings(3)
+                ySize = settings(4)
+                rows = settings(5)
+                numberCount = settings(6)
+                zero = settings(7)
+                spacebetweenGroups = settings(8)
+                xspace = settings(9)
+                yspace = settings(10)
+                fxsize = settings(11)
+                fysize = settings(12)
+                col = settings(13)
+                base = settings(14)
+                layoutMode = settings(15)
+                spacebetweenColumns = settings(16)
 
                 ' Setting the size raises form6_Resize, which moves the panel and records the size
                 ' again.
-                Me.Width = i_name(11)
-                Me.Height = i_name(12)
-                cborows.Text = i_name(5)
-                cboNumbers.Text = i_name(6)
-                cboXsize.Text = i_name(3)
-                cboYsize.Text = i_name(4)
-                cboXspace.Text = i_name(9)
-                cboYspace.Text = i_name(10)
-                cboSPG.Text = i_name(8)
-                cboColumns.Text = i_name(13)
+                Me.Width = settings(11)
+                Me.Height = settings(12)
+                cborows.Text = settings(5)
+                cboNumbers.Text = settings(6)
+                cboXsize.Text = settings(3)
+                cboYsize.Text = settings(4)
+                cboXspace.Text = settings(9)
+                cboYspace.Text = settings(10)
+                cboSPG.Text = settings(8)
+                cboColumns.Text = settings(13)
                 ' The file holds base less 10; the combo shows the real base.
-                cboBase.Text = (CInt(i_name(14)) + 10).ToString
-                cboSPC.Text = i_name(16)
+                cboBase.Text = (CInt(settings(14)) + 10).ToString
+                cboSPC.Text = settings(16)
 
                 ' 2 means Zero Digit on, matching checkzero.
-                If CInt(i_name(7)) = 2 Then
+                If CInt(settings(7)) = 2 Then
                     chkZeroDigit.Checked = True
                 Else
                     chkZeroDigit.Checked = False
                 End If
 
-                ' Setting Checked raises the CheckedChanged handlers, which recompute mode2 from
+                ' Setting Checked raises the CheckedChanged handlers, which recompute layoutMode from
                 ' the buttons; each pair here yields the saved mode again.
-                Select Case mode2
+                Select Case layoutMode
                     Case 1
                         rbNW.Checked = True
                         rb2Left.Checked = True
@@ -1123,13 +1123,13 @@ Partial Public Class form6
                 rb2Left.Checked = False
                 rb2Top.BackColor = Color.YellowGreen
                 rb2Top.Checked = True
-                mode2 = 2
+                layoutMode = 2
             Else
                 rb2Left.BackColor = Color.YellowGreen
                 rb2Left.Checked = True
                 rb2Top.BackColor = Color.Blue
                 rb2Top.Checked = False
-                mode2 = 1
+                layoutMode = 1
             End If
             engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         Else
@@ -1149,13 +1149,13 @@ Partial Public Class form6
                 rb2Top.Checked = False
                 rb2Right.BackColor = Color.YellowGreen
                 rb2Right.Checked = True
-                mode2 = 4
+                layoutMode = 4
             Else
                 rb2Top.BackColor = Color.YellowGreen
                 rb2Top.Checked = True
                 rb2Right.BackColor = Color.Blue
                 rb2Right.Checked = False
-                mode2 = 3
+                layoutMode = 3
             End If
             engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         Else
@@ -1175,13 +1175,13 @@ Partial Public Class form6
                 rb2Left.Checked = True
                 rb2Down.BackColor = Color.Blue
                 rb2Down.Checked = False
-                mode2 = 8
+                layoutMode = 8
             Else
                 rb2Left.BackColor = Color.Blue
                 rb2Left.Checked = False
                 rb2Down.BackColor = Color.YellowGreen
                 rb2Down.Checked = True
-                mode2 = 7
+                layoutMode = 7
             End If
             engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         Else
@@ -1201,13 +1201,13 @@ Partial Public Class form6
                 rb2Right.Checked = False
                 rb2Down.BackColor = Color.YellowGreen
                 rb2Down.Checked = True
-                mode2 = 6
+                layoutMode = 6
             Else
                 rb2Right.BackColor = Color.YellowGreen
                 rb2Right.Checked = True
                 rb2Down.BackColor = Color.Blue
                 rb2Down.Checked = False
-                mode2 = 5
+                layoutMode = 5
             End If
             engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         Else
@@ -1225,9 +1225,9 @@ Partial Public Class form6
         If rb2Top.Checked = True Then
             rb2Top.BackColor = Color.YellowGreen
             If rbNE.Checked = True Then
-                mode2 = 3
+                layoutMode = 3
             Else
-                mode2 = 2
+                layoutMode = 2
             End If
             engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         End If
@@ -1241,9 +1241,9 @@ Partial Public Class form6
         If rb2Right.Checked = True Then
             rb2Right.BackColor = Color.YellowGreen
             If rbSE.Checked = True Then
-                mode2 = 5
+                layoutMode = 5
             Else
-                mode2 = 4
+                layoutMode = 4
             End If
             engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         End If
@@ -1257,9 +1257,9 @@ Partial Public Class form6
         If rb2Down.Checked = True Then
             rb2Down.BackColor = Color.YellowGreen
             If rbSW.Checked = True Then
-                mode2 = 7
+                layoutMode = 7
             Else
-                mode2 = 6
+                layoutMode = 6
             End If
             engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         End If
@@ -1273,9 +1273,9 @@ Partial Public Class form6
         If rb2Left.Checked = True Then
             rb2Left.BackColor = Color.YellowGreen
             If rbNW.Checked = True Then
-                mode2 = 1
+                layoutMode = 1
             Else
-                mode2 = 8
+                layoutMode = 8
             End If
             engine(xloc, yloc, xSize, ySize, rows, numberCount, zero, spacebetweenGroups, xspace, yspace, col, spacebetweenColumns, base)
         End If
@@ -1284,8 +1284,8 @@ Partial Public Class form6
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Runs pt on the second tick, about half a second after the dialog closes, giving the
         ' dialog time to leave the area that GetFormImage copies.
-        timervar = timervar - 1
-        If timervar = 0 Then
+        ticksBeforePrint = ticksBeforePrint - 1
+        If ticksBeforePrint = 0 Then
             Timer1.Stop()
             pt()
         End If
