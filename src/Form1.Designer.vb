@@ -210,7 +210,7 @@ Partial Public Class Form1
         Me.MenuItem3 = New System.Windows.Forms.MenuItem
         Me.ContextMenu1 = New System.Windows.Forms.ContextMenu
         Me.mnuDelete = New System.Windows.Forms.MenuItem
-        Me.Button3 = New Stimulsoft.Controls.StiButton
+        Me.cmdConsecutiveFilter = New Stimulsoft.Controls.StiButton
         Me.CheckBox90 = New Stimulsoft.Controls.StiCheckBox
         Me.CheckBox91 = New Stimulsoft.Controls.StiCheckBox
         Me.CheckBox92 = New Stimulsoft.Controls.StiCheckBox

@@ -11,18 +11,18 @@ Partial Public Class Form1
         'Parameters: None
         '********************************************************
         Try
-            Dim xFilename As String       'Name of the country lottery list file 
-            Dim xname As Integer           'Number of lines read from the country lottery list file
+            Dim listFile As String       'Name of the country lottery list file 
+            Dim lineCount As Integer           'Number of lines read from the country lottery list file
             progressbarON()
             Dim arr(4) As String
             Dim sr As StreamReader
             Dim fp As FileStream
-            xFilename = ""
-            xname = 0
+            listFile = ""
+            lineCount = 0
             Dim s As String
             'Name of lottery button: its first 30 characters, each one a path cannot hold made "-"
-            Dim nn As String = String.Join("-", Mid(TextBox10.Text, 1, 30).Split(System.IO.Path.InvalidPathChars))
-            If System.IO.File.Exists(AppDomain.CurrentDomain.BaseDirectory & "Dat\" & nn & ".txt") Then
+            Dim safeName As String = String.Join("-", Mid(TextBox10.Text, 1, 30).Split(System.IO.Path.InvalidPathChars))
+            If System.IO.File.Exists(AppDomain.CurrentDomain.BaseDirectory & "Dat\" & safeName & ".txt") Then
                 progressbarOFF()
                 MsgBox("A lottery with that name already exists", MsgBoxStyle.Information + MsgBoxStyle.OKOnly, "Information")
                 Exit Sub
@@ -34,26 +34,26 @@ Partial Public Class Form1
             End If
             Select Case CStr(ComboBox7.Text)
                 Case "Canada"
-                    xFilename = "Data\cnddat.txt"
+                    listFile = "Data\cnddat.txt"
                 Case "United States"
-                    xFilename = "Data\amcdat.txt"
+                    listFile = "Data\amcdat.txt"
                 Case "Australia"
-                    xFilename = "Data\aucdat.txt"
+                    listFile = "Data\aucdat.txt"
                 Case "Other"
-                    xFilename = "Data\wlddat.txt"
+                    listFile = "Data\wlddat.txt"
             End Select
-            sr = File.OpenText(AppDomain.CurrentDomain.BaseDirectory & xFilename)
+            sr = File.OpenText(AppDomain.CurrentDomain.BaseDirectory & listFile)
             '*********Test start***********
             While sr.Peek <> -1
-                xname = xname + 1
+                lineCount = lineCount + 1
                 s = sr.ReadLine
 
                 ' Existing lines are shifted up by four so that arr(1) to arr(4) can hold the new
                 ' lottery's record. That record is therefore written at the top of the list file.
                 ' With 8 lines read, arr runs 0 to 12 and the old lines sit in 5 to 12. arr(0) is
                 ' never written.
-                ReDim Preserve arr(xname + 4)
-                arr(xname + 4) = s
+                ReDim Preserve arr(lineCount + 4)
+                arr(lineCount + 4) = s
             End While
             sr.Close()
             '*********Test end***********
@@ -69,11 +69,11 @@ Partial Public Class Form1
             End If
             ' This overwrites the list file read above, so it has to come after sr.Close. The file
             ' is rebuilt entirely from arr.
-            Dim fs As StreamWriter = File.CreateText(AppDomain.CurrentDomain.BaseDirectory & xFilename)
+            Dim fs As StreamWriter = File.CreateText(AppDomain.CurrentDomain.BaseDirectory & listFile)
 
-            arr(1) = nn
+            arr(1) = safeName
             'Filename with numbers
-            arr(2) = nn & ".txt"
+            arr(2) = safeName & ".txt"
             'Criteria (Numbers, number drawn, number order, type)
             arr(3) = CStr(ComboBox8.Text) & "," & CStr(ComboBox9.Text) & "," & content & ","
             ' Each lottery record is four lines: name, file name, criteria and this separator.
@@ -85,7 +85,7 @@ Partial Public Class Form1
             fs.Close()
             ' FileMode.Create makes an empty draws file for the new lottery and truncates any file
             ' of that name.
-            fp = New FileStream(AppDomain.CurrentDomain.BaseDirectory & "Dat\" & nn & ".txt", FileMode.Create, FileAccess.Write)
+            fp = New FileStream(AppDomain.CurrentDomain.BaseDirectory & "Dat\" & safeName & ".txt", FileMode.Create, FileAccess.Write)
             fp.Flush()
             fp.Close()
             fp = Nothing
@@ -116,7 +116,7 @@ Partial Public Class Form1
             gbAddNumbers.BringToFront()
             progressbarOFF()
         Catch ex As Exception
-            ' Any failure ends here, including a country that matches no case and leaves xFilename
+            ' Any failure ends here, including a country that matches no case and leaves listFile
             ' empty: the user is told, and the main group boxes are shown again.
             MsgBox("Sorry but there was an error. " & ex.Message, MsgBoxStyle.Information, "Information")
             GroupBox1.Visible = True

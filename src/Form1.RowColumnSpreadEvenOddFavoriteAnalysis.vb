@@ -4,10 +4,6 @@ Imports System.Data.OleDb
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
-#Region "Declaration"
-#Region "Component Controls"
-#End Region
-#End Region
 
     Private Sub RowAnalyze()
         ' Any error, such as non-numeric text in ComboBox1, ends the analysis without a message

@@ -1,7 +1,7 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
+#Region " Row filter choices "
 
     ''' <summary>
     ''' Fills cbo7Array(1) to cbo7Array(22) with pattern strings for the pick count in ComboBox1 and

@@ -47,7 +47,7 @@ Partial Class Form1
     Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
     Friend WithEvents ContextMenu1 As System.Windows.Forms.ContextMenu
     Friend WithEvents mnuDelete As System.Windows.Forms.MenuItem
-    Friend WithEvents Button3 As Stimulsoft.Controls.StiButton
+    Friend WithEvents cmdConsecutiveFilter As Stimulsoft.Controls.StiButton
     Friend WithEvents CheckBox90 As Stimulsoft.Controls.StiCheckBox
     Friend WithEvents CheckBox91 As Stimulsoft.Controls.StiCheckBox
     Friend WithEvents CheckBox92 As Stimulsoft.Controls.StiCheckBox

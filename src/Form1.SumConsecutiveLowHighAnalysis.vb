@@ -6,10 +6,6 @@ Imports System.Data.SqlClient
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
-
     Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
         ' Draw rows start at index 1, so this waits until at least one draw is loaded.
         If UBound(comb2) >= 1 Then Call FavoriteNumAnalyze()

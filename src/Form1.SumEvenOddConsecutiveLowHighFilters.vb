@@ -184,7 +184,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Each label is one way to split N numbers into runs of consecutive values. There are 3, 5, 7,
-    ''' 11, 15 and 22 labels for N of 3 to 8, the same counts Button3 uses.
+    ''' 11, 15 and 22 labels for N of 3 to 8, the same counts cmdConsecutiveFilter uses.
     ''' </summary>
     Sub PopulateConsecutive()
         Dim a As Integer
@@ -348,11 +348,11 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub cmdConsecutiveFilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdConsecutiveFilter.Click
         Try
             Dim a, b, c As Integer
             progressbarON()
-            Button3.Enabled = False
+            cmdConsecutiveFilter.Enabled = False
             ListBox1.ClearSelected()
             ' c must equal the number of labels PopulateConsecutive fills for the same N. Any
             ' other N leaves c at 0, so nothing is selected.
@@ -385,7 +385,7 @@ Partial Public Class Form1
         Catch ex As Exception
             MsgBox("Sorry but there was an error. " & ex.Message, MsgBoxStyle.Information, "Information")
         Finally
-            Button3.Enabled = True
+            cmdConsecutiveFilter.Enabled = True
             progressbarOFF()
         End Try
     End Sub

@@ -598,7 +598,7 @@ Partial Public Class Form1
         Me.gbConsectutiveFilter.Controls.Add(Me.CheckBox93)
         Me.gbConsectutiveFilter.Controls.Add(Me.CheckBox92)
         Me.gbConsectutiveFilter.Controls.Add(Me.cmdConsecutiveClose)
-        Me.gbConsectutiveFilter.Controls.Add(Me.Button3)
+        Me.gbConsectutiveFilter.Controls.Add(Me.cmdConsecutiveFilter)
         Me.gbConsectutiveFilter.Controls.Add(Me.CheckBox111)
         Me.gbConsectutiveFilter.Controls.Add(Me.lblconsec22)
         Me.gbConsectutiveFilter.Controls.Add(Me.lblconsec21)

@@ -54,7 +54,7 @@ Public Class FilterTests
         f.RBConsectutive.PerformClick()
         Assert.True(f.gbConsectutiveFilter.Visible)
         Assert.Equal("1) 1,2,9,13,22,30 - 21111", f.ListBox1.Items(0))
-        Assert.Equal({6, 7}, Filtered(f, f.gbConsectutiveFilter, "111111", f.Button3))
+        Assert.Equal({6, 7}, Filtered(f, f.gbConsectutiveFilter, "111111", f.cmdConsecutiveFilter))
     End Sub
 
     <Fact>
