@@ -598,7 +598,7 @@ Partial Public Class Form1
             ' hold. The band count drops by one and the labelling stops here.
             If bounds(0) = bounds(1) Then
                 ComboBox3.Text = (CInt(ComboBox3.Text) - 1).ToString
-                cCheck()
+                ShowSumRanges()
                 Exit Sub
             End If
         Next i

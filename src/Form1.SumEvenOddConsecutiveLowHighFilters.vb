@@ -15,7 +15,7 @@ Partial Public Class Form1
     ''' only when comb2 holds rows, since row index 0 is never used.
     ''' </summary>
     Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
-        cCheck()
+        ShowSumRanges()
         For a = 1 To 10
             lblsum(a).Text = ""
         Next
@@ -26,7 +26,7 @@ Partial Public Class Form1
     ''' Shows the first N sum-range checkboxes, where N is ComboBox3's number, and hides the rest up
     ''' to 10.
     ''' </summary>
-    Sub cCheck()
+    Sub ShowSumRanges()
         For a = 1 To 10
             cbo2Array(a).Visible = True
         Next

@@ -128,7 +128,7 @@ Partial Class form5
     ''' result as \ (rows * col) for positive values. If UBound(comb) or rows * col is 0 (no
     ''' template read), numtickets keeps its earlier value.
     ''' </summary>
-    Sub lc()
+    Sub CountTickets()
         If UBound(comb) > 0 And rows * col > 0 Then
             If UBound(comb) Mod (rows * col) > 0 Then
                 numtickets = (UBound(comb) \ rows \ col) + 1
@@ -139,11 +139,11 @@ Partial Class form5
     End Sub
 
     ''' <summary>
-    ''' lc needs rows and col, so the template has to be read first.
+    ''' CountTickets needs rows and col, so the template has to be read first.
     ''' </summary>
     Private Sub form5_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cmdOpenTemplate_Click(sender, e)
-        lc()
+        CountTickets()
     End Sub
 
     Dim itcancel As Boolean
@@ -154,7 +154,7 @@ Partial Class form5
     ''' Apart from numberCount and the mode, the values passed on come from the fields, not from these
     ''' arguments.
     ''' </summary>
-    Private Sub engine(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer, ByVal layoutMode As Integer)
+    Private Sub engine(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer, ByVal layoutMode As Integer)
 
         ' A zero-based range needs one extra box, because box 1 stands for number 0. So 49 becomes
         ' 50 boxes, and box 50 stands for 49. Only this ByVal copy changes, so the field is not
@@ -186,7 +186,7 @@ Partial Class form5
     ''' Paints the box black when i_number is in the combination at row ticketcount of comb, and
     ''' white otherwise. Columns of comb start at 1, so column 0 is not read.
     ''' </summary>
-    Private Sub Fill(ByVal i_number As Integer, ByVal zzz As Integer, ByVal sx1 As Integer, ByVal sy1 As Integer, ByVal bbx As Integer, ByVal bby As Integer)
+    Private Sub Fill(ByVal i_number As Integer, ByVal zeroSetting As Integer, ByVal sx1 As Integer, ByVal sy1 As Integer, ByVal bbx As Integer, ByVal bby As Integer)
         Dim g As Graphics, x As Integer, filled As Boolean
 
         ' Draws straight onto the window and keeps nothing for repainting, so the capture in
@@ -236,7 +236,7 @@ Partial Class form5
     End Sub
 
 #Region " CENTRE OUT "
-    Private Sub engineBR_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineBR_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
@@ -264,7 +264,7 @@ Partial Class form5
         sy2 = sy
 
         ' A slip holds column side-by-side columns of rows groups, with one combination per group.
-        ' This matches the rows * col per slip used in lc.
+        ' This matches the rows * col per slip used in CountTickets.
         For counter2 = 1 To column
             If counter2 <> 1 Then
                 sy = sy2
@@ -304,7 +304,7 @@ Partial Class form5
         Next counter2
     End Sub
 
-    Private Sub engineBL_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineBL_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
@@ -351,7 +351,7 @@ Partial Class form5
         Next counter2
     End Sub
 
-    Private Sub engineTR_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineTR_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
@@ -401,7 +401,7 @@ Partial Class form5
     End Sub
 
 
-    Private Sub engineTL_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineTL_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
@@ -451,7 +451,7 @@ Partial Class form5
 
     'THIS 4 FORMATS GO ACROSS. IT'S ON A ROW
 
-    Private Sub engineT_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineT_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
@@ -501,7 +501,7 @@ Partial Class form5
         Next counter2
     End Sub
 
-    Private Sub engineB_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineB_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
@@ -555,7 +555,7 @@ Partial Class form5
         Next counter2
     End Sub
 
-    Private Sub engineT_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineT_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)
@@ -601,7 +601,7 @@ Partial Class form5
         Next counter2
     End Sub
 
-    Private Sub engineB_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineB_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim g As Graphics
         Dim counter, sx2, sy2, counter2, counter3, counter4 As Integer
         g = System.Drawing.Graphics.FromHwnd(Me.Handle)

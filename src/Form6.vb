@@ -4,7 +4,7 @@ Imports System.Drawing.Printing
 Partial Public Class form6
     Inherits System.Windows.Forms.Form
     ''' <summary>
-    ''' True only while pt draws and captures the sheet; Fill and Fill2 change colours on it.
+    ''' True only while PrintTest draws and captures the sheet; Fill and Fill2 change colours on it.
     ''' </summary>
     Dim print As Boolean = False
     Dim xloc, yloc As Integer
@@ -51,7 +51,7 @@ Partial Public Class form6
             Timer1.Start()
         End If
     End Sub 'cmdPrintTest_Click
-    Private Sub pt()
+    Private Sub PrintTest()
         Try
             ' The capture copies screen pixels, so the form must be on top.
             Me.BringToFront()
@@ -228,7 +228,7 @@ Partial Public Class form6
 
     End Sub
 
-    Private Sub engine(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engine(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         ' Only the numberCount parameter grows here; it shadows the field, so repeated calls never
         ' add up. The layout routine gets this count and reads every other setting straight from
         ' the form fields, not from sx to b. With Zero Digit on, 49 numbers give 50 boxes.
@@ -266,13 +266,13 @@ Partial Public Class form6
 
     End Sub
 
-    Private Sub Fill(ByVal i_number As Integer, ByVal zzz As Integer, ByVal sx1 As Integer, ByVal sy1 As Integer, ByVal bbx As Integer, ByVal bby As Integer)
+    Private Sub Fill(ByVal i_number As Integer, ByVal zeroSetting As Integer, ByVal sx1 As Integer, ByVal sy1 As Integer, ByVal bbx As Integer, ByVal bby As Integer)
         Using g As Graphics = Graphics.FromHwnd(Me.Handle)
-            ' On screen the box at zzz is red, the box at zero + 1 YellowGreen and the rest black.
+            ' On screen the box at zeroSetting is red, the box at zero + 1 YellowGreen and the rest black.
             ' With zero = 2, box 1 matches no branch and stays blank, which shifts every number on by
             ' one box. In print mode all boxes are black except that blank one.
             If print = False Then
-                If i_number = zzz Then
+                If i_number = zeroSetting Then
                     g.FillRectangle(Brushes.Red, New Rectangle(sx1, sy1, bbx, bby))
                     Exit Sub
                 ElseIf i_number = zero + 1 Then
@@ -286,7 +286,7 @@ Partial Public Class form6
                 End If
             ElseIf print = True Then
 
-                If i_number = zzz Then
+                If i_number = zeroSetting Then
                     g.FillRectangle(Brushes.Black, New Rectangle(sx1, sy1, bbx, bby))
                     Exit Sub
                 ElseIf i_number = zero + 1 Then
@@ -312,7 +312,7 @@ Partial Public Class form6
         End If
     End Sub
 
-    Private Sub engineBR_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineBR_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
 
         Dim counter As Integer = 0
         ' Each routine clears the whole client area first, so an old layout does not remain after
@@ -386,7 +386,7 @@ Partial Public Class form6
         Next
     End Sub
 
-    Private Sub engineBL_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineBL_DU(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
 
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
@@ -443,7 +443,7 @@ Partial Public Class form6
         Next
     End Sub
 
-    Private Sub engineTR_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineTR_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
 
 
         Dim counter As Integer = 0
@@ -503,7 +503,7 @@ Partial Public Class form6
         Next
     End Sub
 
-    Private Sub engineTL_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineTL_UD(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
 
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
@@ -555,7 +555,7 @@ Partial Public Class form6
         Next
     End Sub
 
-    Private Sub engineT_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineT_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
         g.Clear(Color.White)
@@ -612,7 +612,7 @@ Partial Public Class form6
         Next
     End Sub
 
-    Private Sub engineB_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineB_RL(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
 
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
@@ -671,7 +671,7 @@ Partial Public Class form6
         Next
     End Sub
 
-    Private Sub engineT_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineT_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
 
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
@@ -723,7 +723,7 @@ Partial Public Class form6
         Next
     End Sub
 
-    Private Sub engineB_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal z0 As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
+    Private Sub engineB_LR(ByVal sx As Integer, ByVal sy As Integer, ByVal BLackboxX As Integer, ByVal blackboxY As Integer, ByVal row As Integer, ByVal numberCount As Integer, ByVal zeroSetting As Integer, ByVal SPG As Integer, ByVal x_space As Integer, ByVal y_space As Integer, ByVal column As Integer, ByVal spc As Integer, ByVal b As Integer)
 
         Dim counter As Integer = 0
         Dim g As Graphics = Graphics.FromHwnd(Me.Handle)
@@ -1282,12 +1282,12 @@ Partial Public Class form6
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ' Runs pt on the second tick, about half a second after the dialog closes, giving the
+        ' Runs PrintTest on the second tick, about half a second after the dialog closes, giving the
         ' dialog time to leave the area that GetFormImage copies.
         ticksBeforePrint = ticksBeforePrint - 1
         If ticksBeforePrint = 0 Then
             Timer1.Stop()
-            pt()
+            PrintTest()
         End If
     End Sub
 
