@@ -209,9 +209,9 @@ Partial Public Class Form1
         Dim p As Integer
         Dim sr As StreamReader
         Dim Result As String
-        Dim C1 As Integer
-        Dim C2 As Integer
-        Dim resultwin As String
+        Dim lineCount As Integer
+        Dim fieldIndex As Integer
+        Dim drawLine As String
 
         Try
             Form1 = New Form2
@@ -236,7 +236,7 @@ Partial Public Class Form1
                 buttondisable()
                 dbupdate = False
                 ListBox1.Items.Clear()
-                C2 = 1
+                fieldIndex = 1
 
 
                 ' criteria2 is split on commas into cri(1), cri(2) and so on. A field is stored
@@ -249,8 +249,8 @@ Partial Public Class Form1
                     If Mid(criteria2, p, 1) <> "," Then
                         Result &= Mid(criteria2, p, 1)
                     Else
-                        cri(C2) = CInt(Result)
-                        C2 += 1
+                        cri(fieldIndex) = CInt(Result)
+                        fieldIndex += 1
                         Result = ""
                     End If
 
@@ -275,46 +275,46 @@ Partial Public Class Form1
 
                 ReDim LottoResults(1)
                 Result = ""
-                C2 = 0
+                fieldIndex = 0
                 sr = File.OpenText(System.AppDomain.CurrentDomain.BaseDirectory & "Dat\" & NFilename2)
                 Do While sr.Peek() <> -1
-                    C1 += 1
-                    resultwin = decode(sr.ReadLine)
-                    ' File line n lands in LottoResults(n + 1), because C1 counts from 1 and slot
+                    lineCount += 1
+                    drawLine = decode(sr.ReadLine)
+                    ' File line n lands in LottoResults(n + 1), because lineCount counts from 1 and slot
                     ' 1 is left free. cmdAddNumber puts a new draw in slot 1 and rewrites the
                     ' file, so the newest draw comes first.
-                    ReDim Preserve LottoResults(C1 + 1)
+                    ReDim Preserve LottoResults(lineCount + 1)
 
-                    LottoResults(C1 + 1) = resultwin
+                    LottoResults(lineCount + 1) = drawLine
 
-                    For p = 1 To resultwin.Length
+                    For p = 1 To drawLine.Length
 
                         Application.DoEvents()
                         ' A record reads day,month,year,numbers, with a trailing comma, as
                         ' cmdAddNumber builds it before encode. The first two commas become "/"
                         ' and the third becomes two spaces. Later commas stay, and the last one is
                         ' dropped. So "5,3,7,4,11,23," shows as "5/3/7  4,11,23".
-                        If Mid(resultwin, p, 1) <> "," Then
-                            Result &= Mid(resultwin, p, 1)
+                        If Mid(drawLine, p, 1) <> "," Then
+                            Result &= Mid(drawLine, p, 1)
                         Else
-                            C2 += 1
+                            fieldIndex += 1
 
-                            If p = resultwin.Length Then Exit For
-                            If C2 < 3 Then
+                            If p = drawLine.Length Then Exit For
+                            If fieldIndex < 3 Then
                                 Result &= "/"
-                            ElseIf C2 = 3 Then
+                            ElseIf fieldIndex = 3 Then
                                 Result &= "  "
                             Else
-                                Result &= Mid(resultwin, p, 1)
+                                Result &= Mid(drawLine, p, 1)
                             End If
 
                         End If
                     Next p
 
-                    ListBox1.Items.Add(CStr(C1) & ") " & Result)
-                    C2 = 0
+                    ListBox1.Items.Add(CStr(lineCount) & ") " & Result)
+                    fieldIndex = 0
                     Result = ""
-                    resultwin = ""
+                    drawLine = ""
                 Loop
                 CbMonth.Items.Clear()
                 CbDay.Items.Clear()
@@ -411,21 +411,21 @@ Partial Public Class Form1
 
     Private Sub cmdAddNumber_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddNumber.Click
         Dim newdata As Boolean
-        Dim resultwin As String
+        Dim drawLine As String
         Dim p As Integer
         Dim sw As StreamWriter
         Try
             newdata = True
             ' CInt turns the years "00" to "07" into "0" to "7", so stored years are not always
             ' two digits.
-            resultwin = CbDay.Text & "," & CbMonth.Text & "," & CInt(CbYear.Text).ToString & ","
+            drawLine = CbDay.Text & "," & CbMonth.Text & "," & CInt(CbYear.Text).ToString & ","
 
             ' the string starts with "Day,Month,Year"
 
             For p = 1 To cri(1)
                 If txt1Array(p).Text <> "" And IsNumeric(txt1Array(p).Text) = True Then
                     If CInt(txt1Array(p).Text) >= 1 And CInt(txt1Array(p).Text) <= cri(2) Then
-                        resultwin &= CInt(txt1Array(p).Text).ToString & ","
+                        drawLine &= CInt(txt1Array(p).Text).ToString & ","
                     Else
                         MsgBox("Please ensure your numbers are between 1 - " & cri(2).ToString, MsgBoxStyle.Information, "Information")
                         newdata = False
@@ -467,7 +467,7 @@ Partial Public Class Form1
 
                     If CInt(txt1Array(9).Text) >= 1 And CInt(txt1Array(9).Text) <= cri(2) Then
 
-                        resultwin &= txt1Array(9).Text & ","
+                        drawLine &= txt1Array(9).Text & ","
                     Else
                         progressbarOFF()
                         MsgBox("Please enter a bonus number between 1 - " & cri(2).ToString, MsgBoxStyle.Information, "Information")
@@ -488,7 +488,7 @@ Partial Public Class Form1
                 ' back, with the new draw first.
                 sw = File.CreateText(System.AppDomain.CurrentDomain.BaseDirectory & "Dat\" & NFilename2)
 
-                LottoResults(1) = resultwin
+                LottoResults(1) = drawLine
                 For p = 1 To UBound(LottoResults)
 
                     sw.WriteLine(encode(LottoResults(p)))

@@ -451,18 +451,18 @@ Partial Public Class Form1
     Private Sub OpenLottery4Analysis_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenLottery4Analysis.Click
         Try
             Dim number1 As Integer
-            Dim number3 As String
+            Dim field As String
             Dim row As Integer
             Dim data As String                      'Read data
             Dim position As Integer
             Dim counter As Integer
-            Dim mnu As Integer
+            Dim fieldCount As Integer
             Dim d As New Form2
             Dim length2 As Integer
             Dim criIndex As Integer
             Dim criteria As String
             counter = 1
-            mnu = 0
+            fieldCount = 0
             dbopen4analysis = True
             ' These CInt calls run before the dialog. Combo text that is not numeric throws and is
             ' reported as corrupt data.
@@ -532,34 +532,34 @@ Partial Public Class Form1
                     End If
                     ' drawCount keeps the number of draws read.
                     drawCount = row
-                    Dim number7 As Integer
+                    Dim linePosition As Integer
                     For number1 = 1 To row
                         Application.DoEvents()
                         length2 = LottoResults2(number1).Length
-                        For number7 = 1 To length2
-                            If Mid(LottoResults2(number1), number7, 1) <> "," Then
-                                number3 = number3 & Mid(LottoResults2(number1), number7, 1)
+                        For linePosition = 1 To length2
+                            If Mid(LottoResults2(number1), linePosition, 1) <> "," Then
+                                field = field & Mid(LottoResults2(number1), linePosition, 1)
                             Else
-                                mnu = mnu + 1
+                                fieldCount = fieldCount + 1
                                 ' The first three comma-separated fields of each draw line are
                                 ' skipped. After that, at most cri(1) numbers are taken, and later
                                 ' fields such as a bonus are ignored. A number is counted only if
                                 ' a comma follows it. A value above cri(2), or one that is not
                                 ' numeric, throws and ends in the Catch.
-                                If mnu > 3 And counter <= cri(1) Then
-                                    comb2(number1, counter) = CInt(number3)
-                                    nc(CInt(number3)) = nc(CInt(number3)) + 1
+                                If fieldCount > 3 And counter <= cri(1) Then
+                                    comb2(number1, counter) = CInt(field)
+                                    nc(CInt(field)) = nc(CInt(field)) + 1
                                     If row > lastDraws AndAlso number1 <= lastDraws Then
-                                        nc2(CInt(number3)) = nc2(CInt(number3)) + 1
+                                        nc2(CInt(field)) = nc2(CInt(field)) + 1
                                     End If
-                                    number3 = ""
+                                    field = ""
                                     counter = counter + 1
                                 End If
-                                number3 = ""
+                                field = ""
                             End If
-                        Next number7
+                        Next linePosition
                         counter = 1
-                        mnu = 0
+                        fieldCount = 0
                     Next number1
                     ' The analyses run only when at least one draw was read. When viewing, an
                     ' empty draws file goes straight to number entry.
